@@ -120,7 +120,7 @@ Public Class LoginForm1
             End If
             Dim NLogerDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\"
 
-            Dim NLogerUser As String = AES_Encrypt(_User, _User)
+            Dim NLogerUser As String = AES_Encrypt(_User, _User).Replace("/", "-") ' a "/" of the Base64 text is no folder
 
             'MyDocuments
             If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLogerUser & ".xml") = True Then
@@ -171,7 +171,7 @@ Public Class LoginForm1
         End If
         Dim NLogerDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\"
 
-        Dim NLogerUser As String = AES_Encrypt(_User, _User)
+        Dim NLogerUser As String = AES_Encrypt(_User, _User).Replace("/", "-") ' a "/" of the Base64 text is no folder
 
         If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLogerUser & ".xml") = True Then
             Dim Cpassword As String = ""

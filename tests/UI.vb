@@ -1,0 +1,91 @@
+Imports System.Threading
+
+''' <summary>
+''' Runs test steps on one UI thread with a message loop, as the program's own thread would, so that the program's
+''' default form instances are shared by all steps. Message boxes that a step opens are closed by a timer on that
+''' thread and their texts are kept in Messages.
+''' </summary>
+Public Module UI
+
+    Private marshal As Control
+    Public ReadOnly Messages As New List(Of String)
+
+    Private Sub Start()
+        If marshal IsNot Nothing Then Exit Sub
+        Dim ready As New ManualResetEvent(False)
+        Dim t As New Thread(Sub()
+                                marshal = New Control()
+                                marshal.CreateControl()
+                                Dim h = marshal.Handle
+                                Dim closer As New Windows.Forms.Timer With {.Interval = 300}
+                                AddHandler closer.Tick, AddressOf CloseMessageBoxes
+                                closer.Start()
+                                ready.Set()
+                                Application.Run()
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        ready.WaitOne()
+    End Sub
+
+    Private Sub CloseMessageBoxes(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name = "MessageBoxForm" Then
+                Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                SyncLock Messages
+                    Messages.Add(If(field Is Nothing, f.Text, CStr(field.GetValue(f))))
+                End SyncLock
+                f.Close()
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Runs a step on the UI thread and waits for it.</summary>
+    Public Sub Run(action As Action)
+        Start()
+        marshal.Invoke(action)
+    End Sub
+
+    Public Function Run(Of T)(func As Func(Of T)) As T
+        Start()
+        Return CType(marshal.Invoke(func), T)
+    End Function
+
+    ''' <summary>Starts a step that opens a modal window, without waiting for it.</summary>
+    Public Sub Post(action As Action)
+        Start()
+        marshal.BeginInvoke(action)
+    End Sub
+
+    ''' <summary>Waits until the condition, read on the UI thread, holds.</summary>
+    Public Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 10)
+        Dim limit = DateTime.Now.AddSeconds(seconds)
+        Do Until Run(condition)
+            If DateTime.Now > limit Then Throw New TimeoutException("condition not met")
+            Thread.Sleep(100)
+        Loop
+    End Sub
+
+    ''' <summary>The last message box text, waiting for it to be shown.</summary>
+    Public Function NextMessage(Optional seconds As Integer = 10) As String
+        Dim limit = DateTime.Now.AddSeconds(seconds)
+        Do
+            SyncLock Messages
+                If Messages.Count > 0 Then
+                    Dim m = Messages(0)
+                    Messages.RemoveAt(0)
+                    Return m
+                End If
+            End SyncLock
+            If DateTime.Now > limit Then Return Nothing
+            Thread.Sleep(100)
+        Loop
+    End Function
+
+    ''' <summary>My Documents as the program sees it.</summary>
+    Public Function MyDocs() As String
+        Return Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+    End Function
+
+End Module
