@@ -78,6 +78,8 @@ Partial Class Form1
         Me.Timer5 = New System.Windows.Forms.Timer(Me.components)
         Me.Timer6 = New System.Windows.Forms.Timer(Me.components)
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog
+        Me.Player = New AxWMPLib.AxWindowsMediaPlayer
+        CType(Me.Player, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.MenuStrip1.SuspendLayout()
         Me.ToolStrip1.SuspendLayout()
         Me.SplitContainer1.Panel1.SuspendLayout()
@@ -302,6 +304,7 @@ Partial Class Form1
         Me.SplitContainer1.Panel2.Controls.Add(Me.NumericUpDown1)
         Me.SplitContainer1.Panel2.Controls.Add(Me.TrackBar1)
         Me.SplitContainer1.Panel2.Controls.Add(Me.Label65)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.Player)
         '
         'DataGridView10
         '
@@ -351,6 +354,8 @@ Partial Class Form1
         'TabControl3
         '
         Me.TabControl3.Controls.Add(Me.TabPage1)
+        Me.TabControl3.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.TabControl3.Location = New System.Drawing.Point(300, 49)
         Me.TabControl3.Name = "TabControl3"
         Me.TabControl3.SelectedIndex = 0
@@ -416,6 +421,13 @@ Partial Class Form1
         Me.TestPicture2D.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.TestPicture2D.Tag = "pg0"
         '
+        'Player
+        '
+        Me.Player.Location = New System.Drawing.Point(3, 150)
+        Me.Player.Name = "Player"
+        Me.Player.Size = New System.Drawing.Size(10, 10)
+        Me.Player.Visible = False
+        '
         'OpenFileDialog1
         '
         Me.OpenFileDialog1.Filter = "Sheet Music (*.tif;*.tiff)|*.tif;*.tiff|All files (*.*)|*.*"
@@ -431,6 +443,7 @@ Partial Class Form1
         Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "Form1"
         Me.Text = "Mazurka"
+        CType(Me.Player, System.ComponentModel.ISupportInitialize).EndInit()
         Me.MenuStrip1.ResumeLayout(False)
         Me.MenuStrip1.PerformLayout()
         Me.ToolStrip1.ResumeLayout(False)
@@ -500,5 +513,6 @@ Partial Class Form1
     Friend WithEvents Timer5 As System.Windows.Forms.Timer
     Friend WithEvents Timer6 As System.Windows.Forms.Timer
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Player As AxWMPLib.AxWindowsMediaPlayer
 
 End Class

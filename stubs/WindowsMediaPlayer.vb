@@ -1,0 +1,159 @@
+' Stand-in for the Windows Media Player ActiveX control (AxWMPLib / WMPLib interop): it keeps the
+' player's URL and play state and raises PlayStateChange, but decodes no media; it paints only its
+' background and the name of the loaded file.
+
+Namespace WMPLib
+
+    Public Enum WMPPlayState
+        wmppsUndefined = 0
+        wmppsStopped = 1
+        wmppsPaused = 2
+        wmppsPlaying = 3
+        wmppsReady = 10
+    End Enum
+
+    Public Class WMPSettings
+        Public Property volume As Integer = 50
+        Public Property mute As Boolean
+    End Class
+
+    Public Class WMPMedia
+        Private ReadOnly _player As AxWMPLib.AxWindowsMediaPlayer
+
+        Friend Sub New(player As AxWMPLib.AxWindowsMediaPlayer)
+            _player = player
+        End Sub
+
+        ' No tags are read: "Title" is the file name without extension, anything else is "".
+        Public Function getItemInfo(name As String) As String
+            If String.Equals(name, "Title", StringComparison.OrdinalIgnoreCase) AndAlso _player.URL <> "" Then
+                Return IO.Path.GetFileNameWithoutExtension(_player.URL)
+            End If
+            Return ""
+        End Function
+
+        Public ReadOnly Property duration As Double
+            Get
+                Return 0
+            End Get
+        End Property
+    End Class
+
+    Public Class WMPPlaylist
+        Private ReadOnly _player As AxWMPLib.AxWindowsMediaPlayer
+
+        Friend Sub New(player As AxWMPLib.AxWindowsMediaPlayer)
+            _player = player
+        End Sub
+
+        ' Removes the loaded media from the player.
+        Public Sub clear()
+            _player.URL = ""
+        End Sub
+    End Class
+
+    Public Class WMPControls
+        Private ReadOnly _player As AxWMPLib.AxWindowsMediaPlayer
+
+        Friend Sub New(player As AxWMPLib.AxWindowsMediaPlayer)
+            _player = player
+        End Sub
+
+        Public Property currentPosition As Double
+
+        Public Sub play()
+            If _player.URL <> "" Then _player.SetState(WMPPlayState.wmppsPlaying)
+        End Sub
+
+        Public Sub pause()
+            If _player.URL <> "" Then _player.SetState(WMPPlayState.wmppsPaused)
+        End Sub
+
+        Public Sub [stop]()
+            currentPosition = 0
+            If _player.URL <> "" Then _player.SetState(WMPPlayState.wmppsStopped)
+        End Sub
+    End Class
+
+End Namespace
+
+Namespace AxWMPLib
+
+    Public Class _WMPOCXEvents_PlayStateChangeEvent
+        Public newState As Integer
+
+        Public Sub New(newState As Integer)
+            Me.newState = newState
+        End Sub
+    End Class
+
+    Public Class AxWindowsMediaPlayer
+        Inherits Control
+        Implements ComponentModel.ISupportInitialize
+
+        Private _url As String = ""
+        Private _state As WMPLib.WMPPlayState = WMPLib.WMPPlayState.wmppsUndefined
+        Public ReadOnly settings As New WMPLib.WMPSettings()
+        Public ReadOnly currentMedia As WMPLib.WMPMedia
+        Public ReadOnly currentPlaylist As WMPLib.WMPPlaylist
+        Public ReadOnly Ctlcontrols As WMPLib.WMPControls
+
+        Public Event PlayStateChange(sender As Object, e As _WMPOCXEvents_PlayStateChangeEvent)
+
+        Public Sub New()
+            currentMedia = New WMPLib.WMPMedia(Me)
+            currentPlaylist = New WMPLib.WMPPlaylist(Me)
+            Ctlcontrols = New WMPLib.WMPControls(Me)
+            BackColor = Color.Black : ForeColor = Color.White
+            SetStyle(ControlStyles.ResizeRedraw, True)
+        End Sub
+
+        Public Property OcxState As AxHost.State
+        Public Property Ctlenabled As Boolean = True
+
+        Public ReadOnly Property playState As WMPLib.WMPPlayState
+            Get
+                Return _state
+            End Get
+        End Property
+
+        ' Loading a file leaves the player Ready (nothing starts on its own); "" unloads it.
+        Public Property URL As String
+            Get
+                Return _url
+            End Get
+            Set(value As String)
+                _url = If(value, "")
+                Ctlcontrols.currentPosition = 0
+                SetState(If(_url = "", WMPLib.WMPPlayState.wmppsUndefined, WMPLib.WMPPlayState.wmppsReady))
+                Invalidate()
+            End Set
+        End Property
+
+        ' Stops playback; a loaded file stays loaded and ready to be played again.
+        Public Sub close()
+            Ctlcontrols.currentPosition = 0
+            SetState(If(_url = "", WMPLib.WMPPlayState.wmppsUndefined, WMPLib.WMPPlayState.wmppsReady))
+        End Sub
+
+        Friend Sub SetState(state As WMPLib.WMPPlayState)
+            If state = _state Then Return
+            _state = state
+            RaiseEvent PlayStateChange(Me, New _WMPOCXEvents_PlayStateChangeEvent(CInt(state)))
+        End Sub
+
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If _url = "" Then Return
+            TextRenderer.DrawText(e.Graphics, IO.Path.GetFileName(_url), Font, ClientRectangle, ForeColor,
+                TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
+        End Sub
+
+        Public Sub BeginInit() Implements ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ComponentModel.ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+End Namespace
