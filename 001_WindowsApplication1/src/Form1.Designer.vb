@@ -53,6 +53,11 @@ Partial Class Form1
         Me.AudacitySoundRecorderToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.WindowsSoundRecorderToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SignInToolStripButton = New System.Windows.Forms.ToolStripButton
+        Me.ScheduleToolStripButton = New System.Windows.Forms.ToolStripButton
+        Me.PinNoteToolStripButton = New System.Windows.Forms.ToolStripButton
+        Me.FullScreenToolStripButton = New System.Windows.Forms.ToolStripButton
+        Me.WorkShopToolStripButton = New System.Windows.Forms.ToolStripButton
+        Me.MailToolStripButton = New System.Windows.Forms.ToolStripButton
         Me.PrivateToolStripButton = New System.Windows.Forms.ToolStripButton
         Me.ToolStripButton11 = New System.Windows.Forms.ToolStripButton
         Me.ToolStripButton10 = New System.Windows.Forms.ToolStripButton
@@ -203,7 +208,7 @@ Partial Class Form1
         '
         'ToolStrip1
         '
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SignInToolStripButton, Me.PrivateToolStripButton, Me.ToolStripButton11, Me.ToolStripButton10, Me.ToolStripButton4, Me.ToolStripButton5, Me.ToolStripTextBox1, Me.ToolStripButton1, Me.ToolStripButton6, Me.ToolStripButton17, Me.ToolStripSplitButton1, Me.ToolStripLabel4, Me.ToolStripButton24})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SignInToolStripButton, Me.ScheduleToolStripButton, Me.PinNoteToolStripButton, Me.FullScreenToolStripButton, Me.WorkShopToolStripButton, Me.MailToolStripButton, Me.PrivateToolStripButton, Me.ToolStripButton11, Me.ToolStripButton10, Me.ToolStripButton4, Me.ToolStripButton5, Me.ToolStripTextBox1, Me.ToolStripButton1, Me.ToolStripButton6, Me.ToolStripButton17, Me.ToolStripSplitButton1, Me.ToolStripLabel4, Me.ToolStripButton24})
         Me.ToolStrip1.Name = "ToolStrip1"
         '
         'SignInToolStripButton
@@ -211,6 +216,36 @@ Partial Class Form1
         Me.SignInToolStripButton.Name = "SignInToolStripButton"
         Me.SignInToolStripButton.Text = "Sign In"
         Me.SignInToolStripButton.ToolTipText = "Sign In ..."
+        '
+        'ScheduleToolStripButton
+        '
+        Me.ScheduleToolStripButton.Name = "ScheduleToolStripButton"
+        Me.ScheduleToolStripButton.Text = "Schedule"
+        Me.ScheduleToolStripButton.ToolTipText = "Student Schedule"
+        '
+        'PinNoteToolStripButton
+        '
+        Me.PinNoteToolStripButton.Name = "PinNoteToolStripButton"
+        Me.PinNoteToolStripButton.Text = "PinNote"
+        Me.PinNoteToolStripButton.ToolTipText = "PinNote"
+        '
+        'FullScreenToolStripButton
+        '
+        Me.FullScreenToolStripButton.Name = "FullScreenToolStripButton"
+        Me.FullScreenToolStripButton.Text = "Full Screen"
+        Me.FullScreenToolStripButton.ToolTipText = "Lesson in Full Screen"
+        '
+        'WorkShopToolStripButton
+        '
+        Me.WorkShopToolStripButton.Name = "WorkShopToolStripButton"
+        Me.WorkShopToolStripButton.Text = "Work Shop"
+        Me.WorkShopToolStripButton.ToolTipText = "Work Shop"
+        '
+        'MailToolStripButton
+        '
+        Me.MailToolStripButton.Name = "MailToolStripButton"
+        Me.MailToolStripButton.Text = "E-Mail"
+        Me.MailToolStripButton.ToolTipText = "E-Mail"
         '
         'PrivateToolStripButton
         '
@@ -488,6 +523,11 @@ Partial Class Form1
     Friend WithEvents AudacitySoundRecorderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents WindowsSoundRecorderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SignInToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ScheduleToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PinNoteToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents FullScreenToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents WorkShopToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MailToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents PrivateToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton11 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton10 As System.Windows.Forms.ToolStripButton
