@@ -46,6 +46,7 @@ Public Class LoginTests
         Assert.Contains("less the 8 characters", UI.NextMessage())
         Assert.Equal("", UI.Run(Function() Forms.LoginForm1.UsernameTextBox.Text))
         UI.Run(Sub() Forms.LoginForm1.Cancel.PerformClick())
+        UI.Run(Sub() Forms.LoginForm1.Dispose())
     End Sub
 
 End Class

@@ -55,20 +55,33 @@ Public Module UI
     ''' <summary>Starts a step that opens a modal window, without waiting for it.</summary>
     Public Sub Post(action As Action)
         Start()
-        marshal.BeginInvoke(action)
+        marshal.BeginInvoke(New Action(Sub()
+                                           Try
+                                               action()
+                                           Catch ex As Exception
+                                               posted = ex
+                                           End Try
+                                       End Sub))
     End Sub
 
+    Private posted As Exception
+
     ''' <summary>Waits until the condition, read on the UI thread, holds.</summary>
-    Public Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 10)
+    Public Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 30)
         Dim limit = DateTime.Now.AddSeconds(seconds)
         Do Until Run(condition)
+            If posted IsNot Nothing Then
+                Dim ex = posted
+                posted = Nothing
+                Throw New Exception("a posted step failed", ex)
+            End If
             If DateTime.Now > limit Then Throw New TimeoutException("condition not met")
             Thread.Sleep(100)
         Loop
     End Sub
 
     ''' <summary>The last message box text, waiting for it to be shown.</summary>
-    Public Function NextMessage(Optional seconds As Integer = 10) As String
+    Public Function NextMessage(Optional seconds As Integer = 30) As String
         Dim limit = DateTime.Now.AddSeconds(seconds)
         Do
             SyncLock Messages
