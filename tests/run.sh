@@ -4,6 +4,7 @@
 set -u
 cd "$(dirname "$0")/.."
 dotnet build tests/Tests.vbproj -nologo -v q || exit 1
+bash stubs/SmtpServer/setup.sh || exit 1
 runner="$(dotnet nuget locals global-packages -l | sed 's/.*: //')xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 out=$(mktemp -d)
 export HOME="$out/home" MONO_IOMAP=all

@@ -1,0 +1,115 @@
+Imports System.Security.Cryptography.X509Certificates
+Imports WindowsApplication1.My
+
+<Collection("UI")>
+Public Class MailTests
+
+    ''' <summary>The stand-in's certificate, made by stubs/SmtpServer/setup.sh (tests/run.sh runs it).</summary>
+    Private Shared ReadOnly CertFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "SmtpServer", "obj", "smtp.gmail.com.pfx")
+
+    ''' <summary>Opens MailPage from Form1's toolbar and writes the message.</summary>
+    Private Shared Sub Compose(toAddress As String)
+        UI.Run(Sub()
+                   Forms.Form1.Show()
+                   Forms.Form1.MailToolStripButton.PerformClick()
+                   Forms.MailPage.TextBox1.Text = toAddress
+                   Forms.MailPage.TextBox3.Text = "Lesson plan"
+                   Forms.MailPage.TextBox4.Text = "See the plan for Monday."
+               End Sub)
+    End Sub
+
+    ''' <summary>Picks a file in the Attach... dialog (Mono's file dialog: the file name box and Open).</summary>
+    Private Shared Sub Attach(file As String)
+        UI.Post(Sub() Forms.MailPage.Button1.PerformClick())
+        Dim dialog = Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = "Attach...")
+        UI.WaitFor(Function() dialog() IsNot Nothing)
+        UI.Run(Sub()
+                   Dim all = Descendants(dialog())
+                   all.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                   all.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+               End Sub)
+        UI.WaitFor(Function() dialog() Is Nothing)
+    End Sub
+
+    Private Shared Function Descendants(c As Control) As List(Of Control)
+        Dim all As New List(Of Control)
+        For Each child As Control In c.Controls
+            all.Add(child) : all.AddRange(Descendants(child))
+        Next
+        Return all
+    End Function
+
+    ''' <summary>Presses Send on MailPage, signs in on EMail and presses Login (whose message box the UI timer closes).</summary>
+    Private Shared Sub SendAs(user As String, password As String, Optional remember As Boolean = False)
+        UI.Run(Sub() Forms.MailPage.Button2.PerformClick())
+        UI.WaitFor(Function() Forms.EMail.Visible)
+        UI.Run(Sub()
+                   Forms.EMail.TextBox1.Text = user
+                   Forms.EMail.TextBox2.Text = password
+                   Forms.EMail.CheckBox1.Checked = remember
+               End Sub)
+        UI.Post(Sub() Forms.EMail.Button1.PerformClick())
+    End Sub
+
+    Private Shared Sub CloseAll()
+        UI.Run(Sub()
+                   If Application.OpenForms.OfType(Of WindowsApplication1.EMail).Any() Then Forms.EMail.Close()
+                   If Application.OpenForms.OfType(Of WindowsApplication1.MailPage).Any() Then Forms.MailPage.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SendWithAttachmentAndRememberTheLogin()
+        Dim folder = Path.Combine(Path.GetTempPath(), "mail-" & Guid.NewGuid().ToString("N"))
+        Dim plan = Path.Combine(UI.MyDocs(), "plan.txt")
+        Dim credentials = Path.Combine(UI.MyDocs(), "Mazurka", "User", "Logs", "Credentials.xml")
+        File.WriteAllText(plan, "Scales: C major, A minor")
+        Dim server As New SmtpServer.Server(New X509Certificate2(CertFile, ""), folder)
+        server.Start()
+        Try
+            UI.Messages.Clear()
+            Compose("student@example.com")
+            Attach(plan)
+            SendAs("teacher@gmail.com", "secret123", remember:=True)
+            Assert.Equal("Your mail has been send...", UI.NextMessage(30))
+            Dim received = Directory.GetDirectories(folder).Single()
+            Assert.Contains("Auth: teacher@gmail.com", File.ReadAllText(Path.Combine(received, "envelope.txt")))
+            Assert.Contains("To: student@example.com", File.ReadAllText(Path.Combine(received, "envelope.txt")))
+            Assert.Contains("Subject: Lesson plan", File.ReadAllText(Path.Combine(received, "message.eml")))
+            Assert.Equal("See the plan for Monday.", File.ReadAllText(Path.Combine(received, "body.txt")).TrimEnd())
+            Assert.Equal("Scales: C major, A minor", File.ReadAllText(Path.Combine(received, "plan.txt")).TrimEnd())
+
+            ' the next sign-in is filled in from Logs\Credentials.xml
+            Assert.True(File.Exists(credentials))
+            UI.Run(Sub() Forms.MailPage.Button2.PerformClick())
+            Assert.Equal("teacher@gmail.com", UI.Run(Function() Forms.EMail.TextBox1.Text))
+            Assert.Equal("secret123", UI.Run(Function() Forms.EMail.TextBox2.Text))
+        Finally
+            server.Stop()
+            CloseAll()
+            File.Delete(credentials)
+            Directory.Delete(folder, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub InvalidToAddressIsRefused()
+        UI.Messages.Clear()
+        Compose("student.example.com")
+        SendAs("teacher@gmail.com", "secret123")
+        Assert.Contains("[ To: ] string is not in the form required", UI.NextMessage())
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub SignInFailsWhenTheServerIsNotReached()
+        UI.Messages.Clear()
+        Compose("student@example.com")
+        SendAs("teacher@gmail.com", "secret123", remember:=True)
+        Assert.Contains("Invalid Login credentials", UI.NextMessage(30))
+        Assert.Equal("", UI.Run(Function() Forms.EMail.TextBox1.Text))
+        Assert.False(File.Exists(Path.Combine(UI.MyDocs(), "Mazurka", "User", "Logs", "Credentials.xml")))
+        CloseAll()
+    End Sub
+
+End Class
