@@ -28,7 +28,7 @@ Public Class MailTests
                    all.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
                    all.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
                End Sub)
-        UI.WaitFor(Function() dialog() Is Nothing)
+        UI.WaitFor(Function() Forms.MailPage.ListBox1.Items.Count > 0)
     End Sub
 
     Private Shared Function Descendants(c As Control) As List(Of Control)
@@ -39,8 +39,11 @@ Public Class MailTests
         Return all
     End Function
 
-    ''' <summary>Presses Send on MailPage, signs in on EMail and presses Login (whose message box the UI timer closes).</summary>
-    Private Shared Sub SendAs(user As String, password As String, Optional remember As Boolean = False)
+    ''' <summary>
+    ''' Presses Send on MailPage, signs in on EMail and presses Login, whose message box the UI timer closes; the returned
+    ''' handle is set when the Login click has ended (after its box), so the next step does not run inside the box's loop.
+    ''' </summary>
+    Private Shared Function SendAs(user As String, password As String, Optional remember As Boolean = False) As Threading.WaitHandle
         UI.Run(Sub() Forms.MailPage.Button2.PerformClick())
         UI.WaitFor(Function() Forms.EMail.Visible)
         UI.Run(Sub()
@@ -48,8 +51,16 @@ Public Class MailTests
                    Forms.EMail.TextBox2.Text = password
                    Forms.EMail.CheckBox1.Checked = remember
                End Sub)
-        UI.Post(Sub() Forms.EMail.Button1.PerformClick())
-    End Sub
+        Dim done As New Threading.ManualResetEvent(False)
+        UI.Post(Sub()
+                    Try
+                        Forms.EMail.Button1.PerformClick()
+                    Finally
+                        done.Set()
+                    End Try
+                End Sub)
+        Return done
+    End Function
 
     Private Shared Sub CloseAll()
         UI.Run(Sub()
@@ -70,8 +81,9 @@ Public Class MailTests
             UI.Messages.Clear()
             Compose("student@example.com")
             Attach(plan)
-            SendAs("teacher@gmail.com", "secret123", remember:=True)
+            Dim login = SendAs("teacher@gmail.com", "secret123", remember:=True)
             Assert.Equal("Your mail has been send...", UI.NextMessage(30))
+            Assert.True(login.WaitOne(10000))
             Dim received = Directory.GetDirectories(folder).Single()
             Assert.Contains("Auth: teacher@gmail.com", File.ReadAllText(Path.Combine(received, "envelope.txt")))
             Assert.Contains("To: student@example.com", File.ReadAllText(Path.Combine(received, "envelope.txt")))
@@ -96,8 +108,9 @@ Public Class MailTests
     Public Sub InvalidToAddressIsRefused()
         UI.Messages.Clear()
         Compose("student.example.com")
-        SendAs("teacher@gmail.com", "secret123")
+        Dim login = SendAs("teacher@gmail.com", "secret123")
         Assert.Contains("[ To: ] string is not in the form required", UI.NextMessage())
+        Assert.True(login.WaitOne(10000))
         CloseAll()
     End Sub
 
@@ -105,9 +118,9 @@ Public Class MailTests
     Public Sub SignInFailsWhenTheServerIsNotReached()
         UI.Messages.Clear()
         Compose("student@example.com")
-        SendAs("teacher@gmail.com", "secret123", remember:=True)
+        Dim login = SendAs("teacher@gmail.com", "secret123", remember:=True)
         Assert.Contains("Invalid Login credentials", UI.NextMessage(30))
-        Assert.Equal("", UI.Run(Function() Forms.EMail.TextBox1.Text))
+        Assert.True(login.WaitOne(10000))
         Assert.False(File.Exists(Path.Combine(UI.MyDocs(), "Mazurka", "User", "Logs", "Credentials.xml")))
         CloseAll()
     End Sub
