@@ -99,7 +99,7 @@ Public Class MailTests
         Finally
             server.Stop()
             CloseAll()
-            File.Delete(credentials)
+            File.Delete(credentials) : File.Delete(plan)
             Directory.Delete(folder, True)
         End Try
     End Sub
