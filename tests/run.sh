@@ -10,9 +10,16 @@ out=$(mktemp -d)
 export HOME="$out/home" MONO_IOMAP=all
 mkdir -p "$HOME"
 run=(mono "$runner" tests/bin/Debug/net48/Tests.dll -noshadow -appdomains denied -parallel none -xml "$out/results.xml" "$@")
-if [ -z "${DISPLAY:-}" ]; then run=(xvfb-run -a -s "-screen 0 1920x1080x24" "${run[@]}"); fi
+if [ -z "${DISPLAY:-}" ]; then
+  # Xvfb picks a free display itself and names it once it is ready
+  Xvfb -displayfd 5 -screen 0 1920x1080x24 -nolisten tcp 5>"$out/display" 2>/dev/null &
+  xvfb=$!
+  for i in $(seq 100); do [ -s "$out/display" ] && break; sleep 0.1; done
+  export DISPLAY=":$(cat "$out/display")"
+fi
 timeout 1200 "${run[@]}"
 code=$?
+[ -n "${xvfb:-}" ] && kill "$xvfb"
 total=$(grep -o 'total="[0-9]*"' "$out/results.xml" 2>/dev/null | head -1 | tr -dc 0-9)
 failed=$(grep -o 'failed="[0-9]*"' "$out/results.xml" 2>/dev/null | head -1 | tr -dc 0-9)
 errors=$(grep -o 'errors="[0-9]*"' "$out/results.xml" 2>/dev/null | head -1 | tr -dc 0-9)
