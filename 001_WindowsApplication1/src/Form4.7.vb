@@ -188,6 +188,34 @@ Partial Public Class Form4
 
         End If
     End Sub
+
+    ''' <summary>
+    ''' The virtual metronome: its beat for each tempo is a sound of part 002 (MetroBeet40 to
+    ''' MetroBeet208), played over and over until it is stopped.
+    ''' </summary>
+    Private metronome As New System.Media.SoundPlayer
+
+    ''' <summary>
+    ''' Starts the metronome at the tempo of the BPM editor (40 to 208), or stops it when it is
+    ''' running. The pressed look of the button shows that it runs.
+    ''' </summary>
+    Private Sub ToolStripButton8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
+        If ToolStripButton8.Checked = False Then
+            metronome.Stream = Global.My.Resources.Resources.ResourceManager.GetStream("MetroBeet" & CInt(NumericUpDown1.Value), Global.My.Resources.Resources.Culture)
+            metronome.PlayLooping()
+            ToolStripButton8.Checked = True
+        Else
+            metronome.Stop()
+            ToolStripButton8.Checked = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The metronome does not outlast the toolbar (Return or Close Application).
+    ''' </summary>
+    Private Sub Form4_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        metronome.Stop()
+    End Sub
     Private Sub ToolStripButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton14.Click
 
         ' Drops always-on-top so the recorder window can come to the front.
