@@ -89,3 +89,24 @@ Public Module UI
     End Function
 
 End Module
+
+''' <summary>
+''' After the last test of the "UI" collection, disposes the forms on the UI thread. Left to the finalizer at unload,
+''' Form1's ToolStripTextBox throws in its layout and the run ends with "Finalization of domain Tests timed out".
+''' </summary>
+<CollectionDefinition("UI")>
+Public Class UICollection
+    Implements ICollectionFixture(Of UIDisposer)
+End Class
+
+Public Class UIDisposer
+    Implements IDisposable
+    Public Sub Dispose() Implements IDisposable.Dispose
+        UI.Run(Sub()
+                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                       f.Dispose()
+                   Next
+                   WindowsApplication1.My.Forms.Form1.Dispose()
+               End Sub)
+    End Sub
+End Class
