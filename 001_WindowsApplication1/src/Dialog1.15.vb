@@ -1,6 +1,11 @@
 Partial Public Class Dialog1
     Inherits System.Windows.Forms.Form
 
+    ' Row of the last grid click (-1 for the header), the other student's name kept under a
+    ' double booking, and the last matched or freed rows of the conflict prompts.
+    Private indx4, dgv1row, dgv1inx As Integer
+    Private mycom1, dgv1cell1, dgv1cell2 As Object
+
     ''' <summary>
     ''' Handles a finished selection on the day grid. It checks the chosen quarter-hour rows against
     ''' existing bookings and asks whether to amend or double-book. It then marks the rows, derives
@@ -1151,6 +1156,21 @@ Partial Public Class Dialog1
 
         indx4 = 0
 
+    End Sub
+
+    ''' <summary>
+    ''' Resets the previews: each day's radio buttons follow the length typed in its box again.
+    ''' </summary>
+    Private Sub _RadioButton_TextBox_Sellect()
+        Dim boxes() As TextBox = {TextBox12, TextBox13, TextBox14, TextBox15, TextBox16, TextBox17, TextBox18}
+        Dim radios() As RadioButton = {RadioButton1, RadioButton2, RadioButton3, RadioButton4, RadioButton5, RadioButton6, RadioButton7, _
+            RadioButton8, RadioButton9, RadioButton10, RadioButton11, RadioButton12, RadioButton13, RadioButton14, RadioButton15, _
+            RadioButton16, RadioButton17, RadioButton18, RadioButton19, RadioButton20, RadioButton21}
+        For d As Integer = 0 To 6
+            For k As Integer = 0 To 2
+                radios(d * 3 + k).Checked = (Val(boxes(d).Text) = 30 + k * 15)
+            Next
+        Next
     End Sub
 
 End Class

@@ -10,7 +10,7 @@ Partial Public Class Dialog1
 
     Public daysel As Integer
     Public dateover, datelocked As Date
-    Dim breakSW As Stopwatch
+    Dim breakSW As New Stopwatch
     Dim t As Threading.Thread
     Dim sumofnames1 As String
   
@@ -80,7 +80,28 @@ Partial Public Class Dialog1
 
     End Sub
 
-    Private Sub Dialog1_Close(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    ''' <summary>
+    ''' Reference view opened from a toolbar icon: no weekday is edited, so the day box reads "WeekDay".
+    ''' </summary>
+    Private Sub IconClick()
+        TextBox19.Text = "WeekDay"
+    End Sub
+
+    ''' <summary>
+    ''' Background thread of the reference view: once a second it shows the time since the dialog
+    ''' opened (breakSW) in GroupBox11's caption. It ends when t is aborted on close.
+    ''' </summary>
+    Private Sub doTime()
+        Do
+            Try
+                Me.BeginInvoke(New MethodInvoker(Sub() GroupBox11.Text = "Break  " & breakSW.Elapsed.ToString("hh\:mm\:ss")))
+            Catch ex As InvalidOperationException
+            End Try
+            Threading.Thread.Sleep(1000)
+        Loop
+    End Sub
+
+    Private Sub Dialog1_Close(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.FormClosed
        
         ' breakSW and t are stopped only when _iconclick is 1. _iconclick is then reset so the
         ' next opening starts clean.

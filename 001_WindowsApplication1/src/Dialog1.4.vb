@@ -8,7 +8,7 @@ Partial Public Class Dialog1
     ''' graph0 to graph6 serve Monday to Sunday, and graph7 serves "WeekDay". Each is bound through
     ''' its "student" table.
     ''' </summary>
-    Public graph0, graph1, graph2, graph3, graph4, graph5, graph6, graph7 As DataSet
+    Public graph0, graph1, graph2, graph3, graph4, graph5, graph6, graph7 As New DataSet
     Public dgv1mail_phone As DataSet
 #End Region
 

@@ -19,6 +19,9 @@ Partial Public Class Dialog1
     Dim chb13 As String
     Dim chb12 As String
     Dim chb11 As String
+    Dim chb10 As String = "Fri" + "\"
+    Dim chb9 As String = "Sat" + "\"
+    Dim chb8 As String = "Sun" + "\"
 
     Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
     Friend WithEvents Label7 As System.Windows.Forms.Label

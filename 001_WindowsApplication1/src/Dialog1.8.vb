@@ -6,6 +6,8 @@ Imports System.Data
 Partial Public Class Dialog1
     Inherits System.Windows.Forms.Form
 
+    ' First and last grid rows of a typed appointment, and the flag raised before they are marked.
+    Private min_total, dur_total, tbleave As Integer
 
     ''' <summary>
     ''' For the weekday named in TextBox19, reads that day's start time and duration, shows the

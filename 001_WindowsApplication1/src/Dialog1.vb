@@ -18,22 +18,24 @@ Partial Public Class Dialog1
     Friend WithEvents Label20 As System.Windows.Forms.Label
     Friend WithEvents Label35 As System.Windows.Forms.Label
     Friend WithEvents Label34 As System.Windows.Forms.Label
+    ' The saved day graphs have been read by this dialog.
+    Private dgv1select As Boolean
 
 
 #Region "DATA grid..."
 
-    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
 
-    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub
 
 
-    Private Sub Dialog1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Dialog1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' displaying the key files as per WeekDay
         Dim dayoftheWeek As String 'based on "value type"
         Try
