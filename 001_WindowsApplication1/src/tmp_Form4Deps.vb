@@ -1,4 +1,4 @@
-' Placeholder until branches score (Form1's score methods, Form3, API), dialog1 (Dialog1) and workshop (Form5) land:
+' Placeholder until branches score (Form1's score methods, Form3, API) and workshop (Form5) land:
 ' only the members Form4 uses, so that Form4 builds. Delete each part when the real one is merged.
 
 Partial Public Class Form1
@@ -49,10 +49,6 @@ Public Class Form3
     Friend Panel1 As New Panel
     Friend Label2 As New Label
     Friend Label3 As New Label
-End Class
-
-Public Class Dialog1
-    Inherits System.Windows.Forms.Form
 End Class
 
 Public Class Form5
