@@ -233,6 +233,7 @@ Public Class Form4Tests
             UI.Post(Sub() Forms.Form4.ToolStripButton10.PerformClick())
             UI.WaitFor(Function() Forms.Dialog1.Visible)
             Assert.Equal(1, UI.Run(Function() Forms.Form1._iconclick))
+            Assert.Contains("reference only", UI.Run(Function() Forms.Dialog1.Text))
             UI.Run(Sub() Forms.Dialog1.Close())
             UI.WaitFor(Function() Not Forms.Dialog1.Visible)
         Finally

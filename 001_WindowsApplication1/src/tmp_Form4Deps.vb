@@ -1,4 +1,4 @@
-' Placeholder until branches score (Form1's score methods, Form3, API) and workshop (Form5) land:
+' Placeholder until branches score (Form1's score methods) and workshop (Form5) land:
 ' only the members Form4 uses, so that Form4 builds. Delete each part when the real one is merged.
 
 Partial Public Class Form1
@@ -44,26 +44,8 @@ Partial Public Class Form1
     End Sub
 End Class
 
-Public Class Form3
-    Inherits System.Windows.Forms.Form
-    Friend Panel1 As New Panel
-    Friend Label2 As New Label
-    Friend Label3 As New Label
-End Class
-
 Public Class Form5
     Inherits System.Windows.Forms.Form
     Public _DisplayIs As String = ""
     Public _endfading As Boolean = False
 End Class
-
-Public Module API
-    Public Function GetFirstWindowHandle(ByVal processName As String) As Integer
-        Return 0
-    End Function
-    Public Function IsMinimized(ByVal hWnd As Integer) As Boolean
-        Return False
-    End Function
-    Public Sub ShowWindow(ByVal hWnd As Integer)
-    End Sub
-End Module
