@@ -81,6 +81,7 @@ Partial Public Class Form4
                 End If
                 Form1.TabControl3.Height = Screen.PrimaryScreen.Bounds.Height
                 Form1.SingleTabsStyleToolStripMenuItem1.CheckState = CheckState.Checked
+                Form1.BookStyleToolStripMenuItem1.CheckState = CheckState.Unchecked
                 Form1.imgx = 0
                 Form1.imgy = 1
                 ToolStripLabel1.Text = "100%"
@@ -101,6 +102,7 @@ Partial Public Class Form4
                 End If
                 Form1.TabControl3.Height = Screen.PrimaryScreen.Bounds.Height
                 Form1.SingleTabsStyleToolStripMenuItem1.CheckState = CheckState.Checked
+                Form1.FadingStyleToolStripMenuItem1.CheckState = CheckState.Unchecked
                 Form1.imgx = 0
                 Form1.imgy = 1
                 ToolStripLabel1.Text = "100%"
@@ -176,6 +178,7 @@ Partial Public Class Form4
             End If
             Form1.TabControl3.Height = Screen.PrimaryScreen.Bounds.Height
             Form1.AutoScrollToolStripMenuItem1.CheckState = CheckState.Checked
+            Form1.BookStyleToolStripMenuItem1.CheckState = CheckState.Unchecked
             Form1.imgx = 0
             Form1.imgy = 1
             ToolStripLabel1.Text = "100%"
@@ -196,6 +199,7 @@ Partial Public Class Form4
             End If
             Form1.TabControl3.Height = Screen.PrimaryScreen.Bounds.Height
             Form1.AutoScrollToolStripMenuItem1.CheckState = CheckState.Checked
+            Form1.FadingStyleToolStripMenuItem1.CheckState = CheckState.Unchecked
             Form1.imgx = 0
             Form1.imgy = 1
             ToolStripLabel1.Text = "100%"

@@ -21,7 +21,7 @@ Partial Public Class Form4
 
             ' Only while Form3 is shown does the main window switch layout; otherwise only this
             ' panel's menu changes, since the checks above are already flipped.
-            If Form3.Visible = True Then Else : Exit Sub
+            If Form3.Visible = True Then Else Exit Sub
             Form1.TabControl3.Width = 1752
             Form1.TabControl3.Height = Screen.PrimaryScreen.Bounds.Height
 
@@ -32,7 +32,7 @@ Partial Public Class Form4
             Form1.imgy = 1
 
             ' After a layout switch the zoom label reads 100%.
-            ToolStripButton14.Text = "100%"
+            ToolStripLabel1.Text = "100%"
 
             ' Centres a 1752-wide area on the screen. At 1920 wide, 960 - 876 = 84, so it is
             ' centred at x 84. At 1600 wide, 800 - 876 = -76, so it fills the screen from 0,0
@@ -64,7 +64,7 @@ Partial Public Class Form4
             AutoScrollToolStripMenuItem4.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
             BookToolStripMenuItem4.DisplayStyle = ToolStripItemDisplayStyle.Text
 
-            If Form3.Visible = True Then Else : Exit Sub
+            If Form3.Visible = True Then Else Exit Sub
             Form1.TabControl3.Width = 1752
             Form1.TabControl3.Height = Screen.PrimaryScreen.Bounds.Height
 
@@ -74,7 +74,7 @@ Partial Public Class Form4
             Form1.imgx = 0
             Form1.imgy = 1
 
-            ToolStripButton14.Text = "100%"
+            ToolStripLabel1.Text = "100%"
 
             Dim currentPointxxx As New Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
             If currentPointxxx.X <= 0 Then
@@ -103,7 +103,7 @@ Partial Public Class Form4
 
             ' Unlike the single-tab and auto-scroll paths, this path keeps the current size and
             ' position of TabControl3.
-            If Form3.Visible = True Then Else : Exit Sub
+            If Form3.Visible = True Then Else Exit Sub
 
             Form1.DoubleTabsStyleToolStripMenuItem1.CheckState = CheckState.Unchecked
             Form1.BookStyleToolStripMenuItem1.Checked = True
@@ -111,7 +111,7 @@ Partial Public Class Form4
             Form1.imgx = 0
             Form1.imgy = 1
 
-            ToolStripButton14.Text = "100%"
+            ToolStripLabel1.Text = "100%"
 
             Form1._BookFormToolStrip()
             Form1._BookStyle_ImageToImage()
@@ -132,7 +132,7 @@ Partial Public Class Form4
             FadingToolStripMenuItem4.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
             BookToolStripMenuItem4.DisplayStyle = ToolStripItemDisplayStyle.Text
 
-            If Form3.Visible = True Then Else : Exit Sub
+            If Form3.Visible = True Then Else Exit Sub
 
             Form1.FadingStyleToolStripMenuItem1.CheckState = CheckState.Unchecked
             Form1.BookStyleToolStripMenuItem1.Checked = True
@@ -140,7 +140,7 @@ Partial Public Class Form4
             Form1.imgx = 0
             Form1.imgy = 1
 
-            ToolStripButton14.Text = "100%"
+            ToolStripLabel1.Text = "100%"
 
             Form1._BookFormToolStrip()
             Form1._BookStyle_ImageToImage()
