@@ -38,9 +38,9 @@ Public Class Form4Tests
         Dim sheet = MakeSheet(4)
         UI.Run(Sub()
                    Forms.Form1.Show()
-                   Forms.Form1.pathload = sheet
-                   Forms.Form3.Show()
-                   Forms.Form4.Show()
+                   Forms.Form1._senderTag = sheet
+                   Forms.Form1._DoubleClickPictureBox()
+                   Forms.Form1.FullScreenToolStripButton.PerformClick()
                End Sub)
         UI.WaitFor(Function() Forms.Form4.Visible)
     End Sub

@@ -271,6 +271,12 @@ Partial Public Class Form1
         _ShowPageState()
     End Sub
 
+    ''' <summary>Puts the page into the picture box and sizes the box to it (AutoSize acts only on a shown page).</summary>
+    Private Sub _SetImage(ByVal pb As PictureBox, ByVal img As Image)
+        pb.Image = img
+        pb.Size = img.Size
+    End Sub
+
     ''' <summary>Centres a page picture in the score area, 20 px left of the middle, never left of 0.</summary>
     Private Function _CenterX(ByVal pb As PictureBox) As Integer
         Return Math.Max(0, CInt(TabControl3.Width / 2 - pb.Width / 2 - 20))
@@ -285,10 +291,10 @@ Partial Public Class Form1
             Dim tp As TabPage = _NewTab("Page " & (i + 1))
             Dim pv As New PictureBox With {.Name = "PicView5_" & i, .Tag = _PageTag(i), .SizeMode = PictureBoxSizeMode.AutoSize}
             Dim pa As New PictureBox With {.Name = "PicViewA5_" & i, .Tag = _PageTag(i), .SizeMode = PictureBoxSizeMode.AutoSize, .Visible = False}
-            pv.Image = _Fit(_pages(i), w, 0, 100)
-            pv.Location = New Point(_CenterX(pv), 0)
             tp.Controls.Add(pv)
             tp.Controls.Add(pa)
+            _SetImage(pv, _Fit(_pages(i), w, 0, 100))
+            pv.Location = New Point(_CenterX(pv), 0)
         Next
         TabControl3.ResumeLayout()
         _SelectTab(If(totalPages1 > 0, Math.Min(_curPage, totalPages1 - 1) + 1, 0))
@@ -304,7 +310,7 @@ Partial Public Class Form1
                     If imgy = 1 Then
                         pb.Visible = False
                     Else
-                        pb.Image = _Fit(_pages(CInt(pb.Name.Substring(10))), w, 0, _Percent())
+                        _SetImage(pb, _Fit(_pages(CInt(pb.Name.Substring(10))), w, 0, _Percent()))
                         pb.Location = New Point(_CenterX(pb), 0)
                         pb.Visible = True
                         pb.BringToFront()
@@ -356,8 +362,8 @@ Partial Public Class Form1
         ' The scroll keeps its numeric page Tag to the end: the toolbars read the frame index from it.
         TestPictureD.Tag = "pg" & i
         TestPicture2D.Tag = "pg" & i
-        TestPictureD.Image = _Fit(_pages(i), w, 0, 100)
-        TestPicture2D.Image = _Fit(_pages(i), w, 0, _Percent())
+        _SetImage(TestPictureD, _Fit(_pages(i), w, 0, 100))
+        _SetImage(TestPicture2D, _Fit(_pages(i), w, 0, _Percent()))
         TestPictureD.Location = New Point(_CenterX(TestPictureD), 0)
         TestPicture2D.Location = New Point(_CenterX(TestPicture2D), 0)
         ' Only the exact text "100%" shows the full-size picture.
@@ -417,7 +423,7 @@ Partial Public Class Form1
                 Dim left As Boolean = pb.Name.StartsWith("PicView1_")
                 If Not left AndAlso Not pb.Name.StartsWith("PicView2_") Then Continue For
                 Dim s As Integer = CInt(pb.Name.Substring(9))
-                pb.Image = _Fit(_pages(2 * s + If(left, 0, 1)), pw, area.Height - 10, _Percent())
+                _SetImage(pb, _Fit(_pages(2 * s + If(left, 0, 1)), pw, area.Height - 10, _Percent()))
                 ' The spread meets in the middle; a zoomed spread wider than the area starts at 0.
                 Dim x0 As Integer = Math.Max(0, area.Width \ 2 - pb.Width - 2)
                 pb.Location = New Point(If(left, x0, x0 + pb.Width + 4), 0)
@@ -501,8 +507,10 @@ Partial Public Class Form1
         End If
         p1.Size = p1.Image.Size
         p2.Size = p1.Size
-        p1.Location = New Point(5, 5)
-        p2.Location = New Point(5 + p1.Width, 5)
+        ' the spread is centred, never nearer the left edge than 5 px
+        Dim x0 As Integer = Math.Max(5, (area.Width - 2 * p1.Width) \ 2)
+        p1.Location = New Point(x0, 5)
+        p2.Location = New Point(x0 + p1.Width, 5)
         p1.Visible = True
         p2.Visible = True
         _ShowPageState()
@@ -676,9 +684,10 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' The book flip. Phase 1 (book_parzysty): the old right page moves off by Book2X until Book2X reaches
-    ''' the width of both flip pages. Phase 2 (book_nieparzysty): the new left page comes in from the middle
-    ''' until Book1X is at 5. BookEnded11_F4/22_F4 end a phase at once.
+    ''' The book flip. Phase 1 (book_parzysty): the old right page turns over the left one, Book2X to the left,
+    ''' until Book2X reaches the width of both flip pages. Phase 2 (book_nieparzysty): the new left page comes
+    ''' in from the middle until Book1X reaches the left page (5 or less ends it too). BookEnded11_F4/22_F4
+    ''' end a phase at once.
     ''' </summary>
     Private Sub Timer6_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer6.Tick
         Dim stepX As Integer = Math.Max(10, TestPicture2.Width \ 8)
@@ -695,12 +704,12 @@ Partial Public Class Form1
                 TestPicture11.Visible = True
                 TestPicture11.BringToFront()
             Else
-                TestPicture22.Left = TestPicture2.Left + Book2X
+                TestPicture22.Left = TestPicture2.Left - Book2X
             End If
         ElseIf book_nieparzysty = 1 Then
             Book1X -= stepX
-            If BookEnded22_F4 = 1 OrElse Book1X <= 5 Then
-                Book1X = 5
+            If BookEnded22_F4 = 1 OrElse Book1X <= TestPicture1.Left Then
+                Book1X = TestPicture1.Left
                 TestPicture1.Image = TestPicture11.Image
                 TestPicture11.Visible = False
                 book_nieparzysty = 0
@@ -1060,6 +1069,16 @@ Partial Public Class Form1
         Next
         Me.Opacity = 0
         _ShowForm4()
+    End Sub
+
+    ''' <summary>
+    ''' Back from full screen (Form4's Return puts TabControl3 back into Form1): once it has its old size again,
+    ''' the pages are laid out anew for it, at the same page and zoom.
+    ''' </summary>
+    Private Sub TabControl3_ParentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl3.ParentChanged
+        If TabControl3.Parent Is Me AndAlso tofullScreen = 0 AndAlso totalPages1 > 0 AndAlso IsHandleCreated Then
+            BeginInvoke(New MethodInvoker(AddressOf _RebuildStyle))
+        End If
     End Sub
 
 #End Region
