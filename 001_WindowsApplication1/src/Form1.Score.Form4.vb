@@ -24,6 +24,8 @@ Partial Public Class Form1
         If Not _Form4Open() Then Exit Sub
         Form4.ToolStripButton2.ToolTipText = If(running, "Stop Position Marker", "Start Position Marker")
         Form4.ToolStripButton3.Text = If(Not running, "  Marker Idle ", If(paused, "  Marker Paused ", "  Marker Running "))
+        ' the mode button, set aside while auto mode runs, is free again once the marker stops
+        If Not running Then Form4.ToolStripButton4.Enabled = True
     End Sub
 
     Private Sub _ShowForm4()

@@ -381,7 +381,8 @@ Partial Public Class Form1
             Exit Sub
         End If
         T5tickI += 2
-        If T5tickI >= pic.Height - tp.ClientSize.Height Then
+        ' A page shorter than the view still stays a while (200 steps) before the next one follows.
+        If T5tickI >= Math.Max(pic.Height - tp.ClientSize.Height, 200) Then
             T5tickJ += 1
             If T5tickJ > totalPages1 Then
                 ' past the last page: T5tickJ stays greater than totalPages1, so no page change starts again
@@ -401,7 +402,7 @@ Partial Public Class Form1
         _ClearTabs()
         _curPage = (Math.Min(_curPage, totalPages1 - 1) \ 2) * 2
         TabControl3.SuspendLayout()
-        For s As Integer = 0 To (totalPages1 - 1) \ 2
+        For s As Integer = 0 To (totalPages1 + 1) \ 2 - 1
             Dim l As Integer = 2 * s
             Dim r As Integer = l + 1
             Dim tp As TabPage = _NewTab(If(r < totalPages1, "Pages " & (l + 1) & " and " & (r + 1), "Page " & (l + 1) & " and End"))
@@ -870,6 +871,7 @@ Partial Public Class Form1
         _markerPaused = Not _markerPaused
         _markerTimer.Enabled = Not _markerPaused
         _MarkerButtons()
+        _MarkerSound()
     End Sub
 
     Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
@@ -906,17 +908,6 @@ Partial Public Class Form1
 
     Private Sub _MarkerStart()
         If _MarkerPages().Count = 0 Then Exit Sub
-        ' The marker sound is played by Player; the bell of part 002 is its sound when it is there.
-        If Player.URL = "" Then
-            Try
-                Dim f As String = Path.Combine(Path.GetTempPath(), "Mazurka_marker.wav")
-                Using s As Stream = Global.My.Resources.Resources.Bell, o As FileStream = File.Create(f)
-                    s.CopyTo(o)
-                End Using
-                Player.URL = f
-            Catch
-            End Try
-        End If
         _markerRunning = True
         _markerPaused = False
         _markerHost = 0
@@ -924,10 +915,41 @@ Partial Public Class Form1
         _markerX = markerofset
         ' "Begin with Countdown": three beats are counted before the marker moves.
         _countdown = If(Ticker321ToolStripMenuItem.Checked, 3, 0)
-        _markerTimer.Interval = CInt(60000 / If(NumericUpDown1.Value = 0, 120, NumericUpDown1.Value))
+        _markerTimer.Interval = CInt(60000 / _Bpm())
         _markerTimer.Enabled = True
         _MarkerPlace()
         _MarkerButtons()
+        _MarkerSound()
+    End Sub
+
+    ''' <summary>The tempo in beats per minute; 0 means not set, taken as 120.</summary>
+    Private Function _Bpm() As Integer
+        Return If(NumericUpDown1.Value = 0, 120, CInt(NumericUpDown1.Value))
+    End Function
+
+    ''' <summary>
+    ''' "Position Marker with Sound": while the marker runs, Player plays the metronome beat of part 002 at the
+    ''' tempo (MetroBeet40 to MetroBeet208); paused or stopped, or with the sound off, it is silent.
+    ''' </summary>
+    Private Sub _MarkerSound()
+        If _markerRunning AndAlso Not _markerPaused AndAlso SoundToolStripMenuItem.Checked AndAlso Player.Ctlenabled Then
+            Dim bpm As Integer = Math.Max(40, Math.Min(208, _Bpm()))
+            Dim f As String = Path.Combine(Path.GetTempPath(), "Mazurka_MetroBeet" & bpm & ".wav")
+            If Player.URL <> f Then
+                If Not File.Exists(f) Then
+                    Using s As Stream = Global.My.Resources.Resources.ResourceManager.GetStream("MetroBeet" & bpm)
+                        If s Is Nothing Then Exit Sub
+                        Using o As FileStream = File.Create(f)
+                            s.CopyTo(o)
+                        End Using
+                    End Using
+                End If
+                Player.URL = f
+            End If
+            If Player.playState <> WMPLib.WMPPlayState.wmppsPlaying Then Player.Ctlcontrols.play()
+        ElseIf Player.playState = WMPLib.WMPPlayState.wmppsPlaying Then
+            Player.Ctlcontrols.stop()
+        End If
     End Sub
 
     Private Sub _MarkerStop()
@@ -936,6 +958,7 @@ Partial Public Class Form1
         _markerPaused = False
         If _marker IsNot Nothing AndAlso _marker.Parent IsNot Nothing Then _marker.Parent.Controls.Remove(_marker)
         _MarkerButtons()
+        _MarkerSound()
     End Sub
 
     ''' <summary>A page turn sends a running marker back to the top of the new page.</summary>
@@ -975,13 +998,10 @@ Partial Public Class Form1
         _marker.BringToFront()
     End Sub
 
-    ''' <summary>One beat: the sound, then one step; after the last row of the spread the page turns in auto mode.</summary>
+    ''' <summary>One beat: one step; after the last row of the spread the page turns in auto mode.</summary>
     Private Sub _markerTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles _markerTimer.Tick
-        _markerTimer.Interval = CInt(60000 / If(NumericUpDown1.Value = 0, 120, NumericUpDown1.Value))
-        If SoundToolStripMenuItem.Checked AndAlso Player.Ctlenabled Then
-            Player.Ctlcontrols.stop()
-            Player.Ctlcontrols.play()
-        End If
+        _markerTimer.Interval = CInt(60000 / _Bpm())
+        _MarkerSound()
         If _countdown > 0 Then
             _countdown -= 1
             Exit Sub
@@ -1003,7 +1023,9 @@ Partial Public Class Form1
                     _markerHost = 0
                     ' the end of the page or spread
                     If automode = 1 AndAlso ToolStripButton10.Enabled Then
-                        _NextPage()
+                        ' the book flips and the fading fades to the next spread; the others turn at once
+                        If _Style() >= 3 Then _BeginPageChange() Else _NextPage()
+                        _MarkerRestart()
                         Exit Sub
                     End If
                     _MarkerStop()
@@ -1018,6 +1040,8 @@ Partial Public Class Form1
     ''' <summary>The marker buttons: the running state is told by the tooltip "Stop Position Marker".</summary>
     Private Sub _MarkerButtons()
         ToolStripButton6.ToolTipText = If(_markerRunning, "Stop Position Marker", "Start Position Marker")
+        ' the page-change mode, set aside while auto mode runs, is free again once the marker stops
+        If Not _markerRunning Then ToolStripButton1.Enabled = True
         ToolStripButton17.Enabled = _markerRunning
         ToolStripButton17.ToolTipText = If(_markerPaused, "Resume Position Marker", "Pause Position Marker")
         _MarkerToForm4(_markerRunning, _markerPaused)
