@@ -21,7 +21,7 @@ Partial Public Class Form4
 
             ' Only while Form3 is shown does the main window switch layout; otherwise only this
             ' panel's menu changes, since the checks above are already flipped.
-            If Form3.Visible = True Then Else : Exit Sub
+            If Form3.Visible = True Then Else Exit Sub
             Form1.TabControl3.Width = 1752
             Form1.TabControl3.Height = Screen.PrimaryScreen.Bounds.Height
 
@@ -32,7 +32,7 @@ Partial Public Class Form4
             Form1.imgy = 1
 
             ' After a layout switch the zoom label reads 100%.
-            ToolStripButton14.Text = "100%"
+            ToolStripLabel1.Text = "100%"
 
             ' Centres a 1752-wide area on the screen. At 1920 wide, 960 - 876 = 84, so it is
             ' centred at x 84. At 1600 wide, 800 - 876 = -76, so it fills the screen from 0,0
@@ -64,7 +64,7 @@ Partial Public Class Form4
             AutoScrollToolStripMenuItem4.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
             BookToolStripMenuItem4.DisplayStyle = ToolStripItemDisplayStyle.Text
 
-            If Form3.Visible = True Then Else : Exit Sub
+            If Form3.Visible = True Then Else Exit Sub
             Form1.TabControl3.Width = 1752
             Form1.TabControl3.Height = Screen.PrimaryScreen.Bounds.Height
 
@@ -74,7 +74,7 @@ Partial Public Class Form4
             Form1.imgx = 0
             Form1.imgy = 1
 
-            ToolStripButton14.Text = "100%"
+            ToolStripLabel1.Text = "100%"
 
             Dim currentPointxxx As New Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
             If currentPointxxx.X <= 0 Then
@@ -103,7 +103,7 @@ Partial Public Class Form4
 
             ' Unlike the single-tab and auto-scroll paths, this path keeps the current size and
             ' position of TabControl3.
-            If Form3.Visible = True Then Else : Exit Sub
+            If Form3.Visible = True Then Else Exit Sub
 
             Form1.DoubleTabsStyleToolStripMenuItem1.CheckState = CheckState.Unchecked
             Form1.BookStyleToolStripMenuItem1.Checked = True
@@ -111,7 +111,7 @@ Partial Public Class Form4
             Form1.imgx = 0
             Form1.imgy = 1
 
-            ToolStripButton14.Text = "100%"
+            ToolStripLabel1.Text = "100%"
 
             Form1._BookFormToolStrip()
             Form1._BookStyle_ImageToImage()
@@ -132,7 +132,7 @@ Partial Public Class Form4
             FadingToolStripMenuItem4.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
             BookToolStripMenuItem4.DisplayStyle = ToolStripItemDisplayStyle.Text
 
-            If Form3.Visible = True Then Else : Exit Sub
+            If Form3.Visible = True Then Else Exit Sub
 
             Form1.FadingStyleToolStripMenuItem1.CheckState = CheckState.Unchecked
             Form1.BookStyleToolStripMenuItem1.Checked = True
@@ -140,7 +140,7 @@ Partial Public Class Form4
             Form1.imgx = 0
             Form1.imgy = 1
 
-            ToolStripButton14.Text = "100%"
+            ToolStripLabel1.Text = "100%"
 
             Form1._BookFormToolStrip()
             Form1._BookStyle_ImageToImage()
@@ -187,6 +187,34 @@ Partial Public Class Form4
             Form1.ToolStripSplitButton1.Text = NumericUpDown1.Value
 
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The virtual metronome: its beat for each tempo is a sound of part 002 (MetroBeet40 to
+    ''' MetroBeet208), played over and over until it is stopped.
+    ''' </summary>
+    Private metronome As New System.Media.SoundPlayer
+
+    ''' <summary>
+    ''' Starts the metronome at the tempo of the BPM editor (40 to 208), or stops it when it is
+    ''' running. The pressed look of the button shows that it runs.
+    ''' </summary>
+    Private Sub ToolStripButton8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
+        If ToolStripButton8.Checked = False Then
+            metronome.Stream = Global.My.Resources.Resources.ResourceManager.GetStream("MetroBeet" & CInt(NumericUpDown1.Value), Global.My.Resources.Resources.Culture)
+            metronome.PlayLooping()
+            ToolStripButton8.Checked = True
+        Else
+            metronome.Stop()
+            ToolStripButton8.Checked = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The metronome does not outlast the toolbar (Return or Close Application).
+    ''' </summary>
+    Private Sub Form4_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        metronome.Stop()
     End Sub
     Private Sub ToolStripButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton14.Click
 
