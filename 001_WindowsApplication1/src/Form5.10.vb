@@ -5,7 +5,7 @@ Partial Public Class Form5
     ''' Only the first checked mode in this chain is handled, so if several items were checked, the
     ''' earlier branch wins and the later ones are ignored.
     ''' </summary>
-    Private Sub DoubleTabsModeToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DoubleTabsModeToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DoubleTabsModeToolStripMenuItem.Click
         If SingleTabsModeToolStripMenuItem.Checked = True Then
             SingleTabsModeToolStripMenuItem.CheckState = CheckState.Unchecked
             DoubleTabsModeToolStripMenuItem.CheckState = CheckState.Checked
@@ -168,7 +168,7 @@ Partial Public Class Form5
     ''' This mirrors the double-page handler but calls the main form's book view. Only the
     ''' single-page and auto-scroll branches resize and re-parent the page area.
     ''' </summary>
-    Private Sub BookStyleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BookStyleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BookStyleToolStripMenuItem.Click
         If SingleTabsModeToolStripMenuItem.Checked = True Then
             SingleTabsModeToolStripMenuItem.CheckState = CheckState.Unchecked
             BookStyleToolStripMenuItem.CheckState = CheckState.Checked

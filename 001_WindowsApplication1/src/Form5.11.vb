@@ -1,7 +1,7 @@
 Partial Public Class Form5
     Inherits System.Windows.Forms.Form
 
-    Private Sub FadingStayleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FadingStayleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FadingStayleToolStripMenuItem.Click
         If SingleTabsModeToolStripMenuItem.Checked = True Then
             SingleTabsModeToolStripMenuItem.CheckState = CheckState.Unchecked
             FadingStayleToolStripMenuItem.CheckState = CheckState.Checked
@@ -123,7 +123,7 @@ Partial Public Class Form5
         End If
     End Sub
 
-    Private Sub ViewPagePointerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ViewPagePointerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewPagePointerToolStripMenuItem.Click
         Dim comparePages1 As Array
         Dim comparePages2 As Array
         If FadingStayleToolStripMenuItem.Checked = True OrElse BookStyleToolStripMenuItem.Checked = True _
@@ -188,7 +188,7 @@ Partial Public Class Form5
         End If
     End Sub
 
-    Private Sub ToolStripButton12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton12.Click
         Dim comparePages1 As Array
         Dim comparePages2 As Array
         If FadingStayleToolStripMenuItem.Checked = True OrElse BookStyleToolStripMenuItem.Checked = True _
@@ -247,17 +247,17 @@ Partial Public Class Form5
         End If
     End Sub
 
-    Private Sub PrologueScreenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrologueScreenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrologueScreenToolStripMenuItem.Click
         Form1.SellectPrologScreen()
     End Sub
 
-    Private Sub ToolStripButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton14.Click
         Form1._iconclick = 1
         Dialog1.StartPosition = FormStartPosition.CenterScreen
         Dialog1.ShowDialog()
     End Sub
 
-    Private Sub ToolStripButton15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton15.Click
         ' The open Form2 is closed and pending messages are processed before it is shown again.
         If Form2 IsNot Nothing Then
             Form2.Close()
@@ -272,21 +272,21 @@ Partial Public Class Form5
         Form2.Show()
     End Sub
 
-    Private Sub ToolStripButton11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton11.Click
         Me.Close()
         Form3.Close()
         Form1.Close()
     End Sub
 
-    Private Sub ToolStripButton16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton16.Click
         Form1._ZoomOutPlusClick()
     End Sub
 
-    Private Sub ToolStripButton17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton17.Click
         Form1._ZoomInMinusClick()
     End Sub
 
-    Private Sub RestoreToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RestoreToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         ' Index 0 means no tile. The Form1 field and the saved setting are always written
         ' together, so they stay equal.
         Form1.Form5_tile_picture = Nothing
@@ -299,7 +299,7 @@ Partial Public Class Form5
         Form3.Refresh()
     End Sub
 
-    Private Sub PianoCheloToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PianoCheloToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PianoCheloToolStripMenuItem.Click
         ' The tile indexes written by these handlers are 1 to 6, one per image. Any code that
         ' restores a background from the saved index must use the same mapping.
         Form1.Form5_tile_picture = My.Resources.Tile_PianoChelo
@@ -310,7 +310,7 @@ Partial Public Class Form5
         Form3.Refresh()
     End Sub
 
-    Private Sub PianoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PianoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PianoToolStripMenuItem.Click
         Form1.Form5_tile_picture = My.Resources.Tile_Piano
         Form3.BackgroundImageLayout = ImageLayout.Tile
         Form3.BackgroundImage = Form1.Form5_tile_picture
@@ -319,7 +319,7 @@ Partial Public Class Form5
         Form3.Refresh()
     End Sub
 
-    Private Sub ViolaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ViolaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViolaToolStripMenuItem.Click
         Form1.Form5_tile_picture = My.Resources.Tile_Vilola
         Form3.BackgroundImageLayout = ImageLayout.Tile
         Form3.BackgroundImage = Form1.Form5_tile_picture
@@ -328,7 +328,7 @@ Partial Public Class Form5
         Form3.Refresh()
     End Sub
 
-    Private Sub ViolaLightToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ViolaLightToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViolaLightToolStripMenuItem.Click
         Form1.Form5_tile_picture = My.Resources.Tile_ViolaSmall
         Form3.BackgroundImageLayout = ImageLayout.Tile
         Form3.BackgroundImage = Form1.Form5_tile_picture
@@ -337,7 +337,7 @@ Partial Public Class Form5
         Form3.Refresh()
     End Sub
 
-    Private Sub GitarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GitarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GitarToolStripMenuItem.Click
         Form1.Form5_tile_picture = My.Resources.Tile_Guitar
         Form3.BackgroundImageLayout = ImageLayout.Tile
         Form3.BackgroundImage = Form1.Form5_tile_picture
@@ -346,7 +346,7 @@ Partial Public Class Form5
         Form3.Refresh()
     End Sub
 
-    Private Sub GrayToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GrayToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GrayToolStripMenuItem.Click
         Form1.Form5_tile_picture = My.Resources.Tile_Gray
         Form3.BackgroundImageLayout = ImageLayout.Tile
         Form3.BackgroundImage = Form1.Form5_tile_picture

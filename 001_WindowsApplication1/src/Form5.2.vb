@@ -111,7 +111,7 @@ Partial Public Class Form5
     ''' <summary>
     ''' Adds one audio file to the playlist. The tags are read later by Timer4, not here.
     ''' </summary>
-    Private Sub BackgraundAudioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackgraundAudioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackgraundAudioToolStripMenuItem.Click
         If System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & _
                        "\Mazurka\User\WorkShop\Audios\") = False Then
             My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & _
@@ -155,7 +155,7 @@ Partial Public Class Form5
     ''' Runs once per audio pick: it turns itself off and clears whatLoading, so any later tick does
     ''' nothing until the next pick.
     ''' </summary>
-    Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
         If whatLoading = "Audio" Then
             ' The album caption is always the fixed word "Album"; the artist comes from the
             ' AlbumArtist tag, not Artist.
@@ -292,7 +292,7 @@ Partial Public Class Form5
     ''' <summary>
     ''' Adds one sheet music file to the workshop and works out the composer name from its folder.
     ''' </summary>
-    Private Sub SheetMusicLibraryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SheetMusicLibraryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SheetMusicLibraryToolStripMenuItem.Click
         If System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & _
                "\Mazurka\User\WorkShop\SheetMusic\") = False Then
             My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & _

@@ -15,10 +15,6 @@ Partial Public Class Form5
     Inherits System.Windows.Forms.Form
 
 #Region "Handles"
-    ''' <summary>
-    ''' This is the Win32 BM_CLICK message number (0x00F5).
-    ''' </summary>
-    Private Const BM_CLICK As Integer = 245
 
 #End Region
 #Region "Sheet Music"
@@ -311,7 +307,7 @@ Partial Public Class Form5
 #End Region
 #Region "Context Menu Toolbar"
 
-    Private Sub ContextMenuStrip1_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub ContextMenuStrip1_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Opening
 
         VD_allowToclose = False
         ToolStripButton3.DropDown.AutoClose = False
@@ -331,7 +327,7 @@ Partial Public Class Form5
 
     End Sub
 
-    Private Sub ContextMenuStrip2_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub ContextMenuStrip2_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip2.Opening
         PL_allowToclose = False
         ToolStripButton3.DropDown.AutoClose = False
         BackgraundAudioToolStripMenuItem.DropDown.AutoClose = False
@@ -343,7 +339,7 @@ Partial Public Class Form5
 
 
     End Sub
-    Private Sub ContextMenuStrip3_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub ContextMenuStrip3_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip3.Opening
 
         SM_allowToclose = False
         ToolStripButton3.DropDown.AutoClose = False
@@ -356,19 +352,19 @@ Partial Public Class Form5
 
 
     End Sub
-    Private Sub ContextMenuStrip1_Opened(sender As Object, e As EventArgs)
+    Private Sub ContextMenuStrip1_Opened(sender As Object, e As EventArgs) Handles ContextMenuStrip1.Opened
         CMS1_opened = True
     End Sub
 
-    Private Sub ContextMenuStrip2_Opened(sender As Object, e As EventArgs)
+    Private Sub ContextMenuStrip2_Opened(sender As Object, e As EventArgs) Handles ContextMenuStrip2.Opened
         CMS2_opened = True
     End Sub
 
-    Private Sub ContextMenuStrip3_Opened(sender As Object, e As EventArgs)
+    Private Sub ContextMenuStrip3_Opened(sender As Object, e As EventArgs) Handles ContextMenuStrip3.Opened
         CMS3_opened = True
     End Sub
 
-    Private Sub ContextMenuStrip1_Leave(sender As Object, e As System.EventArgs)
+    Private Sub ContextMenuStrip1_Leave(sender As Object, e As System.EventArgs) Handles ContextMenuStrip1.Leave
         Dim x As Integer = Cursor.Position.X
 
         Dim y As Integer = Cursor.Position.Y
@@ -391,7 +387,7 @@ Partial Public Class Form5
 
     End Sub
 
-    Private Sub ContextMenuStrip2_Leave(sender As Object, e As System.EventArgs)
+    Private Sub ContextMenuStrip2_Leave(sender As Object, e As System.EventArgs) Handles ContextMenuStrip2.Leave
         Dim x As Integer = Cursor.Position.X
 
         Dim y As Integer = Cursor.Position.Y
@@ -408,7 +404,7 @@ Partial Public Class Form5
             ContextMenuStrip2.Close()
         End If
     End Sub
-    Private Sub ContextMenuStrip3_Leave(sender As Object, e As System.EventArgs)
+    Private Sub ContextMenuStrip3_Leave(sender As Object, e As System.EventArgs) Handles ContextMenuStrip3.Leave
         Dim x As Integer = Cursor.Position.X
 
         Dim y As Integer = Cursor.Position.Y
@@ -426,7 +422,7 @@ Partial Public Class Form5
         End If
     End Sub
 
-    Private Sub ContextMenuStrip1_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub ContextMenuStrip1_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Closing
 
         ' allowToclose is armed only when no tile hover is pending. If the mouse still rests on a
         ' tile (VD_hover = 1), the Closed handler leaves the parent drop-downs open.
@@ -438,7 +434,7 @@ Partial Public Class Form5
 
     End Sub
 
-    Private Sub ContextMenuStrip2_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub ContextMenuStrip2_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip2.Closing
 
         If PL_hover = 0 Then
             PL_allowToclose = True
@@ -446,14 +442,14 @@ Partial Public Class Form5
 
         End If
     End Sub
-    Private Sub ContextMenuStrip3_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub ContextMenuStrip3_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip3.Closing
         If SM_hover = 0 Then
             SM_allowToclose = True
         Else
 
         End If
     End Sub
-    Private Sub ContextMenuStrip1_Closed(sender As Object, e As ToolStripDropDownClosedEventArgs)
+    Private Sub ContextMenuStrip1_Closed(sender As Object, e As ToolStripDropDownClosedEventArgs) Handles ContextMenuStrip1.Closed
 
 
         ' This runs only when Closing armed the flag. It restores AutoClose on both levels so that
@@ -478,7 +474,7 @@ Partial Public Class Form5
         Me.Focus()
     End Sub
 
-    Private Sub ContextMenuStrip2_Closed(sender As Object, e As ToolStripDropDownClosedEventArgs)
+    Private Sub ContextMenuStrip2_Closed(sender As Object, e As ToolStripDropDownClosedEventArgs) Handles ContextMenuStrip2.Closed
 
 
         If PL_allowToclose = True Then
@@ -496,7 +492,7 @@ Partial Public Class Form5
         PL_allowToclose = False
         Me.Focus()
     End Sub
-    Private Sub ContextMenuStrip3_Closed(sender As System.Object, e As System.Windows.Forms.ToolStripDropDownClosedEventArgs)
+    Private Sub ContextMenuStrip3_Closed(sender As System.Object, e As System.Windows.Forms.ToolStripDropDownClosedEventArgs) Handles ContextMenuStrip3.Closed
 
 
         If SM_allowToclose = True Then

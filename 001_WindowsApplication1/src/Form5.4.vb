@@ -90,7 +90,7 @@ Partial Public Class Form5
         End If
     End Sub
 
-    Private Sub ToolStripButton18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton18.Click
         _IconClick()
     End Sub
 

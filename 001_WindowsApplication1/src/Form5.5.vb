@@ -228,13 +228,13 @@ Partial Public Class Form5
         Form3.Panel1.Visible = True
     End Sub
 
-    Private Sub MediaPlayerToolStripMenuItem_Down(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MediaPlayerToolStripMenuItem_Down(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackgraundAudioToolStripMenuItem.MouseDown
         ' Nothing happens without a selected track, so current playback is never interrupted.
         If currmusicsell = "" OrElse _PlayerF5.playState = WMPLib.WMPPlayState.wmppsPlaying Then Exit Sub
         _PlayerF5.URL = currmusicsell
         _PlayerF5.close()
     End Sub
-    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
         ' Play starts only from the Ready or Stopped state. Other states, such as MediaEnded or
         ' Transitioning, match no branch and leave the button as it is.
         If (currmusicsell <> "" AndAlso _PlayerF5.playState = WMPLib.WMPPlayState.wmppsReady) OrElse (currmusicsell <> "" AndAlso _PlayerF5.playState = WMPLib.WMPPlayState.wmppsStopped) Then

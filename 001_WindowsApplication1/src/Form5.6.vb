@@ -9,7 +9,7 @@ Imports System.Xml.Serialization
 Partial Public Class Form5
     Inherits System.Windows.Forms.Form
 
-    Private Sub ToolStripButton7_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
 
         ' Only a playing or paused player is stopped; in any other state this click changes
         ' nothing.
@@ -38,7 +38,7 @@ Partial Public Class Form5
 
     End Sub
 
-    Private Sub _PlayerF5_StateXChange(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent)
+    Private Sub _PlayerF5_StateXChange(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent) Handles _PlayerF5.PlayStateChange
 
         If _PlayerF5.playState = WMPLib.WMPPlayState.wmppsReady Then 'wmppsReady is chek if is ready to play the media
 
@@ -120,7 +120,7 @@ Partial Public Class Form5
         Label4.Text = texttodisplay
     End Sub
 
-    Private Sub Timer2_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Timer2_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer2.Tick
 
         'mooving text from right maretea to left maretea...
         Dim x As Integer = Label4.Location.X()
@@ -137,7 +137,7 @@ Partial Public Class Form5
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Try
             ' This gives pixels per second of media. With Label1 400 px wide and durat 200 s, each
             ' second is 2 px, so at 50 s the blue bar is 100 px wide.
@@ -162,7 +162,7 @@ Partial Public Class Form5
 
     'ToolStripButton8_VolumeUp_MouseUp will stop increasing the volume once released
     '(it would take long time to increase the volume using the click each time, check below) 
-    Private Sub ToolStripButton8_VolumeUp_MouseUp(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton8_VolumeUp_MouseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton8.MouseUp
         buttUp = 1
 
         ' Both counters take the level reached, so the next press of either button continues from
@@ -174,7 +174,7 @@ Partial Public Class Form5
     End Sub
 
     'ToolStripButton8_VolumeUp_MouseDown will increase the volume step by step after you click the button (holding the pressed button):
-    Private Sub ToolStripButton8_VolumeUp_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton8_VolumeUp_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton8.MouseDown
         buttUp = 0
 
         ' At level 50 (100%) holding the button does nothing.
@@ -263,7 +263,7 @@ Partial Public Class Form5
 
     'ToolStripButton9_ValueDown_MouseUp will stop decreasing the volume once released
     '(it would take long time to decrease the volume using the click each time, so use the code below)
-    Private Sub ToolStripButton9_ValueDown_MouseUp(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton9_ValueDown_MouseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton9.MouseUp
         buttUp = 1
 
         ' As with volume up, both counters share the last level reached.
@@ -274,7 +274,7 @@ Partial Public Class Form5
     End Sub
 
     'ToolStripButton9_ValueDown_MouseDown will decrease the volume step by step after you click the button (holding the pressed button):
-    Private Sub ToolStripButton9_ValueDown_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton9_ValueDown_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton9.MouseDown
         buttUp = 0
 
         If valueDown2 > 0 Then
@@ -354,7 +354,7 @@ Partial Public Class Form5
         End If
     End Sub
 
-    Private Sub ToolStripLabel2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripLabel2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripLabel2.TextChanged
 
         ' Update the volume level with steps (when button pressed)
         ' 65536 is just an steps to increase the volume 
@@ -367,7 +367,7 @@ Partial Public Class Form5
         End If
     End Sub
 
-    Private Sub RemoveToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RemoveToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveToolStripMenuItem.Click
 
         Dim msgclick As MsgBoxResult
 
@@ -470,7 +470,7 @@ Partial Public Class Form5
 
     End Sub
 
-    Private Sub RemoveToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RemoveToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveToolStripMenuItem1.Click
         Dim msgclick As MsgBoxResult
 
         For i As Integer = 0 To PL_path.Count - 1
@@ -563,7 +563,7 @@ Partial Public Class Form5
 
     End Sub
 
-    Private Sub RemoveToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RemoveToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveToolStripMenuItem2.Click
         Dim msgclick As MsgBoxResult
 
         For i As Integer = 0 To SM_path.Count - 1

@@ -172,7 +172,7 @@ Partial Public Class Form5
 
 
     End Sub
-    Private Sub SaveToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SaveToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
         _SavingContexMenuStrip()
         ' Closes the dropdown that was opened for the save. AutoClose is set back to True so it
         ' closes again on an outside click.
@@ -187,7 +187,7 @@ Partial Public Class Form5
 
 
     End Sub
-    Private Sub SaveToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SaveToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem1.Click
         _SavingContexMenuStrip()
         Me.ToolStripButton3.DropDown.Close()
         ToolStripButton3.DropDown.AutoClose = True
@@ -198,7 +198,7 @@ Partial Public Class Form5
         Form3.Focus()
 
     End Sub
-    Private Sub SaveToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SaveToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem2.Click
         _SavingContexMenuStrip()
         Me.ToolStripButton3.DropDown.Close()
         ToolStripButton3.DropDown.AutoClose = True
@@ -303,7 +303,7 @@ Partial Public Class Form5
         _whatselected = ""
         _NeedToSave = False
     End Sub
-    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
 
         If Form1.BookStyleToolStripMenuItem1.CheckState = CheckState.Checked Then
 
@@ -320,7 +320,7 @@ Partial Public Class Form5
         ' Form1 is asked to do.
         Form1._PreviousPage()
     End Sub
-    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
 
         If Form1.BookStyleToolStripMenuItem1.CheckState = CheckState.Checked Then
 
@@ -336,7 +336,7 @@ Partial Public Class Form5
         ' Every style ends in Form1._NextPage, whichever item is checked.
         Form1._NextPage()
     End Sub
-    Private Sub MouseToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MouseToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MouseToolStripMenuItem.Click
         If ToolStripButton10.Image Is My.Resources.Mouse_icon Then Exit Sub
         ' The three mode items act as one choice, so checking one unchecks the other two.
         MouseToolStripMenuItem.Checked = True
@@ -346,7 +346,7 @@ Partial Public Class Form5
         UserToolStripMenuItem.Checked = False
         AutomaticToolStripMenuItem.Checked = False
     End Sub
-    Private Sub UserToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub UserToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles UserToolStripMenuItem.Click
         If ToolStripButton10.Image Is My.Resources.User_Musician_icon Then Exit Sub
         ' Book, fading and auto-scroll modes all turn pages forward. With the next-page button
         ' disabled, the current page is the last one and the mode is refused.
@@ -382,7 +382,7 @@ Partial Public Class Form5
         Timer3.Interval = 1000
         Timer3.Enabled = True
     End Sub
-    Private Sub AutomaticToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub AutomaticToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AutomaticToolStripMenuItem.Click
         If ToolStripButton10.Image Is My.Resources.AutoMode_icon Then Exit Sub
         MouseToolStripMenuItem.Checked = False
         UserToolStripMenuItem.Checked = False
@@ -402,7 +402,7 @@ Partial Public Class Form5
     ''' Runs once per mode selection. The timer disables itself, and opacity 0.05 keeps the form
     ''' shown but nearly invisible.
     ''' </summary>
-    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
         Me.Opacity = 0.05
         Timer3.Enabled = False
         ' Cursor.Hide calls are counted, so each one needs a matching Cursor.Show before the

@@ -6,7 +6,7 @@ Partial Public Class Form5
     ''' Handles presses on the mode button. What a press does depends on the layout ticked in the
     ''' menu, the button's one-letter mode ("M", "U" or "A") and whether Timer3 is running.
     ''' </summary>
-    Private Sub ToolStripButton10_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ToolStripButton10_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles ToolStripButton10.MouseDown
         ' While Form3.Panel1 is hidden, every press is ignored.
         If Form3.Panel1.Visible = True Then
             Dim eta As Integer

@@ -6,7 +6,7 @@ Partial Public Class Form5
     ''' Switches to single-page mode. The mode checks run in order and the first checked item wins,
     ''' so only one branch runs. If no mode item is checked, nothing changes.
     ''' </summary>
-    Private Sub SingleTabsModeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SingleTabsModeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SingleTabsModeToolStripMenuItem.Click
         ' Choosing the mode that is already active keeps its check mark and skips the whole
         ' relayout.
         If SingleTabsModeToolStripMenuItem.Checked = True Then
@@ -154,7 +154,7 @@ Partial Public Class Form5
     ''' Switches to auto-scroll mode. It mirrors the single-page handler: the first checked item
     ''' wins, and nothing changes if none is checked.
     ''' </summary>
-    Private Sub AutoScrollToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub AutoScrollToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AutoScrollToolStripMenuItem.Click
         ' From single-page mode, no resize or recentring is done. Only the menus, zoom and Form1's
         ' auto-scroll setup change.
         If SingleTabsModeToolStripMenuItem.Checked = True Then
