@@ -51,7 +51,7 @@ End Class
 Public Class Form3
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Panel1 As New Panel With {.Visible = False}
+    Friend WithEvents Panel1 As New Panel With {.Visible = False, .Size = New Size(1042, 768)}
     Friend WithEvents Panel2 As New Panel With {.Visible = False, .Size = New Size(300, 200)}
     Friend WithEvents Label1 As New Label With {.Text = "Work Shop", .AutoSize = True}
     Friend WithEvents Label2 As New Label With {.Visible = False}

@@ -1,0 +1,310 @@
+Imports System.Drawing
+Imports System.Drawing.Imaging
+Imports System.Reflection
+Imports WindowsApplication1.My
+
+''' <summary>
+''' The work shop (Form5 over Form3), entered from Form1's Work Shop button: its collections of sheet music,
+''' background music and videos, its page styles and its background tile.
+''' </summary>
+<Collection("UI")>
+Public Class WorkShopTests
+    Implements IDisposable
+
+    Private Shared ReadOnly WorkShopDir As String = Path.Combine(UI.MyDocs(), "Mazurka", "User", "WorkShop")
+    Private Shared ReadOnly Files As String = Path.Combine(UI.MyDocs(), "WorkShopTestFiles")
+
+    Public Sub New()
+        ' Mono's file dialog falls back to the desktop when the code's initial folder is missing
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
+        Leave()
+        UI.Messages.Clear()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Leave()
+    End Sub
+
+    '--- helpers
+
+    Private Shared Sub Enter()
+        UI.Run(Sub() Forms.Form1.Show())
+        UI.Run(Sub() Forms.Form1.WorkShopToolStripButton.PerformClick())
+        UI.WaitFor(Function() Forms.Form5.Visible AndAlso Forms.Form3.Visible)
+    End Sub
+
+    ''' <summary>Closes the work shop's windows, with the score area back on Form1, and forgets the saved lists.</summary>
+    Private Shared Sub Leave()
+        UI.Run(Sub()
+                   Dim f1 = Forms.Form1
+                   If f1.TabControl3.Parent IsNot f1 Then
+                       f1.Controls.Add(f1.TabControl3)
+                       f1.TabControl3.Location = New Point(300, 49)
+                       f1.TabControl3.Size = New Size(700, 600)
+                   End If
+                   f1.SingleTabsStyleToolStripMenuItem1.Checked = True
+                   f1.AutoScrollToolStripMenuItem1.Checked = False
+                   f1.DoubleTabsStyleToolStripMenuItem1.Checked = False
+                   f1.BookStyleToolStripMenuItem1.Checked = False
+                   f1.FadingStyleToolStripMenuItem1.Checked = False
+                   f1.Form5_tile_index = 0
+                   f1.Form5_tile_picture = Nothing
+                   Forms.Form6 = Nothing
+                   Forms.Form2 = Nothing
+                   Forms.Dialog7 = Nothing
+                   Forms.Form5 = Nothing
+                   Forms.Form3 = Nothing
+                   Settings.Form5_tile_index = 0
+               End Sub)
+        If Directory.Exists(WorkShopDir) Then Directory.Delete(WorkShopDir, True)
+    End Sub
+
+    ''' <summary>Waits for the program's file dialog with that title and opens the file in it.</summary>
+    Private Shared Sub PickFile(title As String, file As String)
+        UI.WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Visible AndAlso f.Text = title))
+        UI.Run(Sub()
+                   Dim d As FileDialog = Forms.Form1.OpenFileDialog1
+                   Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
+                   CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(d), ComboBox).Text = file
+                   CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(d), Button).PerformClick()
+               End Sub)
+    End Sub
+
+    ''' <summary>Answers Yes to the message box that the step opens, before the UI module's timer closes it.</summary>
+    Private Shared Sub PostAnsweredYes(action As Action)
+        UI.Post(action)
+        UI.Post(Sub()
+                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                        If f.GetType().Name = "MessageBoxForm" Then
+                            f.DialogResult = DialogResult.Yes
+                        End If
+                    Next
+                End Sub)
+    End Sub
+
+    Private Shared Sub Raise(control As Control, method As String, e As EventArgs)
+        GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {e})
+    End Sub
+
+    Private Shared Function Tiles(panel As Func(Of Panel), prefix As String) As List(Of PictureBox)
+        Return UI.Run(Function() panel().Controls.OfType(Of PictureBox)().Where(Function(p) p.Name.StartsWith(prefix)).OrderBy(Function(p) p.Left).ToList())
+    End Function
+
+    ''' <summary>A one-page TIFF, as a scanned score (libgdiplus writes no multi-page TIFF).</summary>
+    Private Shared Function MakeTiff(name As String) As String
+        Directory.CreateDirectory(Files)
+        Dim file = Path.Combine(Files, name)
+        Using page As New Bitmap(300, 400)
+            Using g = Graphics.FromImage(page)
+                g.Clear(Color.White)
+                g.DrawLine(Pens.Black, 10, 50, 290, 50)
+            End Using
+            page.Save(file, ImageFormat.Tiff)
+        End Using
+        Return file
+    End Function
+
+    ''' <summary>Writes a list file as the work shop's Save writes it.</summary>
+    Private Shared Sub SaveList(file As String, root As String, ParamArray compositions As XElement())
+        Directory.CreateDirectory(WorkShopDir)
+        Dim doc As New XDocument(New XDeclaration("1.0", "utf-8", Nothing), New XElement(root, compositions))
+        doc.Save(Path.Combine(WorkShopDir, file))
+    End Sub
+
+    Private Shared Function Sheet(composer As String, title As String, file As String) As XElement
+        Return New XElement("Composition", New XElement("Composer", composer), New XElement("Title", title), New XElement("Path", file))
+    End Function
+
+    Private Shared Function Media(title As String, file As String) As XElement
+        Return New XElement("Composition", New XElement("Album", "Album"), New XElement("Artist", "Artist Unavailable"),
+                            New XElement("Title", title), New XElement("Path", file))
+    End Function
+
+    '--- jobs
+
+    <Fact>
+    Public Sub AddSheetMusicSeeItsTileAndOpenIt()
+        Dim tiff = MakeTiff("Nocturne.tif")
+        Enter()
+        UI.Post(Sub() Forms.Form5.SheetMusicLibraryToolStripMenuItem.PerformClick())
+        PickFile("Sheet Music Library...", tiff)
+        ' outside the library folder the composer is asked for
+        Assert.Contains("unable to determin the composer", UI.NextMessage())
+        UI.WaitFor(Function() Forms.Dialog7.Visible)
+        UI.Run(Sub()
+                   Forms.Dialog7.TextBox1.Text = "Frederic.Chopin"
+                   Forms.Dialog7.OK_Button.PerformClick()
+               End Sub)
+        UI.WaitFor(Function() Forms.Form5.SM_path.Count = 1)
+
+        Dim tile = Tiles(Function() Forms.Form5._PanelF5, "Active_").Single()
+        Assert.Equal(tiff & ",Nocturne,Frederic.Chopin", UI.Run(Function() CStr(tile.Tag)))
+        Assert.True(UI.Run(Function() Forms.Form5.BackgraundAudioToolStripMenuItem.Enabled))
+
+        UI.Run(Sub() Raise(tile, "OnDoubleClick", EventArgs.Empty))
+        UI.Run(Sub()
+                   Dim f1 = Forms.Form1
+                   Assert.True(Forms.Form3.Panel1.Visible)
+                   Assert.Same(Forms.Form3.Panel1, f1.TabControl3.Parent)
+                   Assert.Equal(1040, f1.TabControl3.Width)
+                   Assert.Equal(tiff, f1._senderTag)
+                   Assert.Equal("Nocturne", f1.F5_My_Work)
+                   Assert.Equal("Frederic.Chopin", f1.F5_My_Composer)
+                   Assert.True(f1.SingleTabsStyleToolStripMenuItem1.Checked)
+                   Assert.Equal("single", Forms.Form5._DisplayIs)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ComposerPromptCancelledLeavesTheComposerEmpty()
+        Dim tiff = MakeTiff("Etude.tif")
+        Enter()
+        UI.Post(Sub() Forms.Form5.SheetMusicLibraryToolStripMenuItem.PerformClick())
+        PickFile("Sheet Music Library...", tiff)
+        Assert.Contains("enter the name manualy", UI.NextMessage())
+        UI.WaitFor(Function() Forms.Dialog7.Visible)
+        UI.Run(Sub() Forms.Dialog7.Cancel_Button.PerformClick())
+        UI.WaitFor(Function() Forms.Form5.SM_path.Count = 1)
+        Assert.Equal({""}, UI.Run(Function() Forms.Form5.SM_composer.ToArray()))
+        Assert.Equal(tiff & ",Etude,", UI.Run(Function() CStr(Tiles(Function() Forms.Form5._PanelF5, "Active_").Single().Tag)))
+    End Sub
+
+    <Fact>
+    Public Sub AddBackgroundMusicAndPlayPauseStopIt()
+        SaveList("myWorkShop.xml", "WorkShop", Sheet("Frederic.Chopin", "Nocturne", MakeTiff("Nocturne.tif")))
+        Directory.CreateDirectory(Files)
+        Dim song = Path.Combine(Files, "Spring Song.mp3")
+        File.WriteAllBytes(song, New Byte() {0})
+        Enter()
+        UI.Post(Sub() Forms.Form5.BackgraundAudioToolStripMenuItem.PerformClick())
+        PickFile("My Music Library...", song)
+        ' the tags are read 1.5 s later
+        UI.WaitFor(Function() Forms.Form5.PL_path.Count = 1)
+        Assert.Equal("Spring Song", UI.Run(Function() Forms.Form5.PL_title(0)))
+        Assert.Equal(song, UI.Run(Function() CStr(Forms.Form3.DataGridView2.Rows(0).Cells(4).Value)))
+        Dim tile = Tiles(Function() Forms.Form5._PanelF6, "Real_").Single()
+
+        UI.Run(Sub() Raise(tile, "OnDoubleClick", EventArgs.Empty))
+        UI.Run(Sub()
+                   Assert.Equal("Ready", Forms.Form5.ToolStripButton2.Text)
+                   Assert.Equal("Spring Song", Forms.Form1.text7)
+                   Forms.Form5.ToolStripButton6.PerformClick()
+                   Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, Forms.Form5._PlayerF5.playState)
+                   Assert.Equal("Playing", Forms.Form5.ToolStripButton2.Text)
+                   Assert.True(Forms.Form5.Timer2.Enabled)
+                   Forms.Form5.ToolStripButton6.PerformClick()
+                   Assert.Equal(WMPLib.WMPPlayState.wmppsPaused, Forms.Form5._PlayerF5.playState)
+                   Assert.Equal("Paused", Forms.Form5.ToolStripButton2.Text)
+                   Forms.Form5.ToolStripButton6.PerformClick()
+                   Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, Forms.Form5._PlayerF5.playState)
+                   Forms.Form5.ToolStripButton7.PerformClick()
+                   Assert.Equal(WMPLib.WMPPlayState.wmppsStopped, Forms.Form5._PlayerF5.playState)
+                   Assert.Equal(song, Forms.Form5._PlayerF5.URL)
+                   Assert.False(Forms.Form5.Timer2.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OpenAVideoFromTheCollectionInForm6()
+        ' a video comes into the work shop through its saved list; the toolbar has no way to add one
+        Dim video = Path.Combine(Files, "Lesson One.avi")
+        SaveList("myVideolist.xml", "Videolist", Media("Lesson One", video))
+        Enter()
+        Dim tile = Tiles(Function() Forms.Form5._PanelF7, "Real_").Single()
+        Assert.Equal(video, UI.Run(Function() CStr(tile.Tag)))
+        UI.Run(Sub() Raise(tile, "OnDoubleClick", EventArgs.Empty))
+        UI.Run(Sub()
+                   Assert.True(Forms.Form6.Visible)
+                   Assert.Same(Forms.Form3, Forms.Form6.Owner)
+                   Assert.Equal(video, Forms.Form6._PlayerF6.URL)
+                   Assert.Equal("Lesson One", Forms.Form1.text8)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RemoveAndSaveTheCollectionsThenFindThemAtTheNextLoad()
+        SaveList("myWorkShop.xml", "WorkShop", Sheet("Frederic.Chopin", "Nocturne", "/x/Nocturne.tif"),
+                 Sheet("Franz.Liszt", "Liebestraum", "/x/Liebestraum.tif"))
+        SaveList("myPlaylist.xml", "Playlist", Media("Spring Song", "/x/Spring Song.mp3"))
+        Enter()
+        Assert.Equal(2, Tiles(Function() Forms.Form5._PanelF5, "Active_").Count)
+
+        ' right-click the first sheet in the open Sheet Music list, then Remove... and Yes
+        UI.Run(Sub()
+                   Forms.Form5.ToolStripButton3.ShowDropDown()
+                   Forms.Form5.SheetMusicLibraryToolStripMenuItem.Select()
+                   Forms.Form5.SheetMusicLibraryToolStripMenuItem.ShowDropDown()
+                   Raise(Tiles(Function() Forms.Form5._PanelF5, "Active_")(0), "OnMouseDown",
+                         New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+               End Sub)
+        PostAnsweredYes(Sub() Forms.Form5.RemoveToolStripMenuItem2.PerformClick())
+        UI.WaitFor(Function() Forms.Form5.SM_path.Count = 1)
+        Assert.Equal("/x/Liebestraum.tif,Liebestraum,Franz.Liszt",
+                     UI.Run(Function() CStr(Tiles(Function() Forms.Form5._PanelF5, "Active_").Single().Tag)))
+
+        ' Save... writes every list again
+        File.Delete(Path.Combine(WorkShopDir, "myWorkShop.xml"))
+        File.Delete(Path.Combine(WorkShopDir, "myPlaylist.xml"))
+        UI.Run(Sub() Forms.Form5.SaveToolStripMenuItem2.PerformClick())
+
+        UI.Run(Sub()
+                   Forms.Form5 = Nothing
+                   Forms.Form3 = Nothing
+               End Sub)
+        Enter()
+        UI.Run(Sub()
+                   Assert.Equal({"Franz.Liszt"}, Forms.Form5.SM_composer.ToArray())
+                   Assert.Equal({"/x/Spring Song.mp3"}, Forms.Form5.PL_path.ToArray())
+                   Assert.Equal(1, Forms.Form3.DataGridView2.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+               End Sub)
+        Assert.Single(Tiles(Function() Forms.Form5._PanelF6, "Real_"))
+    End Sub
+
+    <Fact>
+    Public Sub SwitchAnOpenSheetToDoublePageTabs()
+        Dim tiff = MakeTiff("Nocturne.tif")
+        SaveList("myWorkShop.xml", "WorkShop", Sheet("Frederic.Chopin", "Nocturne", tiff))
+        Enter()
+        UI.Run(Sub() Raise(Tiles(Function() Forms.Form5._PanelF5, "Active_").Single(), "OnDoubleClick", EventArgs.Empty))
+        UI.Run(Sub() Forms.Form5.DoubleTabsModeToolStripMenuItem.PerformClick())
+        UI.Run(Sub()
+                   Dim f1 = Forms.Form1
+                   Assert.True(Forms.Form5.DoubleTabsModeToolStripMenuItem.Checked)
+                   Assert.False(Forms.Form5.SingleTabsModeToolStripMenuItem.Checked)
+                   Assert.True(f1.DoubleTabsStyleToolStripMenuItem1.Checked)
+                   Assert.False(f1.SingleTabsStyleToolStripMenuItem1.Checked)
+                   Assert.Equal(Math.Min(1752, Screen.PrimaryScreen.Bounds.Width), f1.TabControl3.Width)
+                   Assert.Equal(f1.TabControl3.Width, Forms.Form3.Panel1.Width)
+                   Assert.Equal("double", Forms.Form5._DisplayIs)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BackgroundTileIsKeptForTheNextStart()
+        Enter()
+        UI.Run(Sub() Forms.Form5.PianoToolStripMenuItem.PerformClick())
+        UI.Run(Sub()
+                   Assert.NotNull(Forms.Form3.BackgroundImage)
+                   Assert.Equal(ImageLayout.Tile, Forms.Form3.BackgroundImageLayout)
+                   Settings.Save()
+                   Settings.Form5_tile_index = 0
+                   Settings.Reload()
+                   Forms.Form5 = Nothing
+                   Forms.Form3 = Nothing
+               End Sub)
+        ' the next start: a new main window reads the tile back and the work shop shows it
+        UI.Run(Sub()
+                   Using main As New WindowsApplication1.Form1
+                       main.Show()
+                       Assert.Equal(2, main.Form5_tile_index)
+                       main.WorkShopToolStripButton.PerformClick()
+                       Assert.NotNull(Forms.Form3.BackgroundImage)
+                       Assert.Equal(ImageLayout.Tile, Forms.Form3.BackgroundImageLayout)
+                       main.Close()
+                   End Using
+                   Settings.Form5_tile_index = 0
+                   Settings.Save()
+               End Sub)
+    End Sub
+
+End Class
