@@ -9,7 +9,24 @@ Imports WindowsApplication1.My
 ''' </summary>
 <Collection("UI")>
 Public Class WorkShopTests
-    Implements IDisposable
+    Implements IDisposable, IClassFixture(Of WorkShopTests.Closing)
+
+    ''' <summary>
+    ''' After the last work-shop test: the main window, with the file dialog form that these tests opened,
+    ''' is disposed (Mono's finalizer of a painted control that was never disposed fails); the next test
+    ''' that needs Form1 gets a new one.
+    ''' </summary>
+    Public Class Closing
+        Implements IDisposable
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            UI.Run(Sub()
+                       Dim dialogForm = GetType(CommonDialog).GetField("form", BindingFlags.Instance Or BindingFlags.NonPublic)
+                       CType(dialogForm.GetValue(Forms.Form1.OpenFileDialog1), Form).Dispose()
+                       Forms.Form1 = Nothing
+                   End Sub)
+        End Sub
+    End Class
 
     Private Shared ReadOnly WorkShopDir As String = Path.Combine(UI.MyDocs(), "Mazurka", "User", "WorkShop")
     Private Shared ReadOnly Files As String = Path.Combine(UI.MyDocs(), "WorkShopTestFiles")
@@ -41,6 +58,7 @@ Public Class WorkShopTests
                        f1.Controls.Add(f1.TabControl3)
                        f1.TabControl3.Location = New Point(300, 49)
                        f1.TabControl3.Size = New Size(700, 600)
+                       f1.TabControl3.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
                    End If
                    f1.SingleTabsStyleToolStripMenuItem1.Checked = True
                    f1.AutoScrollToolStripMenuItem1.Checked = False
@@ -52,11 +70,29 @@ Public Class WorkShopTests
                    Forms.Form6 = Nothing
                    Forms.Form2 = Nothing
                    Forms.Dialog7 = Nothing
+                   DisposeDropDowns(Forms.Form5.ToolStrip1.Items)
                    Forms.Form5 = Nothing
                    Forms.Form3 = Nothing
                    Settings.Form5_tile_index = 0
                End Sub)
         If Directory.Exists(WorkShopDir) Then Directory.Delete(WorkShopDir, True)
+    End Sub
+
+    ''' <summary>
+    ''' Mono disposes no drop-down with its menu item, and a drop-down that was shown keeps a back buffer
+    ''' whose finalizer fails once the display is gone; so the work shop's drop-downs and their control
+    ''' hosts are disposed here.
+    ''' </summary>
+    Private Shared Sub DisposeDropDowns(items As ToolStripItemCollection)
+        For Each item As ToolStripItem In items.Cast(Of ToolStripItem)().ToList()
+            Dim menu = TryCast(item, ToolStripDropDownItem)
+            If menu IsNot Nothing AndAlso menu.HasDropDownItems Then
+                DisposeDropDowns(menu.DropDownItems)
+                menu.DropDown.Dispose()
+            ElseIf TypeOf item Is ToolStripControlHost Then
+                item.Dispose()
+            End If
+        Next
     End Sub
 
     ''' <summary>Waits for the program's file dialog with that title and opens the file in it.</summary>
@@ -229,11 +265,10 @@ Public Class WorkShopTests
         Enter()
         Assert.Equal(2, Tiles(Function() Forms.Form5._PanelF5, "Active_").Count)
 
-        ' right-click the first sheet in the open Sheet Music list, then Remove... and Yes
+        ' right-click the first sheet in the Sheet Music list, then Remove... and Yes (the list is not
+        ' shown: Remove drops the painted list without disposing it, which Mono's finalizer cannot take)
         UI.Run(Sub()
-                   Forms.Form5.ToolStripButton3.ShowDropDown()
                    Forms.Form5.SheetMusicLibraryToolStripMenuItem.Select()
-                   Forms.Form5.SheetMusicLibraryToolStripMenuItem.ShowDropDown()
                    Raise(Tiles(Function() Forms.Form5._PanelF5, "Active_")(0), "OnMouseDown",
                          New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
                End Sub)

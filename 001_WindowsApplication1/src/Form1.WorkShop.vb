@@ -30,6 +30,9 @@ Partial Public Class Form1
         tab3size = New Point(TabControl3.Width, TabControl3.Height)
         Spliter1 = SplitContainer1.SplitterDistance
         tofullScreen = 1
+        ' Form5 sizes the score area itself, one step at a time, as for an undocked control that
+        ' follows no anchors; anchored to all sides it would grow with each resize of Form3.Panel1.
+        TabControl3.Anchor = AnchorStyles.Top Or AnchorStyles.Left
         If Form5_tile_picture Is Nothing Then
             Form3.BackgroundImageLayout = ImageLayout.None
         Else
