@@ -184,6 +184,8 @@ Public Class WorkShopTests
                    Assert.Same(Forms.Form3.Panel1, f1.TabControl3.Parent)
                    Assert.Equal(1040, f1.TabControl3.Width)
                    Assert.Equal(tiff, f1._senderTag)
+                   Assert.Equal(tiff, f1.pathload)
+                   Assert.Equal({"Prologue", "Page 1"}, f1.TabControl3.TabPages.Cast(Of TabPage).Select(Function(t) t.Text).ToArray())
                    Assert.Equal("Nocturne", f1.F5_My_Work)
                    Assert.Equal("Frederic.Chopin", f1.F5_My_Composer)
                    Assert.True(f1.SingleTabsStyleToolStripMenuItem1.Checked)
