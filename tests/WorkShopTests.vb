@@ -190,6 +190,8 @@ Public Class WorkShopTests
                    Assert.Equal("Frederic.Chopin", f1.F5_My_Composer)
                    Assert.True(f1.SingleTabsStyleToolStripMenuItem1.Checked)
                    Assert.Equal("single", Forms.Form5._DisplayIs)
+                   ' the toolbar stays above the full-screen window that the open brought to the front
+                   Assert.Same(Forms.Form3, Forms.Form5.Owner)
                End Sub)
     End Sub
 

@@ -40,6 +40,8 @@ Partial Public Class Form1
         End If
         Form3.BackgroundImage = Form5_tile_picture
         Form3.Show()
+        ' Owned by Form3, the toolbar stays above it when Form5 brings Form3 to the front after opening a sheet.
+        Form3.AddOwnedForm(Form5)
         Form5.Show()
     End Sub
 
