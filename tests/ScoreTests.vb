@@ -5,25 +5,6 @@ Imports WindowsApplication1.My
 Public Class ScoreTests
 
     ''' <summary>
-    ''' The forms are disposed on the UI thread when the test domain unloads. Otherwise Mono finalizes Form1's
-    ''' controls on the finalizer thread, whose layout calls fail and time the unload out (a failed run).
-    ''' </summary>
-    Shared Sub New()
-        AddHandler AppDomain.CurrentDomain.DomainUnload,
-            Sub()
-                Dim done As New Threading.ManualResetEvent(False)
-                UI.Post(Sub()
-                            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                f.Dispose()
-                            Next
-                            Forms.Form1.Dispose()
-                            done.Set()
-                        End Sub)
-                done.WaitOne(3000)
-            End Sub
-    End Sub
-
-    ''' <summary>
     ''' A multi-page TIFF in My Documents: uncompressed 8-bit gray pages, page n with a dark band at n x 20 px
     ''' (written by hand, as Mono's System.Drawing cannot add frames with SaveAdd).
     ''' </summary>
@@ -145,7 +126,7 @@ Public Class ScoreTests
     End Sub
 
     <Fact>
-    Public Sub FullScreenMovesTheScoreOntoForm3()
+    Public Sub FullScreenMovesTheScoreOntoForm3UnderForm4()
         Dim file = MakeTiff(2)
         Dim f1 = UI.Run(Function() Forms.Form1)
         UI.Run(Sub()
@@ -154,28 +135,30 @@ Public Class ScoreTests
                    f1._senderTag = file
                    f1._DoubleClickPictureBox()
                End Sub)
-        Dim size = UI.Run(Function() f1.TabControl3.Size)
+        Dim place = UI.Run(Function() f1.TabControl3.Bounds)
         UI.Run(Sub() f1.FullScreenToolStripButton.PerformClick())
-        Assert.True(UI.Run(Function() Forms.Form3.Visible))
-        Assert.Same(UI.Run(Function() Forms.Form3.Panel1), UI.Run(Function() f1.TabControl3.Parent))
-        Assert.False(UI.Run(Function() f1.SplitContainer1.Visible))
-        Assert.Equal(1, UI.Run(Function() f1.tofullScreen))
-        Assert.Equal(New Point(size.Width, size.Height), UI.Run(Function() f1.tab3size))
-        Assert.Equal(1040, UI.Run(Function() f1.TabControl3.Width))
-        Assert.Equal("pg0", SelectedTag())
-        Assert.False(UI.Run(Function() Forms.Form3.Label2.Visible Or Forms.Form3.Label3.Visible))
-        ' back, as Form4's Return does
-        UI.Run(Sub()
-                   f1.tofullScreen = 0
-                   f1.SplitContainer1.Visible = True
-                   f1.Controls.Add(f1.TabControl3)
-                   f1.TabControl3.Location = f1.tab3location
-                   f1.TabControl3.Size = f1.tab3size
-                   f1.TabControl3.BringToFront()
-                   f1.Opacity = 1
-                   Forms.Form3.Close()
-                   Application.DoEvents()
-               End Sub)
+        Try
+            Assert.True(UI.Run(Function() Forms.Form3.Visible AndAlso Forms.Form4.Visible))
+            Assert.Same(UI.Run(Function() Forms.Form3.Panel1), UI.Run(Function() f1.TabControl3.Parent))
+            Assert.False(UI.Run(Function() f1.SplitContainer1.Visible))
+            Assert.Equal(1, UI.Run(Function() f1.tofullScreen))
+            Assert.Equal(New Point(place.Width, place.Height), UI.Run(Function() f1.tab3size))
+            Assert.Equal(1040, UI.Run(Function() f1.TabControl3.Width))
+            Assert.Equal("pg0", SelectedTag())
+            Assert.False(UI.Run(Function() Forms.Form3.Label2.Visible Or Forms.Form3.Label3.Visible))
+            ' the toolbar's page and marker buttons follow Form1
+            Assert.False(UI.Run(Function() Forms.Form4.ToolStripButtonPrevious.Enabled))
+            Assert.True(UI.Run(Function() Forms.Form4.ToolStripButtonNext.Enabled AndAlso Forms.Form4.ToolStripButton2.Enabled))
+            UI.Run(Sub() Forms.Form4.ToolStripButtonNext.PerformClick())
+            Assert.Equal("pglast", SelectedTag())
+            Assert.False(UI.Run(Function() Forms.Form4.ToolStripButtonNext.Enabled))
+        Finally
+            UI.Run(Sub() Forms.Form4.ToolStripButton1.PerformClick())
+        End Try
+        Assert.Same(f1, UI.Run(Function() f1.TabControl3.Parent))
+        Assert.Equal(place, UI.Run(Function() f1.TabControl3.Bounds))
+        Assert.False(UI.Run(Function() Forms.Form3.Visible))
+        UI.Run(Sub() Application.DoEvents())
     End Sub
 
 End Class
