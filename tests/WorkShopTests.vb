@@ -210,6 +210,18 @@ Public Class WorkShopTests
     End Sub
 
     <Fact>
+    Public Sub TheSameSheetIsNotAddedTwice()
+        Dim tiff = MakeTiff("Nocturne.tif")
+        SaveList("myWorkShop.xml", "WorkShop", Sheet("Frederic.Chopin", "Nocturne", tiff))
+        Enter()
+        UI.Post(Sub() Forms.Form5.SheetMusicLibraryToolStripMenuItem.PerformClick())
+        PickFile("Sheet Music Library...", tiff)
+        Assert.Contains("already a member of the { Current Sheet Music Collection }", UI.NextMessage())
+        Assert.Single(Tiles(Function() Forms.Form5._PanelF5, "Active_"))
+        Assert.Equal({tiff}, UI.Run(Function() Forms.Form5.SM_path.ToArray()))
+    End Sub
+
+    <Fact>
     Public Sub AddBackgroundMusicAndPlayPauseStopIt()
         SaveList("myWorkShop.xml", "WorkShop", Sheet("Frederic.Chopin", "Nocturne", MakeTiff("Nocturne.tif")))
         Directory.CreateDirectory(Files)
