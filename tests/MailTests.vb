@@ -5,7 +5,7 @@ Imports WindowsApplication1.My
 Public Class MailTests
 
     ''' <summary>The stand-in's certificate, made by stubs/SmtpServer/setup.sh (tests/run.sh runs it).</summary>
-    Private Shared ReadOnly CertFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "SmtpServer", "obj", "smtp.gmail.com.pfx")
+    Private Shared ReadOnly CertFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "SmtpServer", "obj", "cert", "smtp.gmail.com.pfx")
 
     ''' <summary>Opens MailPage from Form1's toolbar and writes the message.</summary>
     Private Shared Sub Compose(toAddress As String)

@@ -5,11 +5,11 @@ Module Program
     ''' <summary>
     ''' mono SmtpServer.exe [--out FOLDER] [--cert FILE.pfx] [--port N]
     ''' Runs the stand-in until it is stopped; the defaults are the folder "mail", the certificate that setup.sh makes
-    ''' (obj/smtp.gmail.com.pfx in this project's folder) and port 587.
+    ''' (obj/cert/smtp.gmail.com.pfx in this project's folder, made by setup.sh) and port 587.
     ''' </summary>
     Sub Main(args As String())
         Dim folder = "mail", port = 587
-        Dim cert = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "obj", "smtp.gmail.com.pfx"))
+        Dim cert = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "obj", "cert", "smtp.gmail.com.pfx"))
         For i = 0 To args.Length - 2 Step 2
             Select Case args(i)
                 Case "--out" : folder = args(i + 1)
