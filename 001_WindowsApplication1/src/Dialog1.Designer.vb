@@ -826,12 +826,11 @@ Partial Class Dialog1
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.CustomFormat = "h:mm tt"
-        Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Time
         Me.DateTimePicker1.Location = New System.Drawing.Point(414, 140)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.ShowUpDown = True
-        Me.DateTimePicker1.Size = New System.Drawing.Size(96, 20)
+        Me.DateTimePicker1.Size = New System.Drawing.Size(100, 20)
         Me.DateTimePicker1.TabIndex = 67
         Me.DateTimePicker1.Visible = False
         '
@@ -1110,8 +1109,6 @@ Partial Class Dialog1
         'Dialog1
         '
         Me.AcceptButton = Me.OK_Button
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.Cancel_Button
         Me.ClientSize = New System.Drawing.Size(1232, 570)
         Me.Controls.Add(Me.GroupBox11)

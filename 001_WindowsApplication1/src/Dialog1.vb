@@ -127,47 +127,47 @@ Partial Public Class Dialog1
             If Not System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments _
                 + "\Mazurka\User\Schedule\Mondaygraph.xml") Then
                 ' Timegraph.xml is only the template: a day file is created from it when missing
-                ' and is never overwritten. If the copy dialog is cancelled, the day file stays
-                ' missing and its ReadXml below fails.
+                ' and is never overwritten. The copy shows no progress dialog: Mono's CopyFile with
+                ' a UIOption copies a directory instead of the file.
                 My.Computer.FileSystem.CopyFile(My.Computer.FileSystem.SpecialDirectories.MyDocuments _
                 + "\Mazurka\User\Schedule\Timegraph.xml", My.Computer.FileSystem.SpecialDirectories.MyDocuments _
-                + "\Mazurka\User\Schedule\Mondaygraph.xml", FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
+                + "\Mazurka\User\Schedule\Mondaygraph.xml")
             End If
             If Not System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments _
                 + "\Mazurka\User\Schedule\Tuesdaygraph.xml") Then
                 My.Computer.FileSystem.CopyFile(My.Computer.FileSystem.SpecialDirectories.MyDocuments _
                 + "\Mazurka\User\Schedule\Timegraph.xml", My.Computer.FileSystem.SpecialDirectories.MyDocuments _
-                + "\Mazurka\User\Schedule\Tuesdaygraph.xml", FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
+                + "\Mazurka\User\Schedule\Tuesdaygraph.xml")
             End If
             If Not System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments _
                 + "\Mazurka\User\Schedule\Wednesdaygraph.xml") Then
                 My.Computer.FileSystem.CopyFile(My.Computer.FileSystem.SpecialDirectories.MyDocuments _
                 + "\Mazurka\User\Schedule\Timegraph.xml", My.Computer.FileSystem.SpecialDirectories.MyDocuments _
-                + "\Mazurka\User\Schedule\Wednesdaygraph.xml", FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
+                + "\Mazurka\User\Schedule\Wednesdaygraph.xml")
             End If
             If Not System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments _
                 + "\Mazurka\User\Schedule\Thursdaygraph.xml") Then
                 My.Computer.FileSystem.CopyFile(My.Computer.FileSystem.SpecialDirectories.MyDocuments _
                 + "\Mazurka\User\Schedule\Timegraph.xml", My.Computer.FileSystem.SpecialDirectories.MyDocuments _
-                + "\Mazurka\User\Schedule\Thursdaygraph.xml", FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
+                + "\Mazurka\User\Schedule\Thursdaygraph.xml")
             End If
             If Not System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments _
                 + "\Mazurka\User\Schedule\Fridaygraph.xml") Then
                 My.Computer.FileSystem.CopyFile(My.Computer.FileSystem.SpecialDirectories.MyDocuments _
                 + "\Mazurka\User\Schedule\Timegraph.xml", My.Computer.FileSystem.SpecialDirectories.MyDocuments _
-                + "\Mazurka\User\Schedule\Fridaygraph.xml", FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
+                + "\Mazurka\User\Schedule\Fridaygraph.xml")
             End If
             If Not System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments _
                 + "\Mazurka\User\Schedule\Saturdaygraph.xml") Then
                 My.Computer.FileSystem.CopyFile(My.Computer.FileSystem.SpecialDirectories.MyDocuments _
                 + "\Mazurka\User\Schedule\Timegraph.xml", My.Computer.FileSystem.SpecialDirectories.MyDocuments _
-                + "\Mazurka\User\Schedule\Saturdaygraph.xml", FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
+                + "\Mazurka\User\Schedule\Saturdaygraph.xml")
             End If
             If Not System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments _
                 + "\Mazurka\User\Schedule\Sundaygraph.xml") Then
                 My.Computer.FileSystem.CopyFile(My.Computer.FileSystem.SpecialDirectories.MyDocuments _
                 + "\Mazurka\User\Schedule\Timegraph.xml", My.Computer.FileSystem.SpecialDirectories.MyDocuments _
-                + "\Mazurka\User\Schedule\Sundaygraph.xml", FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
+                + "\Mazurka\User\Schedule\Sundaygraph.xml")
             End If
 
             ' The saved day files are read only on the first open, or when the current cell is not

@@ -17,7 +17,7 @@ Partial Public Class Form1
         Dim schedule As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Schedule"
         If Not File.Exists(schedule & "\Timegraph.xml") Then
             Directory.CreateDirectory(schedule)
-            File.Copy(Path.Combine(My.Application.Info.DirectoryPath, "Schedule", "Timegraph.xml"), schedule & "\Timegraph.xml")
+            File.Copy(Path.Combine(Path.GetDirectoryName(GetType(Form1).Assembly.Location), "Schedule", "Timegraph.xml"), schedule & "\Timegraph.xml")
         End If
 
         ' The student list, read the way Dialog1's Button40 reloads it.

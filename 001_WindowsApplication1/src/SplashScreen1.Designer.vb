@@ -124,8 +124,6 @@ Partial Class SplashScreen1
         '
         'SplashScreen1
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.Button2
         Me.ClientSize = New System.Drawing.Size(354, 266)
         Me.Controls.Add(Me.Panel3)
