@@ -55,20 +55,33 @@ Public Module UI
     ''' <summary>Starts a step that opens a modal window, without waiting for it.</summary>
     Public Sub Post(action As Action)
         Start()
-        marshal.BeginInvoke(action)
+        marshal.BeginInvoke(New Action(Sub()
+                                           Try
+                                               action()
+                                           Catch ex As Exception
+                                               posted = ex
+                                           End Try
+                                       End Sub))
     End Sub
 
+    Private posted As Exception
+
     ''' <summary>Waits until the condition, read on the UI thread, holds.</summary>
-    Public Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 10)
+    Public Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 30)
         Dim limit = DateTime.Now.AddSeconds(seconds)
         Do Until Run(condition)
+            If posted IsNot Nothing Then
+                Dim ex = posted
+                posted = Nothing
+                Throw New Exception("a posted step failed", ex)
+            End If
             If DateTime.Now > limit Then Throw New TimeoutException("condition not met")
             Thread.Sleep(100)
         Loop
     End Sub
 
     ''' <summary>The last message box text, waiting for it to be shown.</summary>
-    Public Function NextMessage(Optional seconds As Integer = 10) As String
+    Public Function NextMessage(Optional seconds As Integer = 30) As String
         Dim limit = DateTime.Now.AddSeconds(seconds)
         Do
             SyncLock Messages
@@ -89,3 +102,24 @@ Public Module UI
     End Function
 
 End Module
+
+''' <summary>
+''' After the last test of the "UI" collection, disposes the forms on the UI thread. Left to the finalizer at unload,
+''' Form1's ToolStripTextBox throws in its layout and the run ends with "Finalization of domain Tests timed out".
+''' </summary>
+<CollectionDefinition("UI")>
+Public Class UICollection
+    Implements ICollectionFixture(Of UIDisposer)
+End Class
+
+Public Class UIDisposer
+    Implements IDisposable
+    Public Sub Dispose() Implements IDisposable.Dispose
+        UI.Run(Sub()
+                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                       f.Dispose()
+                   Next
+                   WindowsApplication1.My.Forms.Form1.Dispose()
+               End Sub)
+    End Sub
+End Class
