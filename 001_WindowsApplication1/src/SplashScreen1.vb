@@ -32,6 +32,8 @@ Public Class SplashScreen1
         goinback = 1
         Form1._iconclick = 1
         Dialog1.Show()
+        ' The editor stays in front of the calendar it takes its dates from.
+        Me.BringToFront()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
