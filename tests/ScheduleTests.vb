@@ -290,6 +290,36 @@ Public Class ScheduleTests
     End Sub
 
     <Fact>
+    Public Sub PinNotePickedOnTheCalendarIsEdited()
+        Dim day = New Date(Date.Today.Year, Date.Today.Month, 20)
+        CloseLeftovers()
+        UI.Run(Sub()
+                   Forms.Form1.Show()
+                   Forms.Form1._PinNoteList.Clear()
+                   Forms.Form1._PinNoteList.Add("Lesson moved_7_" & day.Month & "/20/" & day.Year)
+                   Forms.Form1.PinNoteToolStripButton.PerformClick()
+                   Forms.SplashScreen1.Button1.PerformClick()
+                   Forms.SplashScreen1.CheckBox2.Checked = True
+               End Sub)
+        Dim d = UI.Run(Function() Forms.Dialog1)
+        UI.Run(Sub()
+                   Dim r = d.MonthCalendar2.GetDayRectangle(day)
+                   Dim at As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
+                   Raise(d.MonthCalendar2, "OnMouseMove", at)
+                   Raise(d.MonthCalendar2, "OnMouseClick", at)
+               End Sub)
+        Assert.Equal("Lesson moved", UI.Run(Function() Forms.SplashScreen1.RichTextBox1.Text))
+        UI.Run(Sub()
+                   Forms.SplashScreen1.RichTextBox1.Text = "Lesson moved to 5pm"
+                   Forms.SplashScreen1.Button4.PerformClick()
+               End Sub)
+        Assert.Equal("Lesson moved to 5pm_7_" & day.Month & "/20/" & day.Year, UI.Run(Function() Forms.Form1._PinNoteList.Single()))
+        CloseDialog(d)
+        UI.Run(Sub() Forms.SplashScreen1.Close())
+        UI.Run(Sub() Forms.Form1._PinNoteList.Clear())
+    End Sub
+
+    <Fact>
     Public Sub ClockShowsLocalTimeAndTheBreakTime()
         CloseLeftovers()
         UI.Run(Sub()

@@ -325,9 +325,9 @@ Partial Public Class Dialog1
                     ElseIf dateitem0.Text.Contains("PN") Then
                         Dim vnexd As String
                         vnexd = dateitem0.Tag
-                        ' The last seven characters of a "PN" tag are dropped, so a 12-character
-                        ' tag leaves 5 characters; a tag shorter than seven characters throws.
-                        SplashScreen1.RichTextBox1.Text = vnexd.Remove(vnexd.Length - 7, 7)
+                        ' The two spaces and the line break that _LoadCalDatesItems puts after the
+                        ' note are dropped, which gives back the note.
+                        SplashScreen1.RichTextBox1.Text = vnexd.Remove(vnexd.Length - 4, 4)
                         SplashScreen1.Label8.ForeColor = Color.Black
                         SplashScreen1.Label8.Text = dateitem0.Date
                         SplashScreen1.Text_original = SplashScreen1.RichTextBox1.Text
