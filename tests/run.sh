@@ -9,7 +9,7 @@ runner="$(dotnet nuget locals global-packages -l | sed 's/.*: //')xunit.runner.c
 out=$(mktemp -d)
 export HOME="$out/home" MONO_IOMAP=all
 mkdir -p "$HOME"
-run=(mono "$runner" tests/bin/Debug/net48/Tests.dll -noshadow -appdomains denied -parallel none -xml "$out/results.xml" "$@")
+run=(mono "$runner" tests/bin/Debug/net48/Tests.dll -noshadow -parallel none -xml "$out/results.xml" "$@")
 if [ -z "${DISPLAY:-}" ]; then
   # Xvfb picks a free display itself and names it once it is ready
   Xvfb -displayfd 5 -screen 0 1920x1080x24 -nolisten tcp 5>"$out/display" 2>/dev/null &
