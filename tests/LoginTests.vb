@@ -23,7 +23,7 @@ Public Class LoginTests
         Enter("teacher01", "secret123")
         Dim logs = Path.Combine(UI.MyDocs(), "Mazurka", "User", "Logs")
         Assert.Single(Directory.GetFiles(logs, "*.xml"))
-        UI.WaitFor(Function() Not Forms.LoginForm1.Visible)
+        UI.WaitFor(Function() UI.PostedDone())
         Assert.True(UI.Run(Function() Forms.Form1.PrivateToolStripButton.Visible))
 
         ' sign in again with the stored credentials
@@ -34,7 +34,7 @@ Public Class LoginTests
         Assert.Contains("An error occurred", UI.NextMessage())
         Assert.Contains("Invalid Sing In", UI.NextMessage())
         Enter("teacher01", "secret123")
-        UI.WaitFor(Function() Not Forms.LoginForm1.Visible)
+        UI.WaitFor(Function() UI.PostedDone())
         Assert.True(UI.Run(Function() Forms.Form1.PrivateToolStripButton.Visible))
     End Sub
 
@@ -46,7 +46,7 @@ Public Class LoginTests
         Assert.Contains("less the 8 characters", UI.NextMessage())
         Assert.Equal("", UI.Run(Function() Forms.LoginForm1.UsernameTextBox.Text))
         UI.Run(Sub() Forms.LoginForm1.Cancel.PerformClick())
-        UI.Run(Sub() Forms.LoginForm1.Dispose())
+        UI.WaitFor(Function() UI.PostedDone())
     End Sub
 
 End Class

@@ -55,16 +55,25 @@ Public Module UI
     ''' <summary>Starts a step that opens a modal window, without waiting for it.</summary>
     Public Sub Post(action As Action)
         Start()
+        Interlocked.Increment(pending)
         marshal.BeginInvoke(New Action(Sub()
                                            Try
                                                action()
                                            Catch ex As Exception
                                                posted = ex
+                                           Finally
+                                               Interlocked.Decrement(pending)
                                            End Try
                                        End Sub))
     End Sub
 
     Private posted As Exception
+    Private pending As Integer
+
+    ''' <summary>True once every posted step has returned (its modal window closed).</summary>
+    Public Function PostedDone() As Boolean
+        Return pending = 0
+    End Function
 
     ''' <summary>Waits until the condition, read on the UI thread, holds.</summary>
     Public Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 30)
