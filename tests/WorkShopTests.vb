@@ -257,11 +257,18 @@ Public Class WorkShopTests
     End Sub
 
     <Fact>
-    Public Sub OpenAVideoFromTheCollectionInForm6()
-        ' a video comes into the work shop through its saved list; the toolbar has no way to add one
+    Public Sub AddAVideoAndOpenItInForm6()
+        ' before any sheet music: the first add builds the video list
+        Directory.CreateDirectory(Files)
         Dim video = Path.Combine(Files, "Lesson One.avi")
-        SaveList("myVideolist.xml", "Videolist", Media("Lesson One", video))
+        File.WriteAllBytes(video, New Byte() {0})
         Enter()
+        UI.Post(Sub() Forms.Form5.VideoPlayerToolStripMenuItem.PerformClick())
+        PickFile("My Video Library...", video)
+        ' the tags are read 1.5 s later
+        UI.WaitFor(Function() Forms.Form5.VD_path.Count = 1)
+        Assert.Equal("Lesson One", UI.Run(Function() Forms.Form5.VD_title(0)))
+        Assert.Equal(video, UI.Run(Function() CStr(Forms.Form3.DataGridView3.Rows(0).Cells(4).Value)))
         Dim tile = Tiles(Function() Forms.Form5._PanelF7, "Real_").Single()
         Assert.Equal(video, UI.Run(Function() CStr(tile.Tag)))
         UI.Run(Sub() Raise(tile, "OnDoubleClick", EventArgs.Empty))
@@ -271,6 +278,47 @@ Public Class WorkShopTests
                    Assert.Equal(video, Forms.Form6._PlayerF6.URL)
                    Assert.Equal("Lesson One", Forms.Form1.text8)
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReturnHomeBringsTheScoreBackToForm1()
+        SaveList("myWorkShop.xml", "WorkShop", Sheet("Frederic.Chopin", "Nocturne", MakeTiff("Nocturne.tif")))
+        Enter()
+        Dim home = UI.Run(Function() New Rectangle(Forms.Form1.TabControl3.Location, Forms.Form1.TabControl3.Size))
+        UI.Run(Sub() Raise(Tiles(Function() Forms.Form5._PanelF5, "Active_").Single(), "OnDoubleClick", EventArgs.Empty))
+        Dim shop = UI.Run(Function() {CType(Forms.Form3, Form), Forms.Form5})
+        Assert.Same(shop(0).Controls("Panel1"), UI.Run(Function() Forms.Form1.TabControl3.Parent))
+        UI.Run(Sub() Forms.Form5.ToolStripButton1.PerformClick())
+        UI.Run(Sub()
+                   Dim f1 = Forms.Form1
+                   Assert.Same(f1, f1.TabControl3.Parent)
+                   Assert.Equal(home, New Rectangle(f1.TabControl3.Location, f1.TabControl3.Size))
+                   Assert.Equal(AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right, f1.TabControl3.Anchor)
+                   Assert.Equal(0, f1.tofullScreen)
+                   Assert.True(f1.Visible AndAlso f1.SplitContainer1.Visible)
+                   Assert.False(shop(0).Visible OrElse shop(1).Visible)
+                   DisposeDropDowns(CType(shop(1), WindowsApplication1.Form5).ToolStrip1.Items)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MetronomeStartsAndStopsAtForm1sTempo()
+        Enter()
+        Try
+            ' no tempo set on Form1: 120
+            Dim player = UI.Run(Function()
+                                    Forms.Form1.NumericUpDown1.Value = 0
+                                    Forms.Form5.ToolStripButton13.PerformClick()
+                                    Return CType(GetType(WindowsApplication1.Form5).GetField("metronome", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Forms.Form5), Media.SoundPlayer)
+                                End Function)
+            Assert.True(UI.Run(Function() Forms.Form5.ToolStripButton13.Checked))
+            ' the player has read the beat to play it
+            Assert.True(UI.Run(Function() player.Stream IsNot Nothing AndAlso player.Stream.Length > 44 AndAlso player.Stream.Position = player.Stream.Length))
+            UI.Run(Sub() Forms.Form5.ToolStripButton13.PerformClick())
+            Assert.False(UI.Run(Function() Forms.Form5.ToolStripButton13.Checked))
+        Finally
+            UI.Run(Sub() Forms.Form1.NumericUpDown1.Value = 120)
+        End Try
     End Sub
 
     <Fact>

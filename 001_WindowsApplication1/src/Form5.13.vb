@@ -132,4 +132,80 @@ Partial Public Class Form5
         End If
     End Sub
 
+    ''' <summary>
+    ''' Adds one video file to the video collection as BackgraundAudioToolStripMenuItem_Click adds audio:
+    ''' the muted hidden player loads it and Timer4 reads its tags 1.5 s later.
+    ''' </summary>
+    Private Sub VideoPlayerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VideoPlayerToolStripMenuItem.Click
+        If Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\WorkShop\Videos\") = False Then
+            My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\WorkShop\Videos\")
+        End If
+        With Form1.OpenFileDialog1
+            .InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\WorkShop\Videos\"
+            .Multiselect = False
+            .Title = "My Video Library..."
+            .FileName = ""
+            .Filter = "WMV Files(*.wmv)|*.wmv|AVI Files(*.avi)|*.avi|MPEG Files(*.mpg)|*.mpg|MP4 Files(*.mp4)|*.mp4|All Files(*.*)|*.*"
+        End With
+        If Form1.OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            file_video = Form1.OpenFileDialog1.FileName
+            If VD_path.Contains(file_video) Then
+                MsgBox("    The selected video file is already a member of the { Current Video Collection } and cannot be added again.", _
+                MsgBoxStyle.Information, "Add to Videolist...")
+                Exit Sub
+            End If
+            whatLoading = "Video"
+            Me._PlayerF7.URL = file_video
+            Me._PlayerF7.settings.mute = True
+            Me.Timer4.Interval = 1500
+            Me.Timer4.Enabled = True
+        End If
+        Me.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Return Home: leaves the work shop as Form4's Return leaves the full-screen lesson, undoing what
+    ''' Form1's Work Shop button did: the score area goes back into Form1 in its old place, size and anchors.
+    ''' Closing Form3 also closes the video window Form6 that it owns.
+    ''' </summary>
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+        Form1.tofullScreen = 0
+        Form1.SplitContainer1.Visible = True
+        Form1.SplitContainer1.SplitterDistance = Form1.Spliter1
+        Form1.Controls.Add(Form1.TabControl3)
+        Form1.TabControl3.Location = Form1.tab3location
+        Form1.TabControl3.Size = Form1.tab3size
+        Form1.TabControl3.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
+        Form1.TabControl3.BringToFront()
+        Form1.TabControl3.Visible = True
+        Me.Close()
+        Form3.Close()
+        Form1.Show()
+        Form1.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' The virtual metronome, as on Form4's toolbar: the MetroBeet beat of part 002 at Form1's tempo
+    ''' (120 while none is set), played over and over until the button is clicked again.
+    ''' </summary>
+    Private metronome As New System.Media.SoundPlayer
+
+    Private Sub ToolStripButton13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton13.Click
+        If ToolStripButton13.Checked = False Then
+            metronome.Stream = Global.My.Resources.Resources.ResourceManager.GetStream("MetroBeet" & If(Form1.NumericUpDown1.Value = 0, 120, CInt(Form1.NumericUpDown1.Value)), Global.My.Resources.Resources.Culture)
+            metronome.PlayLooping()
+            ToolStripButton13.Checked = True
+        Else
+            metronome.Stop()
+            ToolStripButton13.Checked = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The metronome does not outlast the toolbar (Return Home or Close Application).
+    ''' </summary>
+    Private Sub Form5_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        metronome.Stop()
+    End Sub
+
 End Class

@@ -197,7 +197,31 @@ Partial Public Class Form5
 
             whatLoading = ""
         ElseIf whatLoading = "Video" Then
-
+            ' A video is read as an audio file is, into the VD_ lists, a video tile and a row of
+            ' Form3.DataGridView3 (cells 0..4 = "", album, artist, title, path).
+            AlbumVD = "Album"
+            ArtistVD = Me._PlayerF7.currentMedia.getItemInfo("AlbumArtist")
+            If ArtistVD = "" Then ArtistVD = "Artist Unavailable"
+            TitleVD = Me._PlayerF7.currentMedia.getItemInfo("Title")
+            If TitleVD = "" Then TitleVD = System.IO.Path.GetFileNameWithoutExtension(file_video)
+            VDpathtag = file_video
+            VD_album.Add(AlbumVD)
+            VD_artist.Add(ArtistVD)
+            VD_title.Add(TitleVD)
+            VD_path.Add(VDpathtag)
+            ' The video drop-down is built with the audio one, on the first add, as for sheet music.
+            If BackgraundAudioToolStripMenuItem.Enabled = False Then
+                _LoadBackgraund()
+                BackgraundAudioToolStripMenuItem.Enabled = True
+            End If
+            _LoadVideo()
+            Me.tooltip1 = New ToolTip()
+            Me.tooltip1.SetToolTip(_OpenVDpbox, "Scroll Right to View Videolist")
+            _NeedToSave = True
+            Me.Timer4.Enabled = False
+            Me._PlayerF7.currentPlaylist.clear()
+            Form3.DataGridView3.Rows.Add("", AlbumVD, ArtistVD, TitleVD, VDpathtag)
+            whatLoading = ""
         End If
     End Sub
 
