@@ -192,6 +192,29 @@ Public Class ScheduleTests
     End Sub
 
     <Fact>
+    Public Sub LessonLengthOfSixtyMarksTheGrid()
+        Dim d = OpenWednesdayGraph()
+        UI.Run(Sub() d.RadioButton9.PerformClick())
+        Assert.Equal("60min", UI.Run(Function() d.TextBox14.Text))
+        Assert.Equal("Selected by:|Anna Smith", Status(d, 59))
+        Assert.Equal("Unoccupyed:|", Status(d, 60))
+        CloseDialog(d)
+    End Sub
+
+    <Fact>
+    Public Sub TickingFridayShowsItsRowAndBooksIt()
+        Dim d = OpenWednesdayGraph()
+        UI.Run(Sub() d.CheckBox10.Checked = True)
+        Assert.True(UI.Run(Function() d.TextBox9.Visible AndAlso d.Label11.Visible AndAlso d.GroupBox5.Visible))
+        Assert.Same(d.graph4, UI.Run(Function() d.DataGridView1.DataSource))
+        Drag(d, 36, 37)
+        Assert.Equal("Mon\Wed\Fri\ 9:00AM", UI.Run(Function() d.TextBox20.Text & " " & d.TextBox9.Text))
+        UI.Run(Sub() d.CheckBox10.Checked = False)
+        Assert.False(UI.Run(Function() d.TextBox9.Visible OrElse d.GroupBox5.Visible))
+        CloseDialog(d)
+    End Sub
+
+    <Fact>
     Public Sub BookingOnTheGridAndItsConflictPrompt()
         Dim d = OpenWednesdayGraph()
         Drag(d, 36, 37)

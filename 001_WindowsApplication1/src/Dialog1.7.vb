@@ -7,7 +7,7 @@ Imports System.Media
 Partial Public Class Dialog1
     Inherits System.Windows.Forms.Form
     ''' <summary>
-    ''' Which day's label currently owns the shared DateTimePicker1: "Tue" to "Fri", or "" after a
+    ''' Which day's label currently owns the shared DateTimePicker1: "Mon" to "Sun", or "" after a
     ''' second click on the same label hid it.
     ''' </summary>
     Private _LabelClick As String
@@ -19,9 +19,9 @@ Partial Public Class Dialog1
     Dim chb13 As String
     Dim chb12 As String
     Dim chb11 As String
-    Dim chb10 As String = "Fri" + "\"
-    Dim chb9 As String = "Sat" + "\"
-    Dim chb8 As String = "Sun" + "\"
+    Dim chb10 As String
+    Dim chb9 As String
+    Dim chb8 As String
 
     Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
     Friend WithEvents Label7 As System.Windows.Forms.Label
