@@ -2,14 +2,15 @@ Imports System.Reflection
 Imports WindowsApplication1.My
 
 ''' <summary>
-''' The full-screen lesson toolbar Form4, reached from Form1 as the user does.
+''' The full-screen lesson toolbar Form4, reached from Form1 as the user does: a sheet opened through File > Open,
+''' then Form1's Full Screen button.
 ''' </summary>
 <Collection("UI")>
 Public Class Form4Tests
 
     ''' <summary>
-    ''' Writes a TIFF sheet of the given number of grey pages (each a different shade) and returns its path. The pages are
-    ''' written by hand, uncompressed, because libgdiplus cannot save more than one frame.
+    ''' Writes a TIFF sheet of the given number of grey pages and returns its path. The pages are written by hand,
+    ''' uncompressed, because libgdiplus cannot save more than one frame.
     ''' </summary>
     Private Shared Function MakeSheet(pages As Integer) As String
         Const W = 300, H = 400
@@ -32,24 +33,39 @@ Public Class Form4Tests
         Return file
     End Function
 
-    ''' <summary>Shows Form1 with a sheet of four pages and goes full screen, so that Form3 and the toolbar Form4 are up.</summary>
+    ''' <summary>
+    ''' Shows Form1 in the Single Page > Tabs style, opens a sheet of three pages through File > Open and the open
+    ''' dialog, and goes full screen, so that Form3 and the toolbar Form4 are up.
+    ''' </summary>
     Private Shared Sub FullScreen()
         UI.Messages.Clear()
-        Dim sheet = MakeSheet(4)
+        Dim sheet = MakeSheet(3)
         UI.Run(Sub()
                    Forms.Form1.Show()
-                   Forms.Form1._senderTag = sheet
-                   Forms.Form1._DoubleClickPictureBox()
-                   Forms.Form1.FullScreenToolStripButton.PerformClick()
+                   Forms.Form1.SingleTabsStyleToolStripMenuItem1.PerformClick()
                End Sub)
+        UI.Post(Sub() Forms.Form1.OpenToolStripMenuItem.PerformClick())
+        UI.WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType().FullName.Contains("DialogForm")))
+        UI.Run(Sub()
+                   Dim dlg = Application.OpenForms.Cast(Of Form).First(Function(f) f.GetType().FullName.Contains("DialogForm"))
+                   dlg.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = sheet
+                   dlg.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+               End Sub)
+        UI.WaitFor(Function() Forms.Form1.pathload = sheet)
+        UI.Run(Sub() Forms.Form1.FullScreenToolStripButton.PerformClick())
         UI.WaitFor(Function() Forms.Form4.Visible)
     End Sub
 
     ''' <summary>Leaves full screen through the toolbar's Return button.</summary>
     Private Shared Sub ReturnHome()
-        UI.Run(Sub() If Forms.Form4.Visible Then Forms.Form4.ToolStripButton1.PerformClick())
+        UI.Run(Sub() If Application.OpenForms.OfType(Of WindowsApplication1.Form4).Any() Then Forms.Form4.ToolStripButton1.PerformClick())
         UI.WaitFor(Function() Not Forms.Form3.Visible)
     End Sub
+
+    ''' <summary>The page in view as the toolbar's Previous/Next see it in the Single Page > Tabs style.</summary>
+    Private Shared Function PageInView() As String
+        Return UI.Run(Function() CStr(Forms.Form1.TabControl3.SelectedTab.Controls.OfType(Of PictureBox).First(Function(p) p.Name.StartsWith("PicView5_")).Tag))
+    End Function
 
     ''' <summary>Raises a mouse event of a toolbar item as a press of the mouse button does.</summary>
     Private Shared Sub Mouse(item As ToolStripItem, evt As String, Optional button As MouseButtons = MouseButtons.Left)
@@ -64,37 +80,55 @@ Public Class Form4Tests
         Mouse(item, "MouseUp")
     End Sub
 
+    Private Shared Function Form1Styles() As String()
+        Return UI.Run(Function() {Forms.Form1.SingleTabsStyleToolStripMenuItem1, Forms.Form1.AutoScrollToolStripMenuItem1, Forms.Form1.DoubleTabsStyleToolStripMenuItem1, Forms.Form1.BookStyleToolStripMenuItem1, Forms.Form1.FadingStyleToolStripMenuItem1} _
+                                  .Where(Function(i) i.Checked).Select(Function(i) i.OwnerItem.Text & " " & i.Text).ToArray())
+    End Function
+
     <Fact>
-    Public Sub MetronomeStartsAndStopsAtTheToolbarTempo()
+    Public Sub ReturnGivesTheScoreBackToForm1()
+        FullScreen()
+        Dim size = UI.Run(Function() Forms.Form1.tab3size)
+        ReturnHome()
+        Assert.False(UI.Run(Function() Application.OpenForms.OfType(Of WindowsApplication1.Form4).Any()))
+        Assert.Same(UI.Run(Function() Forms.Form1), UI.Run(Function() Forms.Form1.TabControl3.Parent))
+        Assert.Equal(New Drawing.Size(size), UI.Run(Function() Forms.Form1.TabControl3.Size))
+        Assert.True(UI.Run(Function() Forms.Form1.SplitContainer1.Visible))
+        Assert.Equal(1.0, UI.Run(Function() Forms.Form1.Opacity))
+        Assert.Equal(0, UI.Run(Function() Forms.Form1.tofullScreen))
+    End Sub
+
+    <Fact>
+    Public Sub NextAndPreviousTurnThePages()
         FullScreen()
         Try
-            Dim player = UI.Run(Function()
-                                    Forms.Form4.NumericUpDown1.Value = 41
-                                    Forms.Form4.ToolStripButton8.PerformClick()
-                                    Return CType(GetType(WindowsApplication1.Form4).GetField("metronome", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Forms.Form4), Media.SoundPlayer)
-                                End Function)
-            Assert.True(UI.Run(Function() Forms.Form4.ToolStripButton8.Checked))
-            Assert.True(UI.Run(Function() player.Stream IsNot Nothing AndAlso player.Stream.Length > 44))
-            UI.Run(Sub() Forms.Form4.ToolStripButton8.PerformClick())
-            Assert.False(UI.Run(Function() Forms.Form4.ToolStripButton8.Checked))
+            Assert.Equal("pg0", PageInView())
+            Assert.False(UI.Run(Function() Forms.Form4.ToolStripButtonPrevious.Enabled))
+            UI.Run(Sub() Forms.Form4.ToolStripButtonNext.PerformClick())
+            Assert.Equal("pg1", PageInView())
+            Assert.True(UI.Run(Function() Forms.Form4.ToolStripButtonPrevious.Enabled))
+            UI.Run(Sub() Forms.Form4.ToolStripButtonNext.PerformClick())
+            Assert.Equal("pglast", PageInView())
+            Assert.False(UI.Run(Function() Forms.Form4.ToolStripButtonNext.Enabled))
+            UI.Run(Sub() Forms.Form4.ToolStripButtonPrevious.PerformClick())
+            Assert.Equal("pg1", PageInView())
+            Assert.True(UI.Run(Function() Forms.Form4.ToolStripButtonNext.Enabled))
         Finally
             ReturnHome()
         End Try
     End Sub
 
     <Fact>
-    Public Sub LeftAndRightHandOnlyExcludeEachOtherOnForm1()
+    Public Sub ZoomInAndOutChangeTheZoomLabels()
         FullScreen()
         Try
-            UI.Run(Sub() ClickItem(Forms.Form4.LeftHandOnlyToolStripMenuItem))
-            Assert.True(UI.Run(Function() Forms.Form1.LeftOnlyToolStripMenuItem.Checked))
-            Assert.False(UI.Run(Function() Forms.Form1.RightOnlyToolStripMenuItem.Checked))
-            UI.Run(Sub() ClickItem(Forms.Form4.RightHandOnlyToolStripMenuItem))
-            Assert.True(UI.Run(Function() Forms.Form1.RightOnlyToolStripMenuItem.Checked))
-            Assert.False(UI.Run(Function() Forms.Form1.LeftOnlyToolStripMenuItem.Checked))
-            Assert.False(UI.Run(Function() Forms.Form4.LeftHandOnlyToolStripMenuItem.Checked))
-            UI.Run(Sub() ClickItem(Forms.Form4.RightHandOnlyToolStripMenuItem))
-            Assert.False(UI.Run(Function() Forms.Form1.RightOnlyToolStripMenuItem.Checked))
+            UI.Run(Sub() Forms.Form4.ToolStripButton5.PerformClick())
+            Dim zoomed = UI.Run(Function() Forms.Form4.ToolStripLabel1.Text)
+            Assert.True(Val(zoomed) > 100, zoomed)
+            Assert.Equal(zoomed, UI.Run(Function() Forms.Form1.Label65.Text))
+            UI.Run(Sub() Forms.Form4.ToolStripButton7.PerformClick())
+            Assert.Equal("100%", UI.Run(Function() Forms.Form4.ToolStripLabel1.Text))
+            Assert.Equal(1, UI.Run(Function() Forms.Form1.imgy))
         Finally
             ReturnHome()
         End Try
@@ -126,6 +160,73 @@ Public Class Form4Tests
             Assert.True(UI.Run(Function() Forms.Form1.TrackBar1.Value) >= 28)
         Finally
             UI.Run(Sub() Forms.Form1.TrackBar1.Value = 25)
+            ReturnHome()
+        End Try
+    End Sub
+
+    ''' <summary>Every switch of the toolbar's page-style menu leaves exactly one style checked on Form1, at 100%.</summary>
+    <Fact>
+    Public Sub PageStyleMenuSwitchesForm1()
+        FullScreen()
+        Try
+            UI.Run(Sub() Forms.Form4.DoubleTabsToolStripMenuItem4.PerformClick())
+            Assert.Equal({"Double Page Tabs"}, Form1Styles().Select(Function(s) s.Replace(".", "")).ToArray())
+            Assert.Contains("and", UI.Run(Function() Forms.Form1.TabControl3.TabPages(1).Text))
+            Assert.Equal("pg0 pg1", UI.Run(Function() Forms.Form1.TestPicture1.Tag & " " & Forms.Form1.TestPicture2.Tag))
+            UI.Run(Sub() Forms.Form4.ToolStripButton5.PerformClick())
+            UI.Run(Sub() Forms.Form4.BookToolStripMenuItem4.PerformClick())
+            Assert.Single(Form1Styles())
+            Assert.True(UI.Run(Function() Forms.Form1.BookStyleToolStripMenuItem1.Checked))
+            Assert.Contains("PageFlip", UI.Run(Function() Forms.Form1.TabControl3.TabPages(1).Text))
+            Assert.Equal("100%", UI.Run(Function() Forms.Form4.ToolStripLabel1.Text))
+            UI.Run(Sub() Forms.Form4.SingleTabsToolStripMenuItem4.PerformClick())
+            Assert.Single(Form1Styles())
+            Assert.True(UI.Run(Function() Forms.Form1.SingleTabsStyleToolStripMenuItem1.Checked))
+            Assert.Equal(1040, UI.Run(Function() Forms.Form1.TabControl3.Width))
+        Finally
+            ReturnHome()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ModeButtonCyclesMouseUserAutoAndTurnsPagesInUserMode()
+        FullScreen()
+        Try
+            Dim b = UI.Run(Function() Forms.Form4.ToolStripButton4)
+            UI.Run(Sub() Mouse(b, "MouseDown"))
+            Assert.Equal("U", UI.Run(Function() b.Text))
+            UI.Run(Sub() Mouse(b, "MouseDown"))
+            Assert.Equal("A", UI.Run(Function() b.Text))
+            Assert.True(UI.Run(Function() Forms.Form4.AutoToolStripMenuItem.Checked))
+            UI.Run(Sub() Mouse(b, "MouseDown"))
+            Assert.Equal("M", UI.Run(Function() b.Text))
+            ' in U, once the one-second window has passed, the right button turns to the next page
+            UI.Run(Sub() Mouse(b, "MouseDown"))
+            UI.WaitFor(Function() Not Forms.Form4.Timer1.Enabled)
+            UI.Run(Sub() Mouse(b, "MouseDown", MouseButtons.Right))
+            Assert.Equal("pg1", PageInView())
+            ' leaving the button goes back to M
+            UI.Run(Sub() GetType(ToolStripItem).GetMethod("OnMouseLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(b, New Object() {EventArgs.Empty}))
+            Assert.Equal("M", UI.Run(Function() b.Text))
+        Finally
+            ReturnHome()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PagePointerShowsInDoublePages()
+        FullScreen()
+        Try
+            UI.Run(Sub() Forms.Form4.ToolStripButton13.PerformClick())
+            Assert.False(UI.Run(Function() Forms.Form3.Label2.Visible Or Forms.Form3.Label3.Visible))
+            UI.Run(Sub() Forms.Form4.DoubleTabsToolStripMenuItem4.PerformClick())
+            UI.Run(Sub() Forms.Form4.ToolStripButton13.PerformClick())
+            Assert.True(UI.Run(Function() Forms.Form3.Label2.Visible))
+            Assert.False(UI.Run(Function() Forms.Form3.Label3.Visible))
+            Assert.Equal("Hide Page Pointer", UI.Run(Function() Forms.Form4.ToolStripButton13.ToolTipText))
+            UI.Run(Sub() Forms.Form4.ToolStripButton13.PerformClick())
+            Assert.False(UI.Run(Function() Forms.Form3.Label2.Visible Or Forms.Form3.Label3.Visible))
+        Finally
             ReturnHome()
         End Try
     End Sub
@@ -195,33 +296,56 @@ Public Class Form4Tests
     End Sub
 
     <Fact>
-    Public Sub ModeButtonCyclesMouseUserAuto()
+    Public Sub PositionMarkerStartsPausesAndStops()
         FullScreen()
         Try
-            Dim b = UI.Run(Function() Forms.Form4.ToolStripButton4)
-            UI.Run(Sub() Mouse(b, "MouseDown"))
-            Assert.Equal("U", UI.Run(Function() b.Text))
-            UI.Run(Sub() Mouse(b, "MouseDown"))
-            Assert.Equal("A", UI.Run(Function() b.Text))
-            Assert.True(UI.Run(Function() Forms.Form4.AutoToolStripMenuItem.Checked))
-            UI.Run(Sub() Mouse(b, "MouseDown"))
-            Assert.Equal("M", UI.Run(Function() b.Text))
-            Assert.True(UI.Run(Function() Forms.Form4.MouseToolStripMenuItem.Checked))
+            Dim play = UI.Run(Function() Forms.Form4.ToolStripButton2)
+            UI.Run(Sub() play.PerformClick())
+            Assert.Equal("Stop Position Marker", UI.Run(Function() play.ToolTipText))
+            UI.Run(Sub() Forms.Form4.ToolStripButton3.PerformClick())
+            Assert.Contains("Paused", UI.Run(Function() Forms.Form4.ToolStripButton3.Text))
+            UI.Run(Sub() play.PerformClick())
+            Assert.Equal("Start Position Marker", UI.Run(Function() play.ToolTipText))
         Finally
-            UI.Run(Sub() Forms.Form1.pathload = "")
             ReturnHome()
         End Try
     End Sub
 
     <Fact>
-    Public Sub AudacityWithoutInstallerWarns()
+    Public Sub MetronomeStartsAndStopsAtTheToolbarTempo()
         FullScreen()
         Try
-            UI.Run(Sub() Forms.Form4.ToolStripButton14.PerformClick())
-            Assert.Contains("cannot install Audacity", UI.NextMessage())
-            Assert.True(UI.Run(Function() Forms.Form1.AudacitySoundRecorderToolStripMenuItem.Checked))
+            Dim player = UI.Run(Function()
+                                    Forms.Form4.NumericUpDown1.Value = 41
+                                    Forms.Form4.ToolStripButton8.PerformClick()
+                                    Return CType(GetType(WindowsApplication1.Form4).GetField("metronome", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Forms.Form4), Media.SoundPlayer)
+                                End Function)
+            Assert.True(UI.Run(Function() Forms.Form4.ToolStripButton8.Checked))
+            Assert.True(UI.Run(Function() player.Stream IsNot Nothing AndAlso player.Stream.Length > 44))
+            UI.Run(Sub() Forms.Form4.ToolStripButton8.PerformClick())
+            Assert.False(UI.Run(Function() Forms.Form4.ToolStripButton8.Checked))
         Finally
-            UI.Run(Sub() Forms.Form1.AudacitySoundRecorderToolStripMenuItem.Checked = False)
+            ReturnHome()
+        End Try
+    End Sub
+
+    ''' <summary>The hand items exclude each other on Form1, and a running position marker is stopped first.</summary>
+    <Fact>
+    Public Sub LeftAndRightHandOnlyExcludeEachOtherOnForm1()
+        FullScreen()
+        Try
+            UI.Run(Sub() Forms.Form4.ToolStripButton2.PerformClick())
+            UI.Run(Sub() ClickItem(Forms.Form4.LeftHandOnlyToolStripMenuItem))
+            Assert.Equal("Start Position Marker", UI.Run(Function() Forms.Form4.ToolStripButton2.ToolTipText))
+            Assert.True(UI.Run(Function() Forms.Form1.LeftOnlyToolStripMenuItem.Checked))
+            Assert.False(UI.Run(Function() Forms.Form1.RightOnlyToolStripMenuItem.Checked))
+            UI.Run(Sub() ClickItem(Forms.Form4.RightHandOnlyToolStripMenuItem))
+            Assert.True(UI.Run(Function() Forms.Form1.RightOnlyToolStripMenuItem.Checked))
+            Assert.False(UI.Run(Function() Forms.Form1.LeftOnlyToolStripMenuItem.Checked))
+            Assert.False(UI.Run(Function() Forms.Form4.LeftHandOnlyToolStripMenuItem.Checked))
+            UI.Run(Sub() ClickItem(Forms.Form4.RightHandOnlyToolStripMenuItem))
+            Assert.False(UI.Run(Function() Forms.Form1.RightOnlyToolStripMenuItem.Checked))
+        Finally
             ReturnHome()
         End Try
     End Sub
@@ -243,13 +367,16 @@ Public Class Form4Tests
     End Sub
 
     <Fact>
-    Public Sub ReturnGivesTheScoreBackToForm1()
+    Public Sub AudacityWithoutInstallerWarns()
         FullScreen()
-        ReturnHome()
-        Assert.False(UI.Run(Function() Forms.Form4.Visible))
-        Assert.Same(UI.Run(Function() Forms.Form1), UI.Run(Function() Forms.Form1.TabControl3.Parent))
-        Assert.True(UI.Run(Function() Forms.Form1.SplitContainer1.Visible))
-        Assert.Equal(1.0, UI.Run(Function() Forms.Form1.Opacity))
+        Try
+            UI.Run(Sub() Forms.Form4.ToolStripButton14.PerformClick())
+            Assert.Contains("cannot install Audacity", UI.NextMessage())
+            Assert.True(UI.Run(Function() Forms.Form1.AudacitySoundRecorderToolStripMenuItem.Checked))
+        Finally
+            UI.Run(Sub() Forms.Form1.AudacitySoundRecorderToolStripMenuItem.Checked = False)
+            ReturnHome()
+        End Try
     End Sub
 
     <Fact>
@@ -259,7 +386,7 @@ Public Class Form4Tests
         UI.Run(Sub() Forms.Form4.ToolStripButton6.PerformClick())
         Assert.True(UI.Run(Function() f1.IsDisposed))
         Assert.False(UI.Run(Function() Forms.Form3.Visible))
-        Assert.False(UI.Run(Function() Forms.Form4.Visible))
+        Assert.False(UI.Run(Function() Application.OpenForms.OfType(Of WindowsApplication1.Form4).Any()))
     End Sub
 
 End Class
