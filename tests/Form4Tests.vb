@@ -321,7 +321,8 @@ Public Class Form4Tests
                                     Return CType(GetType(WindowsApplication1.Form4).GetField("metronome", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Forms.Form4), Media.SoundPlayer)
                                 End Function)
             Assert.True(UI.Run(Function() Forms.Form4.ToolStripButton8.Checked))
-            Assert.True(UI.Run(Function() player.Stream IsNot Nothing AndAlso player.Stream.Length > 44))
+            ' the player has read the beat of that tempo to play it
+            Assert.True(UI.Run(Function() player.Stream IsNot Nothing AndAlso player.Stream.Length > 44 AndAlso player.Stream.Position = player.Stream.Length))
             UI.Run(Sub() Forms.Form4.ToolStripButton8.PerformClick())
             Assert.False(UI.Run(Function() Forms.Form4.ToolStripButton8.Checked))
         Finally
@@ -335,14 +336,17 @@ Public Class Form4Tests
         FullScreen()
         Try
             UI.Run(Sub() Forms.Form4.ToolStripButton2.PerformClick())
-            UI.Run(Sub() ClickItem(Forms.Form4.LeftHandOnlyToolStripMenuItem))
-            Assert.Equal("Start Position Marker", UI.Run(Function() Forms.Form4.ToolStripButton2.ToolTipText))
-            Assert.True(UI.Run(Function() Forms.Form1.LeftOnlyToolStripMenuItem.Checked))
-            Assert.False(UI.Run(Function() Forms.Form1.RightOnlyToolStripMenuItem.Checked))
+            Assert.Equal("Stop Position Marker", UI.Run(Function() Forms.Form4.ToolStripButton2.ToolTipText))
             UI.Run(Sub() ClickItem(Forms.Form4.RightHandOnlyToolStripMenuItem))
+            Assert.Equal("Start Position Marker", UI.Run(Function() Forms.Form4.ToolStripButton2.ToolTipText))
             Assert.True(UI.Run(Function() Forms.Form1.RightOnlyToolStripMenuItem.Checked))
             Assert.False(UI.Run(Function() Forms.Form1.LeftOnlyToolStripMenuItem.Checked))
-            Assert.False(UI.Run(Function() Forms.Form4.LeftHandOnlyToolStripMenuItem.Checked))
+            UI.Run(Sub() ClickItem(Forms.Form4.LeftHandOnlyToolStripMenuItem))
+            Assert.True(UI.Run(Function() Forms.Form1.LeftOnlyToolStripMenuItem.Checked))
+            Assert.False(UI.Run(Function() Forms.Form1.RightOnlyToolStripMenuItem.Checked))
+            Assert.False(UI.Run(Function() Forms.Form4.RightHandOnlyToolStripMenuItem.Checked))
+            UI.Run(Sub() ClickItem(Forms.Form4.RightHandOnlyToolStripMenuItem))
+            Assert.False(UI.Run(Function() Forms.Form1.LeftOnlyToolStripMenuItem.Checked))
             UI.Run(Sub() ClickItem(Forms.Form4.RightHandOnlyToolStripMenuItem))
             Assert.False(UI.Run(Function() Forms.Form1.RightOnlyToolStripMenuItem.Checked))
         Finally
