@@ -14,7 +14,7 @@ Public Class Form4Tests
     ''' </summary>
     Private Shared Function MakeSheet(pages As Integer) As String
         Const W = 300, H = 400
-        Dim file = Path.Combine(UI.MyDocs(), "sheet" & pages & ".tif")
+        Dim file = Path.Combine(UI.MyDocs(), "sheet" & Guid.NewGuid().ToString("N") & ".tif")
         Using bw As New BinaryWriter(IO.File.Create(file))
             bw.Write(New Byte() {&H49, &H49, 42, 0})
             bw.Write(8)
@@ -208,6 +208,28 @@ Public Class Form4Tests
             ' leaving the button goes back to M
             UI.Run(Sub() GetType(ToolStripItem).GetMethod("OnMouseLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(b, New Object() {EventArgs.Empty}))
             Assert.Equal("M", UI.Run(Function() b.Text))
+        Finally
+            ReturnHome()
+        End Try
+    End Sub
+
+    ''' <summary>User mode is refused on the last page of the Scroll style: the toolbar reads its disabled Next as the last page.</summary>
+    <Fact>
+    Public Sub UserModeIsRefusedOnTheLastPageInScroll()
+        FullScreen()
+        Try
+            UI.Run(Sub() Forms.Form4.AutoScrollToolStripMenuItem4.PerformClick())
+            UI.Run(Sub()
+                       Forms.Form4.ToolStripButtonNext.PerformClick()
+                       Forms.Form4.ToolStripButtonNext.PerformClick()
+                   End Sub)
+            Assert.False(UI.Run(Function() Forms.Form4.ToolStripButtonNext.Enabled))
+            UI.Run(Sub() Forms.Form4.UserToolStripMenuItem.PerformClick())
+            Assert.Contains("Auto Scroll Mode cannot be activated", UI.NextMessage())
+            Assert.Equal("M", UI.Run(Function() Forms.Form4.ToolStripButton4.Text))
+            UI.Run(Sub() Forms.Form4.ToolStripButtonPrevious.PerformClick())
+            UI.Run(Sub() Forms.Form4.UserToolStripMenuItem.PerformClick())
+            Assert.Equal("U", UI.Run(Function() Forms.Form4.ToolStripButton4.Text))
         Finally
             ReturnHome()
         End Try
