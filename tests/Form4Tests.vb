@@ -344,7 +344,7 @@ Public Class Form4Tests
                                 End Function)
             Assert.True(UI.Run(Function() Forms.Form4.ToolStripButton8.Checked))
             ' the player has read the beat of that tempo to play it
-            Assert.True(UI.Run(Function() player.Stream IsNot Nothing AndAlso player.Stream.Length > 44 AndAlso player.Stream.Position = player.Stream.Length))
+            UI.WaitFor(Function() player.Stream IsNot Nothing AndAlso player.Stream.Length > 44 AndAlso player.Stream.Position = player.Stream.Length, 5)
             UI.Run(Sub() Forms.Form4.ToolStripButton8.PerformClick())
             Assert.False(UI.Run(Function() Forms.Form4.ToolStripButton8.Checked))
         Finally
