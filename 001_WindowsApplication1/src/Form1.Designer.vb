@@ -478,6 +478,7 @@ Partial Class Form1
         Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "Form1"
         Me.Text = "Mazurka"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         CType(Me.Player, System.ComponentModel.ISupportInitialize).EndInit()
         Me.MenuStrip1.ResumeLayout(False)
         Me.MenuStrip1.PerformLayout()

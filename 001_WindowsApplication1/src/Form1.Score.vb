@@ -1075,9 +1075,10 @@ Partial Public Class Form1
         Form3.Panel1.Controls.Add(TabControl3)
         ' 1040 wide for one page, 1752 for two (the whole screen when that does not fit).
         Dim w As Integer = If(_Style() <= 1, 1040, Math.Min(1752, scr.Width))
-        Form3.Panel1.Size = New Point(w + If(_Style() <= 1, 2, 0), scr.Height)
-        Form3.Panel1.Location = New Point(Math.Max(0, CInt(Form3.Width / 2 - w / 2)), 0)
-        TabControl3.Location = New Point(0, 0)
+        ' The panel covers Form3 and the score is centred in it, as Form4's style handlers place it.
+        Form3.Panel1.Size = New Point(scr.Width, scr.Height)
+        Form3.Panel1.Location = New Point(0, 0)
+        TabControl3.Location = New Point(Math.Max(0, CInt(Form3.Width / 2 - w / 2)), 0)
         TabControl3.Size = New Point(w, scr.Height)
         TabControl3.TabPages(0).BorderStyle = BorderStyle.FixedSingle
         Form3.Panel1.Visible = True
