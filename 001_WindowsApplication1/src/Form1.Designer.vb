@@ -477,7 +477,7 @@ Partial Class Form1
         Me.Controls.Add(Me.MenuStrip1)
         Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "Form1"
-        Me.Text = "Mazurka"
+        Me.Text = "Music Lessons"
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         CType(Me.Player, System.ComponentModel.ISupportInitialize).EndInit()
         Me.MenuStrip1.ResumeLayout(False)

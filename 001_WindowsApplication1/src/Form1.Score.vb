@@ -934,7 +934,7 @@ Partial Public Class Form1
     Private Sub _MarkerSound()
         If _markerRunning AndAlso Not _markerPaused AndAlso SoundToolStripMenuItem.Checked AndAlso Player.Ctlenabled Then
             Dim bpm As Integer = Math.Max(40, Math.Min(208, _Bpm()))
-            Dim f As String = Path.Combine(Path.GetTempPath(), "Mazurka_MetroBeet" & bpm & ".wav")
+            Dim f As String = Path.Combine(Path.GetTempPath(), "Marker_MetroBeet" & bpm & ".wav")
             If Player.URL <> f Then
                 If Not File.Exists(f) Then
                     Using s As Stream = Global.My.Resources.Resources.ResourceManager.GetStream("MetroBeet" & bpm)

@@ -253,7 +253,7 @@ Partial Class Form3
         Me.Label1.Location = New System.Drawing.Point(400, 360)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(260, 40)
-        Me.Label1.Text = "Mazurka"
+        Me.Label1.Text = "Music Lessons"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label2
