@@ -470,7 +470,7 @@ Partial Class Form1
         '
         'Form1
         '
-        Me.ClientSize = New System.Drawing.Size(1000, 650)
+        Me.ClientSize = New System.Drawing.Size(1280, 760)
         Me.Controls.Add(Me.TabControl3)
         Me.Controls.Add(Me.SplitContainer1)
         Me.Controls.Add(Me.ToolStrip1)
