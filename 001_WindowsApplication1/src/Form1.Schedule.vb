@@ -11,6 +11,8 @@ Partial Public Class Form1
 
     Private Sub Form1_Load_Schedule(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         fontColMC.AddFontFile(ScheduleFontFile)
+        ' The school's name in Dialog1's title is the saved one.
+        logname = My.Settings.Form1_logname
 
         ' The timetable template ships in the program's Schedule folder and is put where Dialog1
         ' copies the day graphs from.
