@@ -173,7 +173,7 @@ Partial Public Class Dialog1
         Dim drewGraph As Boolean = False
         If DataGridView1.DataSource Is graph AndAlso timeBox.Text <> "" Then
             ' The day is already on the grid: only the length changes, and it is set before
-            ' mouseuphandler checks the booking.
+            ' mouseuphandler checks the booking (as Monday to Thursday do, unlike Friday's RadioButton13).
             lengthBox.Text = minutes & "min"
         ElseIf Val(timeBox.Text) <> 0 Then
             ' Show the day's graph scrolled to the start time (four rows an hour, PM from row 48);
