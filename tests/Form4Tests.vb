@@ -73,9 +73,20 @@ Public Class Form4Tests
             .Invoke(item, New Object() {New MouseEventArgs(button, 1, 5, 5, 0)})
     End Sub
 
-    ''' <summary>A click on a menu item as the user makes it: button down, click, button up.</summary>
+    ''' <summary>
+    ''' A click on a menu item as the user makes it: its menus opened, button down, then click and button up, which
+    ''' reach the item only while its menu is still open.
+    ''' </summary>
     Private Shared Sub ClickItem(item As ToolStripItem)
+        Dim menus As New List(Of ToolStripDropDownItem)
+        Dim owner = TryCast(item.OwnerItem, ToolStripDropDownItem)
+        Do While owner IsNot Nothing
+            menus.Insert(0, owner)
+            owner = TryCast(owner.OwnerItem, ToolStripDropDownItem)
+        Loop
+        menus.ForEach(Sub(m) m.ShowDropDown())
         Mouse(item, "MouseDown")
+        If Not item.Owner.Visible Then Exit Sub
         item.PerformClick()
         Mouse(item, "MouseUp")
     End Sub
@@ -371,7 +382,39 @@ Public Class Form4Tests
             Assert.False(UI.Run(Function() Forms.Form1.LeftOnlyToolStripMenuItem.Checked))
             UI.Run(Sub() ClickItem(Forms.Form4.RightHandOnlyToolStripMenuItem))
             Assert.False(UI.Run(Function() Forms.Form1.RightOnlyToolStripMenuItem.Checked))
+            ' switching hands while the marker runs
+            UI.Run(Sub() ClickItem(Forms.Form4.RightHandOnlyToolStripMenuItem))
+            UI.Run(Sub() Forms.Form4.ToolStripButton2.PerformClick())
+            UI.Run(Sub() ClickItem(Forms.Form4.LeftHandOnlyToolStripMenuItem))
+            Assert.Equal("Start Position Marker", UI.Run(Function() Forms.Form4.ToolStripButton2.ToolTipText))
+            Assert.True(UI.Run(Function() Forms.Form1.LeftOnlyToolStripMenuItem.Checked))
+            Assert.False(UI.Run(Function() Forms.Form1.RightOnlyToolStripMenuItem.Checked))
         Finally
+            UI.Run(Sub() Forms.Form1.LeftOnlyToolStripMenuItem.Checked = False)
+            ReturnHome()
+        End Try
+    End Sub
+
+    ''' <summary>The Marker items ticked in Form1 before a lesson show ticked in Form4; the hands exclude each other.</summary>
+    <Fact>
+    Public Sub Form1MarkerItemsTickAndShowInForm4()
+        Dim items = UI.Run(Function() {Forms.Form1.SoundToolStripMenuItem, Forms.Form1.Ticker321ToolStripMenuItem, Forms.Form1.ToolStripMenuItem8, Forms.Form1.RightOnlyToolStripMenuItem, Forms.Form1.LeftOnlyToolStripMenuItem})
+        Try
+            UI.Run(Sub()
+                       Forms.Form1.Show()
+                       For Each i In items
+                           ClickItem(i)
+                       Next
+                   End Sub)
+            Assert.Equal({True, True, True, False, True}, UI.Run(Function() items.Select(Function(i) i.Checked).ToArray()))
+            FullScreen()
+            Assert.Equal({True, True, True, False, True}, UI.Run(Function() {Forms.Form4.PositionMarkerWithSoundToolStripMenuItem, Forms.Form4.BeginWithCountdownToolStripMenuItem, Forms.Form4.IgnoreRepToolStripMenuItem, Forms.Form4.RightHandOnlyToolStripMenuItem, Forms.Form4.LeftHandOnlyToolStripMenuItem}.Select(Function(i) i.Checked).ToArray()))
+        Finally
+            UI.Run(Sub()
+                       For Each i In items
+                           i.Checked = False
+                       Next
+                   End Sub)
             ReturnHome()
         End Try
     End Sub

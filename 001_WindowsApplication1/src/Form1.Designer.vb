@@ -160,16 +160,19 @@ Partial Class Form1
         '
         'SoundToolStripMenuItem
         '
+        Me.SoundToolStripMenuItem.CheckOnClick = True
         Me.SoundToolStripMenuItem.Name = "SoundToolStripMenuItem"
         Me.SoundToolStripMenuItem.Text = "Position Marker with Sound"
         '
         'Ticker321ToolStripMenuItem
         '
+        Me.Ticker321ToolStripMenuItem.CheckOnClick = True
         Me.Ticker321ToolStripMenuItem.Name = "Ticker321ToolStripMenuItem"
         Me.Ticker321ToolStripMenuItem.Text = "Begin with Countdown"
         '
         'ToolStripMenuItem8
         '
+        Me.ToolStripMenuItem8.CheckOnClick = True
         Me.ToolStripMenuItem8.Name = "ToolStripMenuItem8"
         Me.ToolStripMenuItem8.Text = "Ignore Repeats"
         '
@@ -181,11 +184,13 @@ Partial Class Form1
         '
         'RightOnlyToolStripMenuItem
         '
+        Me.RightOnlyToolStripMenuItem.CheckOnClick = True
         Me.RightOnlyToolStripMenuItem.Name = "RightOnlyToolStripMenuItem"
         Me.RightOnlyToolStripMenuItem.Text = "Right Hand Only"
         '
         'LeftOnlyToolStripMenuItem
         '
+        Me.LeftOnlyToolStripMenuItem.CheckOnClick = True
         Me.LeftOnlyToolStripMenuItem.Name = "LeftOnlyToolStripMenuItem"
         Me.LeftOnlyToolStripMenuItem.Text = "Left Hand Only"
         '

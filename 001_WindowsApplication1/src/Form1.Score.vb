@@ -883,6 +883,12 @@ Partial Public Class Form1
         Running_Pause_PosMarker()
     End Sub
 
+    ''' <summary>Right Hand Only and Left Hand Only exclude each other, as Form4's items do.</summary>
+    Private Sub HandOnlyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RightOnlyToolStripMenuItem.Click, LeftOnlyToolStripMenuItem.Click
+        If Not CType(sender, ToolStripMenuItem).Checked Then Exit Sub
+        If sender Is RightOnlyToolStripMenuItem Then LeftOnlyToolStripMenuItem.Checked = False Else RightOnlyToolStripMenuItem.Checked = False
+    End Sub
+
     ''' <summary>The pictures of the page or spread in view, in reading order.</summary>
     Private Function _MarkerPages() As List(Of PictureBox)
         Dim pages As New List(Of PictureBox)

@@ -386,37 +386,38 @@ Partial Public Class Form4
     End Sub
 
     ''' <summary>
-    ''' Left Hand Only and Right Hand Only exclude each other; both unchecked means both hands. A
-    ''' running position marker is stopped before the staff changes, and the other item is cleared.
+    ''' Left Hand Only and Right Hand Only exclude each other; both unchecked means both hands. The
+    ''' other item is cleared when the button goes down.
     ''' </summary>
     Private Sub LeftHandOnlyToolStripMenuItem_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LeftHandOnlyToolStripMenuItem.MouseDown
+        Me.RightHandOnlyToolStripMenuItem.CheckState = CheckState.Unchecked
+    End Sub
+
+    ''' <summary>
+    ''' The click (CheckOnClick) has already toggled the item when the button comes up. A running
+    ''' position marker is stopped then (stopping it on the button down would close the menu before
+    ''' the click), before both items are mirrored onto Form1's Select Staff items as they now stand.
+    ''' </summary>
+    Private Sub LeftHandOnlyToolStripMenuItem_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LeftHandOnlyToolStripMenuItem.MouseUp
         If Me.ToolStripButton2.ToolTipText = "Stop Position Marker" Then
             Me.ToolStripButton2.PerformClick()
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         End If
-        Me.RightHandOnlyToolStripMenuItem.CheckState = CheckState.Unchecked
-    End Sub
-
-    ''' <summary>
-    ''' The click (CheckOnClick) has already toggled the item when the button comes up, so both
-    ''' items are mirrored onto Form1's Select Staff items as they now stand.
-    ''' </summary>
-    Private Sub LeftHandOnlyToolStripMenuItem_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LeftHandOnlyToolStripMenuItem.MouseUp
         Form1.LeftOnlyToolStripMenuItem.CheckState = Me.LeftHandOnlyToolStripMenuItem.CheckState
         Form1.RightOnlyToolStripMenuItem.CheckState = Me.RightHandOnlyToolStripMenuItem.CheckState
     End Sub
 
     Private Sub RightHandOnlyToolStripMenuItem_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RightHandOnlyToolStripMenuItem.MouseDown
+        Me.LeftHandOnlyToolStripMenuItem.CheckState = CheckState.Unchecked
+    End Sub
+
+    Private Sub RightHandOnlyToolStripMenuItem_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RightHandOnlyToolStripMenuItem.MouseUp
         If Me.ToolStripButton2.ToolTipText = "Stop Position Marker" Then
             Me.ToolStripButton2.PerformClick()
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         End If
-        Me.LeftHandOnlyToolStripMenuItem.CheckState = CheckState.Unchecked
-    End Sub
-
-    Private Sub RightHandOnlyToolStripMenuItem_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RightHandOnlyToolStripMenuItem.MouseUp
         Form1.RightOnlyToolStripMenuItem.CheckState = Me.RightHandOnlyToolStripMenuItem.CheckState
         Form1.LeftOnlyToolStripMenuItem.CheckState = Me.LeftHandOnlyToolStripMenuItem.CheckState
     End Sub
