@@ -210,6 +210,18 @@ Public Class WorkShopTests
     End Sub
 
     <Fact>
+    Public Sub ASheetFromTheLibraryTakesItsComposerFromItsFolder()
+        Directory.CreateDirectory(Path.Combine(Files, "SheetMLibrary", "Strauss_Johann"))
+        Dim tiff = MakeTiff(Path.Combine("SheetMLibrary", "Strauss_Johann", "Waltz.tif"))
+        Enter()
+        UI.Post(Sub() Forms.Form5.SheetMusicLibraryToolStripMenuItem.PerformClick())
+        PickFile("Sheet Music Library...", tiff)
+        UI.WaitFor(Function() Forms.Form5.SM_path.Count = 1)
+        Assert.Equal(tiff & ",Waltz,Johann.Strauss", UI.Run(Function() CStr(Tiles(Function() Forms.Form5._PanelF5, "Active_").Single().Tag)))
+        Assert.Empty(UI.Messages)
+    End Sub
+
+    <Fact>
     Public Sub TheSameSheetIsNotAddedTwice()
         Dim tiff = MakeTiff("Nocturne.tif")
         SaveList("myWorkShop.xml", "WorkShop", Sheet("Frederic.Chopin", "Nocturne", tiff))
@@ -329,15 +341,18 @@ Public Class WorkShopTests
         Enter()
         Assert.Equal(2, Tiles(Function() Forms.Form5._PanelF5, "Active_").Count)
 
-        ' right-click the first sheet in the Sheet Music list, then Remove... and Yes (the list is not
-        ' shown: Remove drops the painted list without disposing it, which Mono's finalizer cannot take)
-        UI.Run(Sub()
-                   Forms.Form5.SheetMusicLibraryToolStripMenuItem.Select()
-                   Raise(Tiles(Function() Forms.Form5._PanelF5, "Active_")(0), "OnMouseDown",
-                         New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
-               End Sub)
+        ' open the Sheet Music list, right-click its first sheet, then Remove... and Yes
+        Dim shown = UI.Run(Function()
+                               Dim f5 = Forms.Form5
+                               f5.ToolStripButton3.ShowDropDown()
+                               f5.SheetMusicLibraryToolStripMenuItem.ShowDropDown()
+                               Raise(Tiles(Function() f5._PanelF5, "Active_")(0), "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+                               Return f5.SheetMusicLibraryToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem)().ToList()
+                           End Function)
         PostAnsweredYes(Sub() Forms.Form5.RemoveToolStripMenuItem2.PerformClick())
         UI.WaitFor(Function() Forms.Form5.SM_path.Count = 1)
+        ' Remove drops the painted list without disposing it, which Mono's finalizer cannot take
+        UI.Run(Sub() shown.ForEach(Sub(item) item.Dispose()))
         Assert.Equal("/x/Liebestraum.tif,Liebestraum,Franz.Liszt",
                      UI.Run(Function() CStr(Tiles(Function() Forms.Form5._PanelF5, "Active_").Single().Tag)))
 

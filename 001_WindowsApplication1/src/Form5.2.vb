@@ -349,7 +349,7 @@ Partial Public Class Form5
 
             ' The composer comes from the folder just below any part containing "SheetMLibrary"
             ' (case-sensitive).
-            sarr = Split(file_shtmusic, "\")
+            sarr = file_shtmusic.Split("\"c, "/"c)
             folder_shtmusic = "" 'other filename
             chk = 0
             For k = 0 To sarr.Length - 1

@@ -44,7 +44,7 @@ Partial Public Class Form5
             ' the menus close still see it set.
             Application.DoEvents()
             CMS1_opened = False
-        ElseIf e.Button = Windows.Forms.MouseButtons.Right AndAlso VideoPlayerToolStripMenuItem.Selected = True Then
+        ElseIf e.Button = Windows.Forms.MouseButtons.Right AndAlso VideoPlayerToolStripMenuItem.Pressed = True Then
             VD_allowToclose = False
             _whatselected = (sender.tag)
         End If
@@ -61,7 +61,7 @@ Partial Public Class Form5
             PL_allowToclose = False
             Application.DoEvents()
             CMS2_opened = False
-        ElseIf e.Button = Windows.Forms.MouseButtons.Right AndAlso BackgraundAudioToolStripMenuItem.Selected = True Then
+        ElseIf e.Button = Windows.Forms.MouseButtons.Right AndAlso BackgraundAudioToolStripMenuItem.Pressed = True Then
             PL_allowToclose = False
             _whatselected = sender.tag
         End If
@@ -79,7 +79,7 @@ Partial Public Class Form5
             Application.DoEvents()
             CMS3_opened = False
 
-        ElseIf e.Button = Windows.Forms.MouseButtons.Right AndAlso SheetMusicLibraryToolStripMenuItem.Selected = True Then
+        ElseIf e.Button = Windows.Forms.MouseButtons.Right AndAlso SheetMusicLibraryToolStripMenuItem.Pressed = True Then
             SM_allowToclose = False
 
             ' Only the first Tag field, the path, is kept for the context menu.
