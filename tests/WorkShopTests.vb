@@ -375,6 +375,32 @@ Public Class WorkShopTests
     End Sub
 
     <Fact>
+    Public Sub OpenTheSelectedSheetsOneAfterTheOtherFromTheList()
+        Dim first = MakeTiff("Nocturne.tif"), second = MakeTiff("Waltz.tif")
+        SaveList("myWorkShop.xml", "WorkShop", Sheet("Frederic.Chopin", "Nocturne", first),
+                 Sheet("Franz.Liszt", "Liebestraum", MakeTiff("Liebestraum.tif")), Sheet("Johann.Strauss", "Waltz", second))
+        Enter()
+        UI.Run(Sub()
+                   Dim f5 = Forms.Form5, list = Forms.Form3.DataGridView1
+                   f5.LoadInSeqenceToolStripMenuItem.PerformClick()
+                   list.ClearSelection()
+                   list.Rows(0).Selected = True
+                   list.Rows(2).Selected = True
+                   Assert.Equal({"1", "", "2"}, list.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToArray())
+                   Raise(Forms.Form3.CheckBox1, "OnClick", EventArgs.Empty)
+                   Assert.True(f5.ToolStripButton18.Enabled)
+                   f5.ToolStripButton18.PerformClick()
+                   Assert.Equal(first, Forms.Form1.pathload)
+                   f5.ToolStripButton18.PerformClick()
+                   Assert.Equal(second, Forms.Form1.pathload)
+               End Sub)
+        UI.Post(Sub() Forms.Form5.ToolStripButton18.PerformClick())
+        Assert.Contains("no more works to be open", UI.NextMessage())
+        UI.Run(Sub() Raise(Forms.Form3.CheckBox1, "OnClick", EventArgs.Empty))
+        Assert.False(UI.Run(Function() Forms.Form5.ToolStripButton18.Enabled))
+    End Sub
+
+    <Fact>
     Public Sub SwitchAnOpenSheetToDoublePageTabs()
         Dim tiff = MakeTiff("Nocturne.tif")
         SaveList("myWorkShop.xml", "WorkShop", Sheet("Frederic.Chopin", "Nocturne", tiff))

@@ -37,4 +37,25 @@ Public Class Form3
         Panel2.Hide()
     End Sub
 
+    ' The selected rows of a list are numbered "1", "2", … in its No. column, top to bottom; the others
+    ' are cleared. Form5's "Open Next from List" opens them in that order.
+    Private Sub DataGridView_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGridView1.SelectionChanged, DataGridView2.SelectionChanged, DataGridView3.SelectionChanged
+        Dim n As Integer = 0
+        For Each row As DataGridViewRow In CType(sender, DataGridView).Rows
+            If row.Selected Then n += 1
+            row.Cells(0).Value = If(row.Selected, n.ToString, "")
+        Next
+    End Sub
+
+    ' A ticked box lets "Open Next from List" open the next row of that list: the button's tooltip names
+    ' the ticked lists, and with no box ticked the button is disabled again.
+    Private Sub CheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged, CheckBox2.CheckedChanged, CheckBox3.CheckedChanged
+        Dim lists As New List(Of String)
+        If CheckBox1.Checked Then lists.Add("Sheet Music")
+        If CheckBox2.Checked Then lists.Add("Playlist")
+        If CheckBox3.Checked Then lists.Add("Videolist")
+        Form5.ToolStripButton18.Enabled = lists.Count > 0
+        Form5.ToolStripButton18.ToolTipText = "Open Next from List" & If(lists.Count > 0, ": " & String.Join(", ", lists), "")
+    End Sub
+
 End Class
