@@ -1,6 +1,7 @@
 ' Stand-in for the Windows Media Player ActiveX control (AxWMPLib / WMPLib interop): it keeps the
 ' player's URL and play state and raises PlayStateChange, but decodes no media; it paints only its
-' background and the name of the loaded file.
+' background and the name of the loaded file. A WAV file's duration is read from its header, and the
+' position follows the clock while the player is Playing.
 
 Namespace WMPLib
 
@@ -32,9 +33,30 @@ Namespace WMPLib
             Return ""
         End Function
 
+        ' A WAV file's length in seconds from its header: the data chunk's size over the byte rate of
+        ' its fmt chunk. Any other file, or one that can't be read, gives 0.
         Public ReadOnly Property duration As Double
             Get
-                Return 0
+                Try
+                    Using r As New IO.BinaryReader(IO.File.OpenRead(_player.URL))
+                        If Not Text.Encoding.ASCII.GetString(r.ReadBytes(12)) Like "RIFF????WAVE" Then Return 0
+                        Dim byteRate As Integer = 0
+                        Do
+                            Dim id As String = Text.Encoding.ASCII.GetString(r.ReadBytes(4))
+                            Dim size As Integer = r.ReadInt32()
+                            If id = "data" Then Return If(byteRate > 0, size / byteRate, 0)
+                            If id = "fmt " Then
+                                r.ReadBytes(8)
+                                byteRate = r.ReadInt32()
+                                size -= 12
+                            End If
+                            ' chunks are padded to an even size
+                            r.BaseStream.Seek(size + (size And 1), IO.SeekOrigin.Current)
+                        Loop
+                    End Using
+                Catch
+                    Return 0
+                End Try
             End Get
         End Property
     End Class
@@ -59,7 +81,24 @@ Namespace WMPLib
             _player = player
         End Sub
 
+        ' Seconds from the start: the position set last, plus the time spent Playing since then.
+        Private ReadOnly _clock As New Diagnostics.Stopwatch()
+        Private _from As Double
+
         Public Property currentPosition As Double
+            Get
+                Return _from + _clock.Elapsed.TotalSeconds
+            End Get
+            Set(value As Double)
+                _from = value
+                If _clock.IsRunning Then _clock.Restart() Else _clock.Reset()
+            End Set
+        End Property
+
+        ' The clock runs while the player is Playing and holds the position in any other state.
+        Friend Sub Follow(state As WMPPlayState)
+            If state = WMPPlayState.wmppsPlaying Then _clock.Start() Else _clock.Stop()
+        End Sub
 
         Public Sub play()
             If _player.URL <> "" Then _player.SetState(WMPPlayState.wmppsPlaying)
@@ -70,8 +109,8 @@ Namespace WMPLib
         End Sub
 
         Public Sub [stop]()
-            currentPosition = 0
             If _player.URL <> "" Then _player.SetState(WMPPlayState.wmppsStopped)
+            currentPosition = 0
         End Sub
     End Class
 
@@ -124,21 +163,22 @@ Namespace AxWMPLib
             End Get
             Set(value As String)
                 _url = If(value, "")
-                Ctlcontrols.currentPosition = 0
                 SetState(If(_url = "", WMPLib.WMPPlayState.wmppsUndefined, WMPLib.WMPPlayState.wmppsReady))
+                Ctlcontrols.currentPosition = 0
                 Invalidate()
             End Set
         End Property
 
         ' Stops playback; a loaded file stays loaded and ready to be played again.
         Public Sub close()
-            Ctlcontrols.currentPosition = 0
             SetState(If(_url = "", WMPLib.WMPPlayState.wmppsUndefined, WMPLib.WMPPlayState.wmppsReady))
+            Ctlcontrols.currentPosition = 0
         End Sub
 
         Friend Sub SetState(state As WMPLib.WMPPlayState)
             If state = _state Then Return
             _state = state
+            Ctlcontrols.Follow(state)
             RaiseEvent PlayStateChange(Me, New _WMPOCXEvents_PlayStateChangeEvent(CInt(state)))
         End Sub
 
