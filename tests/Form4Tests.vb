@@ -384,8 +384,12 @@ Public Class Form4Tests
             UI.WaitFor(Function() Forms.Dialog1.Visible)
             Assert.Equal(1, UI.Run(Function() Forms.Form1._iconclick))
             Assert.Contains("reference only", UI.Run(Function() Forms.Dialog1.Text))
-            UI.Run(Sub() Forms.Dialog1.Close())
-            UI.WaitFor(Function() Not Forms.Dialog1.Visible)
+            ' Close ends the dialog; the toolbar takes clicks again and Return leaves full screen
+            Dim d = UI.Run(Function() Forms.Dialog1)
+            UI.Run(Sub() d.Button11.PerformClick())
+            UI.WaitFor(Function() UI.PostedDone() AndAlso d.IsDisposed AndAlso Forms.Form4.Enabled, 10)
+            ReturnHome()
+            Assert.False(UI.Run(Function() Application.OpenForms.OfType(Of WindowsApplication1.Form4).Any()))
         Finally
             UI.Run(Sub() Forms.Form1._iconclick = 0)
             ReturnHome()

@@ -112,7 +112,9 @@ Partial Public Class Dialog1
         Else : End If
         Form1._iconclick = 0
         Button4.Enabled = True
-        Me.Dispose()
+        ' Disposed once the modal loop of ShowDialog (Form4, Form5) has ended; disposed inside it,
+        ' Mono never ends the loop and the toolbar under it stays disabled.
+        Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
 
     End Sub
 
@@ -127,7 +129,7 @@ Partial Public Class Dialog1
         Button4.Enabled = True
         ' Unlike Dialog1_Close, closing through Button11 also resets SplashScreen1.goinback.
         SplashScreen1.goinback = 0
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 
