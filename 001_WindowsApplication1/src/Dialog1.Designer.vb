@@ -964,7 +964,7 @@ Partial Class Dialog1
         Me.GroupBox8.Controls.Add(Me.Button40)
         Me.GroupBox8.Location = New System.Drawing.Point(2, 96)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(454, 461)
+        Me.GroupBox8.Size = New System.Drawing.Size(454, 361)
         Me.GroupBox8.TabIndex = 80
         Me.GroupBox8.TabStop = False
         Me.GroupBox8.Text = "24Hr. Daily Graph"
@@ -982,7 +982,7 @@ Partial Class Dialog1
         Me.DataGridView1.ReadOnly = True
         Me.DataGridView1.RowHeadersVisible = False
         Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.DataGridView1.Size = New System.Drawing.Size(442, 411)
+        Me.DataGridView1.Size = New System.Drawing.Size(442, 311)
         Me.DataGridView1.TabIndex = 81
         '
         'Label33
@@ -993,14 +993,14 @@ Partial Class Dialog1
         Me.Label33.ForeColor = System.Drawing.Color.LightGray
         Me.Label33.Location = New System.Drawing.Point(6, 19)
         Me.Label33.Name = "Label33"
-        Me.Label33.Size = New System.Drawing.Size(442, 411)
+        Me.Label33.Size = New System.Drawing.Size(442, 311)
         Me.Label33.TabIndex = 82
         Me.Label33.Text = "24Hr. Daily Graph"
         Me.Label33.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Button40
         '
-        Me.Button40.Location = New System.Drawing.Point(6, 433)
+        Me.Button40.Location = New System.Drawing.Point(6, 333)
         Me.Button40.Name = "Button40"
         Me.Button40.Size = New System.Drawing.Size(75, 23)
         Me.Button40.TabIndex = 83
