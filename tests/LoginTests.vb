@@ -33,8 +33,22 @@ Public Class LoginTests
         Enter("teacher01", "wrongpass")
         Assert.Contains("An error occurred", UI.NextMessage())
         Assert.Contains("Invalid Sing In", UI.NextMessage())
+        Assert.True(UI.Run(Function() Forms.LoginForm1.Visible)) ' refused: still open, not signed in
+        Assert.False(UI.Run(Function() Forms.Form1.PrivateToolStripButton.Visible))
         Enter("teacher01", "secret123")
         UI.WaitFor(Function() UI.PostedDone())
+        Assert.True(UI.Run(Function() Forms.Form1.PrivateToolStripButton.Visible))
+
+        ' a second account in the same session starts from empty fields
+        UI.Run(Sub() Forms.Form1.PrivateToolStripButton.Visible = False)
+        UI.Post(Sub() Forms.Form1.SignInToolStripButton.PerformClick())
+        UI.WaitFor(Function() Forms.LoginForm1.Visible)
+        UI.Run(Sub() Forms.LoginForm1.CheckBox1.Checked = True)
+        Enter("teacher02", "secret456")
+        Assert.Equal("...conform your password.", UI.Run(Function() Forms.LoginForm1.PasswordLabel.Text))
+        Enter("teacher02", "secret456")
+        UI.WaitFor(Function() UI.PostedDone())
+        Assert.Equal(2, Directory.GetFiles(logs, "*.xml").Length)
         Assert.True(UI.Run(Function() Forms.Form1.PrivateToolStripButton.Visible))
     End Sub
 

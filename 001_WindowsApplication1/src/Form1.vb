@@ -62,6 +62,7 @@ Public Class Form1
 
     Private Sub SignInToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SignInToolStripButton.Click
         LoginForm1.ShowDialog(Me)
+        LoginForm1.Dispose() ' the next Sign In opens a fresh LoginForm1, its fields empty
     End Sub
 
 End Class
