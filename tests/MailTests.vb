@@ -28,7 +28,7 @@ Public Class MailTests
                    all.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
                    all.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
                End Sub)
-        UI.WaitFor(Function() Forms.MailPage.ListBox1.Items.Count > 0)
+        UI.WaitFor(Function() Forms.MailPage.ListBox1.Items.Contains(Path.GetFileName(file)))
     End Sub
 
     Private Shared Function Descendants(c As Control) As List(Of Control)
@@ -73,14 +73,17 @@ Public Class MailTests
     Public Sub SendWithAttachmentAndRememberTheLogin()
         Dim folder = Path.Combine(Path.GetTempPath(), "mail-" & Guid.NewGuid().ToString("N"))
         Dim plan = Path.Combine(UI.MyDocs(), "plan.txt")
+        Dim sheet = Path.Combine(UI.MyDocs(), "sheet.pdf")
         Dim credentials = Path.Combine(UI.MyDocs(), "Mazurka", "User", "Logs", "Credentials.xml")
-        File.WriteAllText(plan, "Scales: C major, A minor")
+        File.WriteAllText(plan, "Scales: C major, A minor" & vbLf & "Arpeggios" & vbLf)
+        File.WriteAllBytes(sheet, Enumerable.Range(0, 1024).Select(Function(i) CByte(i Mod 256)).ToArray())
         Dim server As New SmtpServer.Server(New X509Certificate2(CertFile, ""), folder)
         server.Start()
         Try
             UI.Messages.Clear()
             Compose("student@example.com")
             Attach(plan)
+            Attach(sheet)
             Dim login = SendAs("teacher@gmail.com", "secret123", remember:=True)
             Assert.Equal("Your mail has been send...", UI.NextMessage(30))
             Assert.True(login.WaitOne(10000))
@@ -89,7 +92,8 @@ Public Class MailTests
             Assert.Contains("To: student@example.com", File.ReadAllText(Path.Combine(received, "envelope.txt")))
             Assert.Contains("Subject: Lesson plan", File.ReadAllText(Path.Combine(received, "message.eml")))
             Assert.Equal("See the plan for Monday.", File.ReadAllText(Path.Combine(received, "body.txt")).TrimEnd())
-            Assert.Equal("Scales: C major, A minor", File.ReadAllText(Path.Combine(received, "plan.txt")).TrimEnd())
+            Assert.Equal(File.ReadAllBytes(plan), File.ReadAllBytes(Path.Combine(received, "plan.txt")))
+            Assert.Equal(File.ReadAllBytes(sheet), File.ReadAllBytes(Path.Combine(received, "sheet.pdf")))
 
             ' the next sign-in is filled in from Logs\Credentials.xml
             Assert.True(File.Exists(credentials))
@@ -99,7 +103,7 @@ Public Class MailTests
         Finally
             server.Stop()
             CloseAll()
-            File.Delete(credentials) : File.Delete(plan)
+            File.Delete(credentials) : File.Delete(plan) : File.Delete(sheet)
             Directory.Delete(folder, True)
         End Try
     End Sub

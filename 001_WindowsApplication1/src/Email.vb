@@ -64,7 +64,7 @@ Public Class EMail
         If MailPage.fileatt.Count > 0 Then
             For i As Integer = 0 To MailPage.fileatt.Count - 1 ' To attach a file to an e-mail we need to use following class...
                 Dim attachment As New System.Net.Mail.Attachment(MailPage.fileatt.Item(i))
-                attachment.TransferEncoding = System.Net.Mime.TransferEncoding.QuotedPrintable
+                attachment.TransferEncoding = System.Net.Mime.TransferEncoding.Base64
                 mail.Attachments.Add(attachment)
             Next
         End If
