@@ -120,13 +120,33 @@ Public Class MailTests
 
     <Fact>
     Public Sub SignInFailsWhenTheServerIsNotReached()
-        UI.Messages.Clear()
-        Compose("student@example.com")
-        Dim login = SendAs("teacher@gmail.com", "secret123", remember:=True)
-        Assert.Contains("Invalid Login credentials", UI.NextMessage(30))
-        Assert.True(login.WaitOne(10000))
-        Assert.False(File.Exists(Path.Combine(UI.MyDocs(), "Mazurka", "User", "Logs", "Credentials.xml")))
-        CloseAll()
+        Dim folder = Path.Combine(Path.GetTempPath(), "mail-" & Guid.NewGuid().ToString("N"))
+        Dim plan = Path.Combine(UI.MyDocs(), "plan.txt")
+        File.WriteAllText(plan, "Scales: C major, A minor")
+        Dim server As New SmtpServer.Server(New X509Certificate2(CertFile, ""), folder)
+        Try
+            UI.Messages.Clear()
+            Compose("student@example.com")
+            Attach(plan)
+            Dim login = SendAs("teacher@gmail.com", "secret123", remember:=True)
+            Assert.Contains("Invalid Login credentials", UI.NextMessage(30))
+            Assert.True(login.WaitOne(10000))
+            Assert.False(File.Exists(Path.Combine(UI.MyDocs(), "Mazurka", "User", "Logs", "Credentials.xml")))
+
+            ' Login again in the same window once the server is reached: one recipient, one copy of the attachment
+            server.Start()
+            login = SendAs("teacher@gmail.com", "secret123")
+            Assert.Equal("Your mail has been send...", UI.NextMessage(30))
+            Assert.True(login.WaitOne(10000))
+            Dim received = Directory.GetDirectories(folder).Single()
+            Assert.Contains("To: student@example.com" & vbCrLf, File.ReadAllText(Path.Combine(received, "envelope.txt")))
+            Assert.Single(Text.RegularExpressions.Regex.Matches(File.ReadAllText(Path.Combine(received, "message.eml")), "filename=""?plan\.txt"))
+        Finally
+            server.Stop()
+            CloseAll()
+            File.Delete(plan)
+            If Directory.Exists(folder) Then Directory.Delete(folder, True)
+        End Try
     End Sub
 
 End Class

@@ -52,6 +52,7 @@ Public Class EMail
     End Sub
     Private Sub SendMailUsingGoogle()
         Me.Cursor = Cursors.WaitCursor
+        mail = New MailMessage() ' each send carries MailPage's message once
         Try
             mail.Subject = MailPage.TextBox3.Text ' Subject...
             mail.To.Add(MailPage.TextBox1.Text)
