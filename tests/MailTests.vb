@@ -21,23 +21,10 @@ Public Class MailTests
     ''' <summary>Picks a file in the Attach... dialog (Mono's file dialog: the file name box and Open).</summary>
     Private Shared Sub Attach(file As String)
         UI.Post(Sub() Forms.MailPage.Button1.PerformClick())
-        Dim dialog = Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = "Attach...")
-        UI.WaitFor(Function() dialog() IsNot Nothing)
-        UI.Run(Sub()
-                   Dim all = Descendants(dialog())
-                   all.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
-                   all.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
-               End Sub)
+        UI.WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Text = "Attach..."))
+        UI.PressOpen(UI.Run(Function() Forms.MailPage.OpenFileDialog1), file)
         UI.WaitFor(Function() Forms.MailPage.ListBox1.Items.Contains(Path.GetFileName(file)))
     End Sub
-
-    Private Shared Function Descendants(c As Control) As List(Of Control)
-        Dim all As New List(Of Control)
-        For Each child As Control In c.Controls
-            all.Add(child) : all.AddRange(Descendants(child))
-        Next
-        Return all
-    End Function
 
     ''' <summary>
     ''' Presses Send on MailPage, signs in on EMail and presses Login, whose message box the UI timer closes; the returned

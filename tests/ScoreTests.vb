@@ -45,11 +45,7 @@ Public Class ScoreTests
         UI.Run(Sub() Forms.Form1.Show())
         UI.Post(Sub() Forms.Form1.OpenToolStripMenuItem.PerformClick())
         UI.WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType().FullName.Contains("DialogForm")))
-        UI.Run(Sub()
-                   Dim dlg = Application.OpenForms.Cast(Of Form).First(Function(f) f.GetType().FullName.Contains("DialogForm"))
-                   dlg.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = file
-                   dlg.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
-               End Sub)
+        UI.PressOpen(UI.Run(Function() Forms.Form1.OpenFileDialog1), file)
         UI.WaitFor(Function() Forms.Form1.pathload = file)
     End Sub
 

@@ -89,6 +89,23 @@ Public Module UI
         Loop
     End Sub
 
+    ''' <summary>
+    ''' Types the file name into the shown file dialog and presses Open. Mono's dialog makes thumbnails of the images in
+    ''' its folder on a thread that waits for the UI thread while it holds a lock that Open takes: pressed at once, as a
+    ''' test does, Open deadlocks. So the thumbnails are stopped first, from this thread.
+    ''' </summary>
+    Public Sub PressOpen(dialog As FileDialog, file As String)
+        Const flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Dim field = Function(name As String) GetType(FileDialog).GetField(name, flags).GetValue(dialog)
+        Dim view = field("mwfFileView")
+        view.GetType().GetMethod("StopThumbnailCreation", flags).Invoke(view, Nothing)
+        Thread.Sleep(100)
+        Run(Sub()
+                CType(field("fileNameComboBox"), ComboBox).Text = file
+                CType(field("openSaveButton"), Button).PerformClick()
+            End Sub)
+    End Sub
+
     ''' <summary>The last message box text, waiting for it to be shown.</summary>
     Public Function NextMessage(Optional seconds As Integer = 30) As String
         Dim limit = DateTime.Now.AddSeconds(seconds)

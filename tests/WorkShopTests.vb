@@ -98,12 +98,7 @@ Public Class WorkShopTests
     ''' <summary>Waits for the program's file dialog with that title and opens the file in it.</summary>
     Private Shared Sub PickFile(title As String, file As String)
         UI.WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Visible AndAlso f.Text = title))
-        UI.Run(Sub()
-                   Dim d As FileDialog = Forms.Form1.OpenFileDialog1
-                   Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
-                   CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(d), ComboBox).Text = file
-                   CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(d), Button).PerformClick()
-               End Sub)
+        UI.PressOpen(UI.Run(Function() Forms.Form1.OpenFileDialog1), file)
     End Sub
 
     ''' <summary>Answers Yes to the message box that the step opens, before the UI module's timer closes it.</summary>
