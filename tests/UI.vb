@@ -92,14 +92,14 @@ Public Module UI
     ''' <summary>
     ''' Types the file name into the shown file dialog and presses Open. Mono's dialog makes thumbnails of the images in
     ''' its folder on a thread that waits for the UI thread while it holds a lock that Open takes: pressed at once, as a
-    ''' test does, Open deadlocks. So the thumbnails are stopped first, from this thread.
+    ''' test does, Open deadlocks. So the thumbnails are stopped first, from this thread; stopping also lets the view
+    ''' forget its thumbnail maker, so Open finds none to stop and takes no lock.
     ''' </summary>
     Public Sub PressOpen(dialog As FileDialog, file As String)
         Const flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
         Dim field = Function(name As String) GetType(FileDialog).GetField(name, flags).GetValue(dialog)
         Dim view = field("mwfFileView")
         view.GetType().GetMethod("StopThumbnailCreation", flags).Invoke(view, Nothing)
-        Thread.Sleep(100)
         Run(Sub()
                 CType(field("fileNameComboBox"), ComboBox).Text = file
                 CType(field("openSaveButton"), Button).PerformClick()
