@@ -393,12 +393,16 @@ Partial Public Class Form4
         Me.RightHandOnlyToolStripMenuItem.CheckState = CheckState.Unchecked
     End Sub
 
+    Private Sub RightHandOnlyToolStripMenuItem_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RightHandOnlyToolStripMenuItem.MouseDown
+        Me.LeftHandOnlyToolStripMenuItem.CheckState = CheckState.Unchecked
+    End Sub
+
     ''' <summary>
     ''' The click (CheckOnClick) has already toggled the item when the button comes up. A running
     ''' position marker is stopped then (stopping it on the button down would close the menu before
     ''' the click), before both items are mirrored onto Form1's Select Staff items as they now stand.
     ''' </summary>
-    Private Sub LeftHandOnlyToolStripMenuItem_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LeftHandOnlyToolStripMenuItem.MouseUp
+    Private Sub HandOnlyToolStripMenuItem_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LeftHandOnlyToolStripMenuItem.MouseUp, RightHandOnlyToolStripMenuItem.MouseUp
         If Me.ToolStripButton2.ToolTipText = "Stop Position Marker" Then
             Me.ToolStripButton2.PerformClick()
             Application.DoEvents()
@@ -406,20 +410,6 @@ Partial Public Class Form4
         End If
         Form1.LeftOnlyToolStripMenuItem.CheckState = Me.LeftHandOnlyToolStripMenuItem.CheckState
         Form1.RightOnlyToolStripMenuItem.CheckState = Me.RightHandOnlyToolStripMenuItem.CheckState
-    End Sub
-
-    Private Sub RightHandOnlyToolStripMenuItem_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RightHandOnlyToolStripMenuItem.MouseDown
-        Me.LeftHandOnlyToolStripMenuItem.CheckState = CheckState.Unchecked
-    End Sub
-
-    Private Sub RightHandOnlyToolStripMenuItem_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RightHandOnlyToolStripMenuItem.MouseUp
-        If Me.ToolStripButton2.ToolTipText = "Stop Position Marker" Then
-            Me.ToolStripButton2.PerformClick()
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        End If
-        Form1.RightOnlyToolStripMenuItem.CheckState = Me.RightHandOnlyToolStripMenuItem.CheckState
-        Form1.LeftOnlyToolStripMenuItem.CheckState = Me.LeftHandOnlyToolStripMenuItem.CheckState
     End Sub
 
 End Class
