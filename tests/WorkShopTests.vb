@@ -171,6 +171,8 @@ Public Class WorkShopTests
         Dim tile = Tiles(Function() Forms.Form5._PanelF5, "Active_").Single()
         Assert.Equal(tiff & ",Nocturne,Frederic.Chopin", UI.Run(Function() CStr(tile.Tag)))
         Assert.True(UI.Run(Function() Forms.Form5.BackgraundAudioToolStripMenuItem.Enabled))
+        ' and its row is in Open from List's sheet list
+        Assert.Equal({"", "Frederic.Chopin", "Nocturne", tiff}, UI.Run(Function() Forms.Form3.DataGridView1.Rows.Cast(Of DataGridViewRow).Single().Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)).ToArray()))
 
         UI.Run(Sub() Raise(tile, "OnDoubleClick", EventArgs.Empty))
         UI.Run(Sub()

@@ -398,6 +398,7 @@ Partial Public Class Form5
             SM_title.Insert(SM_title.Count, lablabel)
             SM_path.Insert(SM_path.Count, pathtag)
             _LoadSheetMusic()
+            Form3.DataGridView1.Rows.Add("", comppicture, lablabel, pathtag)
             artist = folder_shtmusic
             title = System.IO.Path.GetFileNameWithoutExtension(file_shtmusic)
             pathtofile = file_shtmusic
