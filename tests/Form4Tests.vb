@@ -44,10 +44,7 @@ Public Class Form4Tests
                    Forms.Form1.Show()
                    Forms.Form1.SingleTabsStyleToolStripMenuItem1.PerformClick()
                End Sub)
-        UI.Post(Sub() Forms.Form1.OpenToolStripMenuItem.PerformClick())
-        UI.WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType().FullName.Contains("DialogForm")))
-        UI.PressOpen(UI.Run(Function() Forms.Form1.OpenFileDialog1), sheet)
-        UI.WaitFor(Function() Forms.Form1.pathload = sheet)
+        ScoreTests.OpenThroughMenu(sheet)
         UI.Run(Sub() Forms.Form1.FullScreenToolStripButton.PerformClick())
         UI.WaitFor(Function() Forms.Form4.Visible)
     End Sub

@@ -11,16 +11,21 @@ Public Class LoginTests
                End Sub)
     End Sub
 
+    ''' <summary>Opens Sign In, ticks a new account and enters the name and the password twice (the second time to confirm).</summary>
+    Private Shared Sub CreateAccount(user As String, password As String)
+        UI.Post(Sub() Forms.Form1.SignInToolStripButton.PerformClick())
+        UI.WaitFor(Function() Forms.LoginForm1.Visible)
+        UI.Run(Sub() Forms.LoginForm1.CheckBox1.Checked = True)
+        Enter(user, password)
+        Assert.Equal("...conform your password.", UI.Run(Function() Forms.LoginForm1.PasswordLabel.Text))
+        Enter(user, password)
+    End Sub
+
     <Fact>
     Public Sub CreateAccountThenSignIn()
         UI.Messages.Clear()
         UI.Run(Sub() Forms.Form1.Show())
-        UI.Post(Sub() Forms.Form1.SignInToolStripButton.PerformClick())
-        UI.WaitFor(Function() Forms.LoginForm1.Visible)
-        UI.Run(Sub() Forms.LoginForm1.CheckBox1.Checked = True)
-        Enter("teacher01", "secret123")
-        Assert.Equal("...conform your password.", UI.Run(Function() Forms.LoginForm1.PasswordLabel.Text))
-        Enter("teacher01", "secret123")
+        CreateAccount("teacher01", "secret123")
         Dim logs = Path.Combine(UI.MyDocs(), "Mazurka", "User", "Logs")
         Assert.Single(Directory.GetFiles(logs, "*.xml"))
         UI.WaitFor(Function() UI.PostedDone())
@@ -41,12 +46,7 @@ Public Class LoginTests
 
         ' a second account in the same session starts from empty fields
         UI.Run(Sub() Forms.Form1.PrivateToolStripButton.Visible = False)
-        UI.Post(Sub() Forms.Form1.SignInToolStripButton.PerformClick())
-        UI.WaitFor(Function() Forms.LoginForm1.Visible)
-        UI.Run(Sub() Forms.LoginForm1.CheckBox1.Checked = True)
-        Enter("teacher02", "secret456")
-        Assert.Equal("...conform your password.", UI.Run(Function() Forms.LoginForm1.PasswordLabel.Text))
-        Enter("teacher02", "secret456")
+        CreateAccount("teacher02", "secret456")
         UI.WaitFor(Function() UI.PostedDone())
         Assert.Equal(2, Directory.GetFiles(logs, "*.xml").Length)
         Assert.True(UI.Run(Function() Forms.Form1.PrivateToolStripButton.Visible))

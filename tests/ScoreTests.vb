@@ -41,7 +41,7 @@ Public Class ScoreTests
     End Function
 
     ''' <summary>Opens the file through File > Open and the open dialog, as a user does.</summary>
-    Private Shared Sub OpenThroughMenu(file As String)
+    Friend Shared Sub OpenThroughMenu(file As String)
         UI.Run(Sub() Forms.Form1.Show())
         UI.Post(Sub() Forms.Form1.OpenToolStripMenuItem.PerformClick())
         UI.WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType().FullName.Contains("DialogForm")))
