@@ -174,6 +174,7 @@ Public Class WorkShopTests
         ' and its row is in Open from List's sheet list
         Assert.Equal({"", "Frederic.Chopin", "Nocturne", tiff}, UI.Run(Function() Forms.Form3.DataGridView1.Rows.Cast(Of DataGridViewRow).Single().Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)).ToArray()))
 
+        MenuStaysOpenOverItsTile(Function() Forms.Form5.SheetMusicLibraryToolStripMenuItem, tile)
         UI.Run(Sub() Raise(tile, "OnDoubleClick", EventArgs.Empty))
         UI.Run(Sub()
                    Dim f1 = Forms.Form1
@@ -244,6 +245,7 @@ Public Class WorkShopTests
         Assert.Equal("Spring Song", UI.Run(Function() Forms.Form5.PL_title(0)))
         Assert.Equal(song, UI.Run(Function() CStr(Forms.Form3.DataGridView2.Rows(0).Cells(4).Value)))
         Dim tile = Tiles(Function() Forms.Form5._PanelF6, "Real_").Single()
+        MenuStaysOpenOverItsTile(Function() Forms.Form5.BackgraundAudioToolStripMenuItem, tile)
 
         UI.Run(Sub() Raise(tile, "OnDoubleClick", EventArgs.Empty))
         UI.Run(Sub()
@@ -280,12 +282,33 @@ Public Class WorkShopTests
         Assert.Equal(video, UI.Run(Function() CStr(Forms.Form3.DataGridView3.Rows(0).Cells(4).Value)))
         Dim tile = Tiles(Function() Forms.Form5._PanelF7, "Real_").Single()
         Assert.Equal(video, UI.Run(Function() CStr(tile.Tag)))
+        MenuStaysOpenOverItsTile(Function() Forms.Form5.VideoPlayerToolStripMenuItem, tile)
         UI.Run(Sub() Raise(tile, "OnDoubleClick", EventArgs.Empty))
         UI.Run(Sub()
                    Assert.True(Forms.Form6.Visible)
                    Assert.Same(Forms.Form3, Forms.Form6.Owner)
                    Assert.Equal(video, Forms.Form6._PlayerF6.URL)
                    Assert.Equal("Lesson One", Forms.Form1.text8)
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A tile's menu, left for the tile again (near its top), stays open, with the toolbar where it stands;
+    ''' closing it then closes the drop-downs.
+    ''' </summary>
+    Private Shared Sub MenuStaysOpenOverItsTile(item As Func(Of ToolStripMenuItem), tile As PictureBox)
+        UI.Run(Sub()
+                   Forms.Form5.ToolStripButton3.ShowDropDown()
+                   item().ShowDropDown()
+                   ' the user scrolls the tile into the panel's one-tile view
+                   CType(tile.Parent, Panel).ScrollControlIntoView(tile)
+                   tile.ContextMenuStrip.Show(tile, New Point(80, 100))
+                   Cursor.Position = tile.PointToScreen(New Point(80, 10))
+                   Raise(tile, "OnMouseLeave", EventArgs.Empty)
+                   Raise(tile.ContextMenuStrip, "OnLeave", EventArgs.Empty)
+                   Assert.True(tile.ContextMenuStrip.Visible)
+                   tile.ContextMenuStrip.Close()
+                   Assert.False(item().DropDown.Visible)
                End Sub)
     End Sub
 

@@ -370,11 +370,12 @@ Partial Public Class Form5
         Dim y As Integer = Cursor.Position.Y
 
 
-        ' These are fixed screen coordinates, not client ones: 785 - 624 = 161 px, about one tile
-        ' width. The menu survives a Leave only when the cursor is inside this band and between
-        ' VDcheckTop and VDcheckBottom, which the last tile MouseLeave recorded. Before any
-        ' MouseLeave both bounds are 0, so every Leave closes the menu.
-        If 624 < x AndAlso x < 785 Then
+        ' The band is the video panel's width on screen, wherever the form stands. The menu
+        ' survives a Leave only when the cursor is inside this band and between VDcheckTop and
+        ' VDcheckBottom, which the last tile MouseLeave recorded. Before any MouseLeave both bounds
+        ' are 0, so every Leave closes the menu.
+        Dim PanelX As Integer = _PanelF7.PointToScreen(New Point(0, 0)).X
+        If PanelX < x AndAlso x < PanelX + _PanelF7.Width Then
             If VDcheckTop < y AndAlso y < VDcheckBottom Then
             Else
                 VD_hover = 0
@@ -393,7 +394,8 @@ Partial Public Class Form5
         Dim y As Integer = Cursor.Position.Y
 
 
-        If 624 < x AndAlso x < 785 Then
+        Dim PanelX As Integer = _PanelF6.PointToScreen(New Point(0, 0)).X
+        If PanelX < x AndAlso x < PanelX + _PanelF6.Width Then
             If PLcheckTop < y AndAlso y < PLcheckBottom Then
             Else
                 PL_hover = 0
@@ -410,7 +412,8 @@ Partial Public Class Form5
         Dim y As Integer = Cursor.Position.Y
 
 
-        If 624 < x AndAlso x < 785 Then
+        Dim PanelX As Integer = _PanelF5.PointToScreen(New Point(0, 0)).X
+        If PanelX < x AndAlso x < PanelX + _PanelF5.Width Then
             If SMcheckTop < y AndAlso y < SMcheckBottom Then
             Else
                 SM_hover = 0
@@ -537,9 +540,9 @@ Partial Public Class Form5
         Dim y As Integer = Cursor.Position.Y
 
         ' This call is late-bound because sender is Object. PointToScreen and height are resolved
-        ' at run time, and a sender without them throws MissingMemberException. Location is the
-        ' form's own Location, used as a client point of sender.
-        Dim CheckPoint As Point = sender.pointtoscreen(Location)
+        ' at run time, and a sender without them throws MissingMemberException. The point is the
+        ' tile's own client origin, so CheckPoint is the tile's top left on screen.
+        Dim CheckPoint As Point = sender.pointtoscreen(New Point(0, 0))
         Dim CheckX As Integer = CheckPoint.X
         Dim CheckY As Integer = CheckPoint.Y
 
@@ -559,7 +562,7 @@ Partial Public Class Form5
 
         Dim y As Integer = Cursor.Position.Y
 
-        Dim CheckPoint As Point = sender.pointtoscreen(Location)
+        Dim CheckPoint As Point = sender.pointtoscreen(New Point(0, 0))
         Dim CheckX As Integer = CheckPoint.X
         Dim CheckY As Integer = CheckPoint.Y
 

@@ -17,7 +17,7 @@ Partial Public Class Form5
         Dim YY As Integer = System.Windows.Forms.Cursor.Position.Y
         ' sender is late bound, so PointToScreen and Height are resolved at run time and sender
         ' must be a control.
-        Dim Location As System.Drawing.Point = sender.pointtoscreen(Me.Location)
+        Dim Location As System.Drawing.Point = sender.pointtoscreen(New System.Drawing.Point(0, 0))
         Dim xOnScreen As Integer = Location.X
         Dim yOnScreen As Integer = Location.Y
 
