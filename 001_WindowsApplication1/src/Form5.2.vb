@@ -45,7 +45,7 @@ Partial Public Class Form5
         ' gives a shadowed look.
         Dim SBC1 As SolidBrush = New SolidBrush(Drawing.Color.Black)
         Dim SBC2 As SolidBrush = New SolidBrush(Drawing.Color.Wheat)
-        Dim FT1 As Drawing.Font = New Drawing.Font("Time New Roman", 12.5! + _
+        Dim FT1 As Drawing.Font = New Drawing.Font("Times New Roman", 12.5! + _
                                                         0, Drawing.FontStyle.Regular)
         Dim Rect1 As Drawing.Rectangle = New Drawing.Rectangle(0, 30, 155, 70)
         Dim Rect2 As Drawing.Rectangle = New Drawing.Rectangle(2, &H20, 157, 72)
@@ -64,7 +64,7 @@ Partial Public Class Form5
         PBox.Image = cp
         Dim SBC3 As SolidBrush = New SolidBrush(Drawing.Color.Black)
         Dim SBC4 As SolidBrush = New SolidBrush(Drawing.Color.Wheat)
-        Dim FT2 As Drawing.Font = New Drawing.Font("Time New Roman", 18.0! + 0, Drawing.FontStyle.Bold)
+        Dim FT2 As Drawing.Font = New Drawing.Font("Times New Roman", 18.0! + 0, Drawing.FontStyle.Bold)
         Dim Rect3 As Drawing.Rectangle = New Drawing.Rectangle(0, 80, 155, 70)
         Dim Rect4 As Drawing.Rectangle = New Drawing.Rectangle(2, 82, 157, 72)
         Dim SF2 As Drawing.StringFormat = New Drawing.StringFormat
@@ -78,9 +78,10 @@ Partial Public Class Form5
             g.DrawString(lab2, FT2, SBC4, Rect4, SF2)
         End Using
         PBox.Image = cp2
+        cp.Dispose()
         Dim SBC5 As SolidBrush = New SolidBrush(Drawing.Color.Black)
         Dim SBC6 As SolidBrush = New SolidBrush(Drawing.Color.Wheat)
-        Dim FT3 As Drawing.Font = New Drawing.Font("Time New Roman", 10.0! + _
+        Dim FT3 As Drawing.Font = New Drawing.Font("Times New Roman", 10.0! + _
                                                                     0, Drawing.FontStyle.Bold)
         Dim Rect5 As Drawing.Rectangle = New Drawing.Rectangle(0, 140, 155, _
                                                 70)
@@ -97,6 +98,10 @@ Partial Public Class Form5
             g.DrawString(lab3, FT3, SBC6, Rect6, SF3)
         End Using
         PBox.Image = cp3
+        ' Each copy is released once the next one is shown, and the drawing tools once all are drawn.
+        For Each used As IDisposable In New IDisposable() {cp2, SBC1, SBC2, SBC3, SBC4, SBC5, SBC6, FT1, FT2, FT3, SF1, SF2, SF3}
+            used.Dispose()
+        Next
         AddHandler PBox.DoubleClick, AddressOf _picbox_DoubleClickVideoFiles
         AddHandler PBox.MouseHover, AddressOf _picbox_MouseHoverVideoFiles
         AddHandler PBox.MouseLeave, AddressOf _picbox_MouseLeaveVideoFiles
@@ -250,7 +255,7 @@ Partial Public Class Form5
         PBox.ContextMenuStrip = Me.ContextMenuStrip2
         Dim SBC1 As SolidBrush = New SolidBrush(Drawing.Color.Black)
         Dim SBC2 As SolidBrush = New SolidBrush(Drawing.Color.Violet)
-        Dim FT1 As Drawing.Font = New Drawing.Font("Time New Roman", 12.5! + _
+        Dim FT1 As Drawing.Font = New Drawing.Font("Times New Roman", 12.5! + _
                                                         0, Drawing.FontStyle.Regular)
         Dim Rect1 As Drawing.Rectangle = New Drawing.Rectangle(0, 30, 155, 70)
         ' MOUSEEVENTF_MIDDLEDOWN is &H20, which is 32, the same shadow top that _LoadVideo writes
@@ -269,7 +274,7 @@ Partial Public Class Form5
         PBox.Image = cp
         Dim SBC3 As SolidBrush = New SolidBrush(Drawing.Color.Black)
         Dim SBC4 As SolidBrush = New SolidBrush(Drawing.Color.Violet)
-        Dim FT2 As Drawing.Font = New Drawing.Font("Time New Roman", 18.0! + _
+        Dim FT2 As Drawing.Font = New Drawing.Font("Times New Roman", 18.0! + _
                                                                     0, Drawing.FontStyle.Bold)
         Dim Rect3 As Drawing.Rectangle = New Drawing.Rectangle(0, 80, 155, _
                                                 55)
@@ -286,9 +291,10 @@ Partial Public Class Form5
             g.DrawString(lab2, FT2, SBC4, Rect4, SF2)
         End Using
         PBox.Image = cp2
+        cp.Dispose()
         Dim SBC5 As SolidBrush = New SolidBrush(Drawing.Color.Black)
         Dim SBC6 As SolidBrush = New SolidBrush(Drawing.Color.Violet)
-        Dim FT3 As Drawing.Font = New Drawing.Font("Time New Roman", 10.0! + _
+        Dim FT3 As Drawing.Font = New Drawing.Font("Times New Roman", 10.0! + _
                                                                     0, Drawing.FontStyle.Bold)
         Dim Rect5 As Drawing.Rectangle = New Drawing.Rectangle(0, 150, 155, _
                                                 70)
@@ -305,6 +311,10 @@ Partial Public Class Form5
             g.DrawString(lab3, FT3, SBC6, Rect6, SF3)
         End Using
         PBox.Image = cp3
+        ' Each copy is released once the next one is shown, and the drawing tools once all are drawn.
+        For Each used As IDisposable In New IDisposable() {cp2, SBC1, SBC2, SBC3, SBC4, SBC5, SBC6, FT1, FT2, FT3, SF1, SF2, SF3}
+            used.Dispose()
+        Next
         AddHandler PBox.DoubleClick, AddressOf _picbox_DoubleClickAudioFiles
         AddHandler PBox.MouseHover, AddressOf _picbox_MouseHoverAudioFiles
         AddHandler PBox.MouseLeave, AddressOf _picbox_MouseLeaveAudioFiles

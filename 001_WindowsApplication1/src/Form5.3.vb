@@ -89,7 +89,7 @@ Partial Public Class Form5
 
             Dim myBrush As SolidBrush = New SolidBrush(Color.WhiteSmoke)
             Dim Brush3 As SolidBrush = New SolidBrush(Color.FromArgb(45, 45, 45))
-            Dim dFont2 As Font = New Font("Time New Roman", 14, FontStyle.Bold Or FontStyle.Bold)
+            Dim dFont2 As Font = New Font("Times New Roman", 14, FontStyle.Bold Or FontStyle.Bold)
             ' The composer caption is bottom-aligned in the band y 115 to 155. The label below is
             ' top-aligned from y 160.
             Dim Box As New Rectangle(0, 115, 155, 40)
@@ -116,7 +116,7 @@ Partial Public Class Form5
 
             Dim myBrush2 As SolidBrush = New SolidBrush(Color.WhiteSmoke)
             Dim Brush4 As SolidBrush = New SolidBrush(Color.FromArgb(45, 45, 45))
-            Dim dFont3 As Font = New Font("Time New Roman", 10, FontStyle.Bold Or FontStyle.Bold)
+            Dim dFont3 As Font = New Font("Times New Roman", 10, FontStyle.Bold Or FontStyle.Bold)
             Dim Box2 As New Rectangle(0, 160, 155, 40)
             Dim box4 As New Rectangle(1, 161, 156, 41)
 
@@ -131,6 +131,10 @@ Partial Public Class Form5
                 g.DrawString(cp2, dFont3, Brush4, box4, sf3)
             End Using
             _PicBox.Image = TemplateB
+            ' The first copy and the drawing tools are no longer shown or used.
+            For Each used As IDisposable In New IDisposable() {Template, myBrush, Brush3, dFont2, sf2, myBrush2, Brush4, dFont3, sf3}
+                used.Dispose()
+            Next
             loadimage = 0
 
         ElseIf loadimage = 1 Then
@@ -142,7 +146,7 @@ Partial Public Class Form5
             ' the label.
             Dim myBrush As SolidBrush = New SolidBrush(Color.White)
             Dim Brush3 As SolidBrush = New SolidBrush(Color.FromArgb(245, 0, 0))
-            Dim dFont2 As Font = New Font("Time New Roman", 14, FontStyle.Bold Or FontStyle.Bold)
+            Dim dFont2 As Font = New Font("Times New Roman", 14, FontStyle.Bold Or FontStyle.Bold)
             Dim Box As New Rectangle(0, 115, 155, 40)
             Dim box3 As New Rectangle(1, 116, 156, 41)
 
@@ -156,6 +160,7 @@ Partial Public Class Form5
                 g.DrawString(cp, dFont2, Brush3, box3, sf2)
             End Using
 
+            Dim loaded As Image = _PicBox.Image
             _PicBox.Image = Template
 
             Dim cp2 As String
@@ -163,7 +168,7 @@ Partial Public Class Form5
 
             Dim myBrush2 As SolidBrush = New SolidBrush(Color.WhiteSmoke)
             Dim Brush4 As SolidBrush = New SolidBrush(Color.Gold)
-            Dim dFont3 As Font = New Font("Time New Roman", 10, FontStyle.Bold Or FontStyle.Bold)
+            Dim dFont3 As Font = New Font("Times New Roman", 10, FontStyle.Bold Or FontStyle.Bold)
             Dim Box2 As New Rectangle(0, 160, 155, 40)
             Dim box4 As New Rectangle(1, 161, 156, 41)
 
@@ -178,6 +183,10 @@ Partial Public Class Form5
             End Using
 
             _PicBox.Image = TemplateB
+            ' The loaded picture, the first copy and the drawing tools are no longer shown or used.
+            For Each used As IDisposable In New IDisposable() {loaded, Template, myBrush, Brush3, dFont2, sf2, myBrush2, Brush4, dFont3, sf3}
+                used.Dispose()
+            Next
 
             loadimage = 0
         End If

@@ -102,7 +102,7 @@ Partial Public Class Form5
             ' last_ShMusic starts at 0, so the first click opens the row numbered "1". With 3
             ' selected rows, clicks open 1, 2 and 3, and the fourth click asks whether to restart.
             If Form3.DataGridView1.SelectedRows.Count = last_ShMusic Then
-                Dim Answer As MsgBoxResult = MsgBox("   There are no more works to be open. Do you want restart the list again from the beginning ? ", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "Open from List...")
+                Dim Answer As MsgBoxResult = MsgBox("   There are no more works to be open. Do you want restart the list again from the beginning ? ", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Open from List...")
                 If Answer = MsgBoxResult.No Then
                     Exit Sub
                 ElseIf Answer = MsgBoxResult.Yes Then
@@ -137,7 +137,7 @@ Partial Public Class Form5
         End If
         If Form3.DataGridView2.Rows.Count > 0 AndAlso Form3.CheckBox2.CheckState = System.Windows.Forms.CheckState.Checked AndAlso Form3.DataGridView2.SelectedRows.Count > 0 AndAlso ToolStripButton18.ToolTipText.Contains("Playlist") = True Then
             If Form3.DataGridView2.SelectedRows.Count = last_Audio Then
-                Dim Answer As MsgBoxResult = MsgBox("   There are no more audio files to be open. Do you want restart the list again from the beginning ? ", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "Open from List...")
+                Dim Answer As MsgBoxResult = MsgBox("   There are no more audio files to be open. Do you want restart the list again from the beginning ? ", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Open from List...")
                 If Answer = MsgBoxResult.No Then
                     Exit Sub
                 ElseIf Answer = MsgBoxResult.Yes Then
@@ -166,7 +166,7 @@ Partial Public Class Form5
         If Form3.DataGridView3.Rows.Count > 0 AndAlso Form3.CheckBox3.CheckState = System.Windows.Forms.CheckState.Checked AndAlso Form3.DataGridView3.SelectedRows.Count > 0 AndAlso ToolStripButton18.ToolTipText.Contains("Videolist") = True Then
 
             If Form3.DataGridView3.SelectedRows.Count = last_Video Then
-                Dim Answer As MsgBoxResult = MsgBox("   There are no more video files to be open. Do you want restart the list again from the beginning ? ", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "Open from List...")
+                Dim Answer As MsgBoxResult = MsgBox("   There are no more video files to be open. Do you want restart the list again from the beginning ? ", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Open from List...")
                 If Answer = MsgBoxResult.No Then
                     Exit Sub
                 ElseIf Answer = MsgBoxResult.Yes Then
