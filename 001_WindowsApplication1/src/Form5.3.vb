@@ -89,7 +89,7 @@ Partial Public Class Form5
 
             Dim myBrush As SolidBrush = New SolidBrush(Color.WhiteSmoke)
             Dim Brush3 As SolidBrush = New SolidBrush(Color.FromArgb(45, 45, 45))
-            Dim dFont2 As Font = New Font("Time New Roman", 14, FontStyle.Bold Or FontStyle.Bold)
+            Dim dFont2 As Font = New Font("Times New Roman", 14, FontStyle.Bold Or FontStyle.Bold)
             ' The composer caption is bottom-aligned in the band y 115 to 155. The label below is
             ' top-aligned from y 160.
             Dim Box As New Rectangle(0, 115, 155, 40)
@@ -116,7 +116,7 @@ Partial Public Class Form5
 
             Dim myBrush2 As SolidBrush = New SolidBrush(Color.WhiteSmoke)
             Dim Brush4 As SolidBrush = New SolidBrush(Color.FromArgb(45, 45, 45))
-            Dim dFont3 As Font = New Font("Time New Roman", 10, FontStyle.Bold Or FontStyle.Bold)
+            Dim dFont3 As Font = New Font("Times New Roman", 10, FontStyle.Bold Or FontStyle.Bold)
             Dim Box2 As New Rectangle(0, 160, 155, 40)
             Dim box4 As New Rectangle(1, 161, 156, 41)
 
@@ -131,6 +131,10 @@ Partial Public Class Form5
                 g.DrawString(cp2, dFont3, Brush4, box4, sf3)
             End Using
             _PicBox.Image = TemplateB
+            ' The first copy and the drawing tools are no longer shown or used.
+            For Each used As IDisposable In New IDisposable() {Template, myBrush, Brush3, dFont2, sf2, myBrush2, Brush4, dFont3, sf3}
+                used.Dispose()
+            Next
             loadimage = 0
 
         ElseIf loadimage = 1 Then
@@ -142,7 +146,7 @@ Partial Public Class Form5
             ' the label.
             Dim myBrush As SolidBrush = New SolidBrush(Color.White)
             Dim Brush3 As SolidBrush = New SolidBrush(Color.FromArgb(245, 0, 0))
-            Dim dFont2 As Font = New Font("Time New Roman", 14, FontStyle.Bold Or FontStyle.Bold)
+            Dim dFont2 As Font = New Font("Times New Roman", 14, FontStyle.Bold Or FontStyle.Bold)
             Dim Box As New Rectangle(0, 115, 155, 40)
             Dim box3 As New Rectangle(1, 116, 156, 41)
 
@@ -156,6 +160,7 @@ Partial Public Class Form5
                 g.DrawString(cp, dFont2, Brush3, box3, sf2)
             End Using
 
+            Dim loaded As Image = _PicBox.Image
             _PicBox.Image = Template
 
             Dim cp2 As String
@@ -163,7 +168,7 @@ Partial Public Class Form5
 
             Dim myBrush2 As SolidBrush = New SolidBrush(Color.WhiteSmoke)
             Dim Brush4 As SolidBrush = New SolidBrush(Color.Gold)
-            Dim dFont3 As Font = New Font("Time New Roman", 10, FontStyle.Bold Or FontStyle.Bold)
+            Dim dFont3 As Font = New Font("Times New Roman", 10, FontStyle.Bold Or FontStyle.Bold)
             Dim Box2 As New Rectangle(0, 160, 155, 40)
             Dim box4 As New Rectangle(1, 161, 156, 41)
 
@@ -178,6 +183,10 @@ Partial Public Class Form5
             End Using
 
             _PicBox.Image = TemplateB
+            ' The loaded picture, the first copy and the drawing tools are no longer shown or used.
+            For Each used As IDisposable In New IDisposable() {loaded, Template, myBrush, Brush3, dFont2, sf2, myBrush2, Brush4, dFont3, sf3}
+                used.Dispose()
+            Next
 
             loadimage = 0
         End If
@@ -370,11 +379,12 @@ Partial Public Class Form5
         Dim y As Integer = Cursor.Position.Y
 
 
-        ' These are fixed screen coordinates, not client ones: 785 - 624 = 161 px, about one tile
-        ' width. The menu survives a Leave only when the cursor is inside this band and between
-        ' VDcheckTop and VDcheckBottom, which the last tile MouseLeave recorded. Before any
-        ' MouseLeave both bounds are 0, so every Leave closes the menu.
-        If 624 < x AndAlso x < 785 Then
+        ' The band is the video panel's width on screen, wherever the form stands. The menu
+        ' survives a Leave only when the cursor is inside this band and between VDcheckTop and
+        ' VDcheckBottom, which the last tile MouseLeave recorded. Before any MouseLeave both bounds
+        ' are 0, so every Leave closes the menu.
+        Dim PanelX As Integer = _PanelF7.PointToScreen(New Point(0, 0)).X
+        If PanelX < x AndAlso x < PanelX + _PanelF7.Width Then
             If VDcheckTop < y AndAlso y < VDcheckBottom Then
             Else
                 VD_hover = 0
@@ -393,7 +403,8 @@ Partial Public Class Form5
         Dim y As Integer = Cursor.Position.Y
 
 
-        If 624 < x AndAlso x < 785 Then
+        Dim PanelX As Integer = _PanelF6.PointToScreen(New Point(0, 0)).X
+        If PanelX < x AndAlso x < PanelX + _PanelF6.Width Then
             If PLcheckTop < y AndAlso y < PLcheckBottom Then
             Else
                 PL_hover = 0
@@ -410,7 +421,8 @@ Partial Public Class Form5
         Dim y As Integer = Cursor.Position.Y
 
 
-        If 624 < x AndAlso x < 785 Then
+        Dim PanelX As Integer = _PanelF5.PointToScreen(New Point(0, 0)).X
+        If PanelX < x AndAlso x < PanelX + _PanelF5.Width Then
             If SMcheckTop < y AndAlso y < SMcheckBottom Then
             Else
                 SM_hover = 0
@@ -537,9 +549,9 @@ Partial Public Class Form5
         Dim y As Integer = Cursor.Position.Y
 
         ' This call is late-bound because sender is Object. PointToScreen and height are resolved
-        ' at run time, and a sender without them throws MissingMemberException. Location is the
-        ' form's own Location, used as a client point of sender.
-        Dim CheckPoint As Point = sender.pointtoscreen(Location)
+        ' at run time, and a sender without them throws MissingMemberException. The point is the
+        ' tile's own client origin, so CheckPoint is the tile's top left on screen.
+        Dim CheckPoint As Point = sender.pointtoscreen(New Point(0, 0))
         Dim CheckX As Integer = CheckPoint.X
         Dim CheckY As Integer = CheckPoint.Y
 
@@ -559,7 +571,7 @@ Partial Public Class Form5
 
         Dim y As Integer = Cursor.Position.Y
 
-        Dim CheckPoint As Point = sender.pointtoscreen(Location)
+        Dim CheckPoint As Point = sender.pointtoscreen(New Point(0, 0))
         Dim CheckX As Integer = CheckPoint.X
         Dim CheckY As Integer = CheckPoint.Y
 
