@@ -188,6 +188,16 @@ Public Class ScheduleTests
         Assert.True(UI.Run(Function() d.RadioButton7.Checked AndAlso Not d.RadioButton8.Checked))
         Assert.Equal("Selected by:|Anna Smith", Status(d, 57))
         Assert.Equal("Unoccupyed:|", Status(d, 58))
+        ' from Monday's graph, Wednesday's 45 shows Wednesday again and books 45 minutes
+        UI.Run(Sub() Raise(d.TextBox1, "OnClick", EventArgs.Empty))
+        UI.Run(Sub() d.RadioButton8.PerformClick())
+        Assert.Equal("45min Selected by:|Anna Smith", UI.Run(Function() d.TextBox14.Text) & " " & Status(d, 58))
+        Assert.Equal("Unoccupyed:|", Status(d, 59))
+        ' Friday booked 9:00-9:45AM, then cut to 30 minutes on its own graph
+        UI.Run(Sub() d.CheckBox10.Checked = True)
+        Drag(d, 36, 38)
+        UI.Run(Sub() d.RadioButton13.PerformClick())
+        Assert.Equal("30min Unoccupyed:|", UI.Run(Function() d.TextBox16.Text) & " " & Status(d, 38))
         CloseDialog(d)
     End Sub
 

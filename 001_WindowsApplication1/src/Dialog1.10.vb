@@ -501,11 +501,12 @@ Partial Public Class Dialog1
                 DataGridView1.ClearSelection()
                 TextBox20.Text = "Monday"
                 TextBox19.Text = TextBox20.Text
-                ' Validation here sees the old length. TextBox12 becomes "30min" only at the end,
-                ' after this passes.
+                ' Validation sees the new length; a rejection puts the old one back.
+                TextBox12.Text = "30min"
                 mouseuphandler()
                 If (_errorrespond = 1) Then
                     _errorrespond = 0
+                    TextBox12.Text = textbefchange
                     RadioButton1.Checked = False
 
                     If TextBox12.Text.ToString.Contains("30") = True Then

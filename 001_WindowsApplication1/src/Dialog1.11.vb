@@ -124,12 +124,14 @@ Partial Public Class Dialog1
                     ' Both day boxes read Tuesday before mouseuphandler is called.
                     TextBox19.Text = TextBox20.Text
 
-                    ' In this path TextBox13 has not been changed yet. A rejection therefore
-                    ' leaves the old length in place without restoring keep_value.
+                    ' TextBox13 reads 30min before mouseuphandler, so it checks the new length.
+                    ' keep_value undoes it on rejection.
+                    TextBox13.Text = "30min"
                     mouseuphandler()
 
                     If (_errorrespond = 1) Then
                         _errorrespond = 0
+                        TextBox13.Text = keep_value
                         RadioButton4.Checked = False
                         If (TextBox13.Text.ToString().Contains("30")) Then
                             RadioButton4.Checked = True
@@ -256,12 +258,14 @@ Partial Public Class Dialog1
 
                     TextBox19.Text = TextBox20.Text
 
-                    ' TextBox14 is still the old length here, so no restore is needed on
-                    ' rejection.
+                    ' As above, the new length is in place before mouseuphandler and keep_value
+                    ' restores it on rejection.
+                    TextBox14.Text = "30min"
                     mouseuphandler()
 
                     If (_errorrespond = 1) Then
                         _errorrespond = 0
+                        TextBox14.Text = keep_value
                         RadioButton7.Checked = False
                         If (TextBox14.Text.ToString().Contains("30")) Then
                             RadioButton7.Checked = True
@@ -383,12 +387,14 @@ Partial Public Class Dialog1
                     TextBox20.Text = "Thursday" 'Text editing
                     TextBox19.Text = TextBox20.Text ' Text editing 2
 
-                    ' TextBox15 has not changed yet, so rejection only needs the buttons set to
-                    ' match it.
+                    ' As above, the new length is in place before mouseuphandler and keep_value
+                    ' restores it on rejection.
+                    TextBox15.Text = "30min"
                     mouseuphandler()
 
                     If (_errorrespond = 1) Then
                         _errorrespond = 0
+                        TextBox15.Text = keep_value
                         RadioButton10.Checked = False
                         If (TextBox15.Text.ToString().Contains("30")) Then
                             RadioButton10.Checked = True
@@ -427,10 +433,10 @@ Partial Public Class Dialog1
             RadioButton13.Checked = True
         Else
             If ((Me.DataGridView1.DataSource Is graph4) AndAlso (TextBox9.Text <> "")) Then
-                ' Here mouseuphandler runs before TextBox16 becomes 30min, so it sees the previous
-                ' length. keep_value still restores the box on rejection.
-                mouseuphandler()
+                ' The new length is in place before mouseuphandler runs. keep_value restores it
+                ' on rejection.
                 TextBox16.Text = "30min"
+                mouseuphandler()
 
                 If (_errorrespond = 1) Then
                     _errorrespond = 0
@@ -512,12 +518,14 @@ Partial Public Class Dialog1
                     TextBox19.Text = TextBox20.Text
 
 
-                    ' TextBox16 still holds the old length here. The rollback only sets the
-                    ' buttons to match it.
+                    ' As above, the new length is in place before mouseuphandler and keep_value
+                    ' restores it on rejection.
+                    TextBox16.Text = "30min"
                     mouseuphandler()
 
                     If (_errorrespond = 1) Then
                         _errorrespond = 0
+                        TextBox16.Text = keep_value
                         RadioButton13.Checked = False
                         If (TextBox16.Text.ToString().Contains("30")) Then
                             RadioButton13.Checked = True

@@ -102,11 +102,12 @@ Partial Public Class Dialog1
                 ' Set the day labels before the check runs.
                 TextBox20.Text = "Wednesday"
                 TextBox19.Text = TextBox20.Text
-                ' In this path the check runs before TextBox14 changes. On failure the old
-                ' duration is still in place and only the buttons need resyncing.
+                ' Here too the duration is written before the check, and put back on failure.
+                TextBox14.Text = "45min"
                 mouseuphandler()
                 If _errorrespond = 1 Then
                     _errorrespond = 0
+                    TextBox14.Text = temp
                     RadioButton8.Checked = False
                     If TextBox14.Text.ToString.Contains("30") Then
                         RadioButton7.Checked = True
@@ -210,10 +211,12 @@ Partial Public Class Dialog1
                 DataGridView1.ClearSelection()
                 TextBox20.Text = "Thursday"
                 TextBox19.Text = TextBox20.Text
-                ' TextBox15 is still the old value here, so a failure needs no restore.
+                ' The new duration is checked, and the saved one is put back on failure.
+                TextBox15.Text = "45min"
                 mouseuphandler()
                 If _errorrespond = 1 Then
                     _errorrespond = 0
+                    TextBox15.Text = temp
                     RadioButton11.Checked = False
                     If TextBox15.Text.ToString.Contains("30") Then
                         RadioButton10.Checked = True
@@ -315,10 +318,12 @@ Partial Public Class Dialog1
                 DataGridView1.ClearSelection()
                 TextBox20.Text = "Friday"
                 TextBox19.Text = TextBox20.Text
-                ' TextBox16 is still the old value here, so a failure needs no restore.
+                ' The new duration is checked, and the saved one is put back on failure.
+                TextBox16.Text = "45min"
                 mouseuphandler()
                 If _errorrespond = 1 Then
                     _errorrespond = 0
+                    TextBox16.Text = temp
                     RadioButton14.Checked = False
                     If TextBox16.Text.ToString.Contains("30") Then
                         RadioButton13.Checked = True
@@ -420,10 +425,12 @@ Partial Public Class Dialog1
                 DataGridView1.ClearSelection()
                 TextBox20.Text = "Saturday"
                 TextBox19.Text = TextBox20.Text
-                ' TextBox17 is still the old value here, so a failure needs no restore.
+                ' The new duration is checked, and the saved one is put back on failure.
+                TextBox17.Text = "45min"
                 mouseuphandler()
                 If _errorrespond = 1 Then
                     _errorrespond = 0
+                    TextBox17.Text = temp
                     RadioButton17.Checked = False
                     If TextBox17.Text.ToString.Contains("30") Then
                         RadioButton16.Checked = True
