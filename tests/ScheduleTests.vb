@@ -177,6 +177,11 @@ Public Class ScheduleTests
         Assert.False(UI.Run(Function() d.DateTimePicker1.Visible))
         Assert.Equal("Selected by:|Anna Smith", Status(d, 62))
         Assert.Equal("Unoccupyed:|", Status(d, 63))
+        ' a start typed without minutes books from the full hour
+        UI.Run(Sub() d.TextBox7.Text = "4 PM")
+        UI.Run(Sub() d.RadioButton7.PerformClick())
+        Assert.Equal("Selected by:|Anna Smith", Status(d, 65))
+        Assert.Equal("Unoccupyed:|", Status(d, 66))
         CloseDialog(d)
     End Sub
 

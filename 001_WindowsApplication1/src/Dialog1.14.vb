@@ -74,11 +74,10 @@ Partial Public Class Dialog1
                 Else
                     start = start * 4
                 End If
-                ' The start text must contain a colon. Without one, Split returns a single element
-                ' and GetValue(1) throws.
+                ' Text without a colon, such as "9 AM", splits into one element and means minute 0.
                 newrec2 = Split(TextBox1.Text, ":")
-                Hour = newrec2.GetValue(0)
-                newrec3 = newrec2.GetValue(1)
+                Hour = Val(newrec2.GetValue(0))
+                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
                 newrec4 = "AM"
 
                 Start_minutes = Val(newrec3)
@@ -109,8 +108,8 @@ Partial Public Class Dialog1
                     start = start * 4 + 48
                 End If
                 newrec2 = Split(TextBox1.Text, ":")
-                Hour = newrec2.GetValue(0)
-                newrec3 = newrec2.GetValue(1)
+                Hour = Val(newrec2.GetValue(0))
+                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
                 newrec4 = "PM"
 
                 Start_minutes = Val(newrec3)
@@ -145,8 +144,8 @@ Partial Public Class Dialog1
                     start = start * 4
                 End If
                 newrec2 = Split(TextBox6.Text, ":")
-                Hour = newrec2.GetValue(0)
-                newrec3 = newrec2.GetValue(1)
+                Hour = Val(newrec2.GetValue(0))
+                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
                 newrec4 = "AM"
 
                 Start_minutes = Val(newrec3)
@@ -171,8 +170,8 @@ Partial Public Class Dialog1
                     start = start * 4 + 48
                 End If
                 newrec2 = Split(TextBox6.Text, ":")
-                Hour = newrec2.GetValue(0)
-                newrec3 = newrec2.GetValue(1)
+                Hour = Val(newrec2.GetValue(0))
+                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
                 newrec4 = "PM"
 
                 Start_minutes = Val(newrec3)
@@ -205,8 +204,8 @@ Partial Public Class Dialog1
                     start = start * 4
                 End If
                 newrec2 = Split(TextBox7.Text, ":")
-                Hour = newrec2.GetValue(0)
-                newrec3 = newrec2.GetValue(1)
+                Hour = Val(newrec2.GetValue(0))
+                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
                 newrec4 = "AM"
 
                 Start_minutes = Val(newrec3)
@@ -231,8 +230,8 @@ Partial Public Class Dialog1
                     start = start * 4 + 48
                 End If
                 newrec2 = Split(TextBox7.Text, ":")
-                Hour = newrec2.GetValue(0)
-                newrec3 = newrec2.GetValue(1)
+                Hour = Val(newrec2.GetValue(0))
+                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
                 newrec4 = "PM"
 
                 Start_minutes = Val(newrec3)
@@ -265,8 +264,8 @@ Partial Public Class Dialog1
                     start = start * 4
                 End If
                 newrec2 = Split(TextBox8.Text, ":")
-                Hour = newrec2.GetValue(0)
-                newrec3 = newrec2.GetValue(1)
+                Hour = Val(newrec2.GetValue(0))
+                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
                 newrec4 = "AM"
 
                 Start_minutes = Val(newrec3)
@@ -290,8 +289,8 @@ Partial Public Class Dialog1
                     start = start * 4 + 48
                 End If
                 newrec2 = Split(TextBox8.Text, ":")
-                Hour = newrec2.GetValue(0)
-                newrec3 = newrec2.GetValue(1)
+                Hour = Val(newrec2.GetValue(0))
+                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
                 newrec4 = "PM"
 
                 Start_minutes = Val(newrec3)
@@ -324,8 +323,8 @@ Partial Public Class Dialog1
                     start = start * 4
                 End If
                 newrec2 = Split(TextBox9.Text, ":")
-                Hour = newrec2.GetValue(0)
-                newrec3 = newrec2.GetValue(1)
+                Hour = Val(newrec2.GetValue(0))
+                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
                 newrec4 = "AM"
 
                 Start_minutes = Val(newrec3)
@@ -350,9 +349,9 @@ Partial Public Class Dialog1
                     start = start * 4 + 48
                 End If
                 newrec2 = Split(TextBox9.Text, ":")
-                Hour = newrec2.GetValue(0)
+                Hour = Val(newrec2.GetValue(0))
 
-                newrec3 = newrec2.GetValue(1)
+                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
                 newrec4 = "PM"
 
                 Start_minutes = Val(newrec3)
@@ -386,8 +385,8 @@ Partial Public Class Dialog1
                     start = start * 4
                 End If
                 newrec2 = Split(TextBox10.Text, ":")
-                Hour = newrec2.GetValue(0)
-                newrec3 = newrec2.GetValue(1)
+                Hour = Val(newrec2.GetValue(0))
+                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
                 newrec4 = "AM"
 
                 Start_minutes = Val(newrec3)
@@ -412,8 +411,8 @@ Partial Public Class Dialog1
                     start = start * 4 + 48
                 End If
                 newrec2 = Split(TextBox10.Text, ":")
-                Hour = newrec2.GetValue(0)
-                newrec3 = newrec2.GetValue(1)
+                Hour = Val(newrec2.GetValue(0))
+                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
                 newrec4 = "PM"
                 Start_minutes = Val(newrec3)
                 split_inx = Start_minutes
@@ -444,8 +443,8 @@ Partial Public Class Dialog1
                     start = start * 4
                 End If
                 newrec2 = Split(TextBox11.Text, ":")
-                Hour = newrec2.GetValue(0)
-                newrec3 = newrec2.GetValue(1)
+                Hour = Val(newrec2.GetValue(0))
+                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
                 newrec4 = "AM"
 
                 Start_minutes = Val(newrec3)
@@ -469,8 +468,8 @@ Partial Public Class Dialog1
                     start = start * 4 + 48
                 End If
                 newrec2 = Split(TextBox11.Text, ":")
-                Hour = newrec2.GetValue(0)
-                newrec3 = newrec2.GetValue(1)
+                Hour = Val(newrec2.GetValue(0))
+                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
                 newrec4 = "PM"
 
                 Start_minutes = Val(newrec3)
