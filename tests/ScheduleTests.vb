@@ -252,6 +252,63 @@ Public Class ScheduleTests
         Assert.Contains("The current student Tom Brown has a time slot already assigned", UI.NextMessage())
         Assert.Equal("Unoccupyed:|", Status(d, 50))
         Assert.Equal("Occupy by:|Tom Brown", Status(d, 40))
+        ' 9:30-10:15AM also takes Anna's 9:30AM slot: that is a conflict with another student
+        UI.Run(Sub()
+                   d.DataGridView1.Rows(38).Cells(1).Value = "Occupy by:"
+                   d.DataGridView1.Rows(38).Cells(2).Value = "Anna Smith"
+                   d.TextBox7.Text = "9:30AM"
+               End Sub)
+        UI.Messages.Clear()
+        UI.Run(Sub() d.RadioButton8.PerformClick())
+        Assert.Contains("already {Occupy by:} another student", UI.NextMessage())
+        CloseDialog(d)
+    End Sub
+
+    ' The step's first message box is answered Yes (the UI module's timer closes any later one).
+    Private Shared Sub AnswerYes(action As Action)
+        UI.Post(action)
+        UI.Post(Sub()
+                    For Each f In Application.OpenForms.Cast(Of Form).Where(Function(m) m.GetType().Name = "MessageBoxForm").ToList()
+                        f.DialogResult = DialogResult.Yes
+                    Next
+                End Sub)
+        UI.WaitFor(AddressOf UI.PostedDone)
+    End Sub
+
+    <Fact>
+    Public Sub AmendingACommittedSlotKeepsTheStudent()
+        WriteStudents(Anna, Tom)
+        WriteWednesday(40, 43, "Commited to:")
+        Dim d = OpenSchedule(1)
+        UI.Run(Sub() d.Button4.PerformClick())
+        UI.Run(Sub() d.TextBox7.Text = "10:30AM")
+        AnswerYes(Sub() d.RadioButton7.PerformClick())
+        Assert.Equal("Selected by:|Tom Brown", Status(d, 43))
+        Assert.Equal("Unoccupyed:|", Status(d, 40))
+        CloseDialog(d)
+    End Sub
+
+    <Fact>
+    Public Sub DoubleBookingKeepsEachOwnerAndOneSlot()
+        WriteStudents(Anna, Tom)
+        WriteWednesday(40, 43, "Commited to:")
+        Dim d = OpenSchedule(0)
+        UI.Run(Sub() d.Button4.PerformClick())
+        ' Eve holds 10:30AM of Tom's hour, and Anna already has 2:00PM
+        UI.Run(Sub()
+                   d.DataGridView1.Rows(42).Cells(2).Value = "Eve Green"
+                   d.DataGridView1.Rows(43).Cells(2).Value = "Eve Green"
+                   d.DataGridView1.Rows(56).Cells(1).Value = "Occupy by:"
+                   d.DataGridView1.Rows(56).Cells(2).Value = "Anna Smith"
+                   d.TextBox7.Text = "10:00AM"
+               End Sub)
+        AnswerYes(Sub() d.RadioButton9.PerformClick())
+        Assert.Equal("Commited to:_Selected by:|Eve Green_Anna Smith", Status(d, 43))
+        Assert.Equal("Unoccupyed:|", Status(d, 56))
+        ' a new selection gives each committed row back to its own student
+        Drag(d, 36, 37)
+        Assert.Equal("Commited to:|Tom Brown", Status(d, 40))
+        Assert.Equal("Commited to:|Eve Green", Status(d, 43))
         CloseDialog(d)
     End Sub
 

@@ -83,10 +83,10 @@ Partial Public Class Dialog1
                         DataGridView1.Rows(i3).Cells(2).Value = ""
                     ElseIf DataGridView1.Rows(i3).Cells(1).Value = "Occupy by:_Selected by:" Then
                         DataGridView1.Rows(i3).Cells(1).Value = "Occupy by:"
-                        DataGridView1.Rows(i3).Cells(2).Value = mycom1
+                        DataGridView1.Rows(i3).Cells(2).Value = Split(DataGridView1.Rows(i3).Cells(2).Value, "_")(0)
                     ElseIf DataGridView1.Rows(i3).Cells(1).Value = "Commited to:_Selected by:" Then
                         DataGridView1.Rows(i3).Cells(1).Value = "Commited to:"
-                        DataGridView1.Rows(i3).Cells(2).Value = mycom1
+                        DataGridView1.Rows(i3).Cells(2).Value = Split(DataGridView1.Rows(i3).Cells(2).Value, "_")(0)
                     End If
 
                 Next
@@ -99,23 +99,25 @@ Partial Public Class Dialog1
                 Dim myrowC As Integer = 0
                 Dim dupoldrows As Boolean = False
                 Dim myrowb As Integer = 0
-                ' myrowo and myrowC only latch on (1 and 2), but dupoldrows is overwritten by each
-                ' occupied row, so it reflects the last occupied row in strt..RowEnt. A range
-                ' holding this student's slot followed by another student's slot is treated as a
-                ' conflict with another student.
+                Dim otherrows As Boolean = False
+                ' myrowo and myrowC latch on (1 and 2). dupoldrows is True only when every occupied
+                ' row in strt..RowEnt is this student's; a range that also holds another student's
+                ' slot, before or after, is treated as a conflict with another student.
                 For myrowb = strt To RowEnt
                     If (DataGridView1.Rows(myrowb).Cells(1).Value = "Occupy by:") AndAlso (DataGridView1.Rows(myrowb).Cells(2).Value = mystudent) Then
                         myrowo = 1
-                        dupoldrows = True
+                        dupoldrows = Not otherrows
                     ElseIf (DataGridView1.Rows(myrowb).Cells(1).Value = "Commited to:") AndAlso (DataGridView1.Rows(myrowb).Cells(2).Value = mystudent) Then
                         myrowC = 2
-                        dupoldrows = True
+                        dupoldrows = Not otherrows
                     ElseIf (DataGridView1.Rows(myrowb).Cells(1).Value = "Occupy by:") AndAlso (DataGridView1.Rows(myrowb).Cells(2).Value <> mystudent) Then
                         myrowo = 1
                         dupoldrows = False
+                        otherrows = True
                     ElseIf (DataGridView1.Rows(myrowb).Cells(1).Value = "Commited to:") AndAlso (DataGridView1.Rows(myrowb).Cells(2).Value <> mystudent) Then
                         myrowC = 2
                         dupoldrows = False
+                        otherrows = True
                     End If
 
                 Next
@@ -172,7 +174,7 @@ Partial Public Class Dialog1
 
                             Next
                             'next op code for multiple row inputs e.g. old rows have 'occupy by:' values in more then one spot...
-                            For chk = 1 To 48
+                            For chk = 1 To Math.Min(48, ii)
                                 If (DataGridView1.Rows(ii - chk).Cells(1).Value = "Occupy by:") AndAlso (DataGridView1.Rows(ii - chk).Cells(2).Value = mystudent) Then
                                     DataGridView1.Rows(ii - chk).Cells(1).Value = "Unoccupyed:"
                                     DataGridView1.Rows(ii - chk).Cells(2).Value = ""
@@ -184,7 +186,7 @@ Partial Public Class Dialog1
                             ' Does the same walk downward from indx5, the first enumerated
                             ' selected row, so the old slot is released on both sides of the new
                             ' one.
-                            For chk = 1 To 48
+                            For chk = 1 To Math.Min(48, DataGridView1.RowCount - 1 - indx5)
                                 If (DataGridView1.Rows(indx5 + chk).Cells(1).Value = "Occupy by:") AndAlso (DataGridView1.Rows(indx5 + chk).Cells(2).Value = mystudent) Then
                                     DataGridView1.Rows(indx5 + chk).Cells(1).Value = "Unoccupyed:"
                                     DataGridView1.Rows(indx5 + chk).Cells(2).Value = ""
@@ -240,14 +242,11 @@ Partial Public Class Dialog1
                                 Else
                                 End If
                                 DataGridView1.Rows(ii).Cells(1).Value = "Selected by:"
-                                ' The student name here comes from the row ColEnt captured at
-                                ' mouse-up, not from CurrentRow. In typed-time mode ColEnt stays
-                                ' 0.
-                                DataGridView1.Rows(ii).Cells(2).Value = Form1.DataGridView10.Rows(ColEnt).Cells(1).Value & " " & Form1.DataGridView10.Rows(ColEnt).Cells(0).Value
+                                DataGridView1.Rows(ii).Cells(2).Value = Form1.DataGridView10.CurrentRow.Cells(1).Value & " " & Form1.DataGridView10.CurrentRow.Cells(0).Value
 
                             Next
                             'next op code for multiple row inputs e.g. old rows have 'occupy by:' values in more then one spot...
-                            For chk = 1 To 48
+                            For chk = 1 To Math.Min(48, ii)
 
                                 ' This cleanup matches only Commited rows whose owner cell is
                                 ' empty. Rows owned by a named student are left alone.
@@ -259,7 +258,7 @@ Partial Public Class Dialog1
                                 End If
                             Next
 
-                            For chk = 1 To 48
+                            For chk = 1 To Math.Min(48, DataGridView1.RowCount - 1 - indx5)
                                 If (DataGridView1.Rows(indx5 + chk).Cells(1).Value = "Commited to:") AndAlso (DataGridView1.Rows(indx5 + chk).Cells(2).Value = "") Then
                                     DataGridView1.Rows(indx5 + chk).Cells(1).Value = "Unoccupyed:"
                                     DataGridView1.Rows(indx5 + chk).Cells(2).Value = ""
@@ -315,9 +314,8 @@ Partial Public Class Dialog1
                                 Form1.TextBox4.Text = dgv1row & " " & iii & " " & dgv1inx & " " & ii
 
                                 ' The combined status keeps the other student's booking under this
-                                ' student's tentative one. mycom1 saves the other owner so the
-                                ' cleaning pass can restore it. It holds one name only, so with
-                                ' several such rows the last one read wins.
+                                ' student's tentative one; the owner cell reads "other_this", and
+                                ' the cleaning pass restores the part before "_".
                                 If (DataGridView1.Rows(ii).Cells(1).Value = "Occupy by:") Then
                                     mycom1 = DataGridView1.Rows(ii).Cells(2).Value
                                     DataGridView1.Rows(ii).Cells(1).Value = "Occupy by:_Selected by:"
@@ -341,9 +339,15 @@ Partial Public Class Dialog1
 
                     ElseIf (myrowC = 2) AndAlso (dupoldrows = False) Then
                         myrow = MsgBox("    Scheduling Conflict !!!  Selected time slot is already {Commited to:} another student. Do you wish to add the current student " & mystudent & " to the selected time window anyway ?  ", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Time Scheduling...")
-                        ' Unlike the Occupy branch, accepting here does not release this student's
-                        ' earlier bookings on the day.
+                        ' As in the Occupy branch, accepting releases this student's earlier
+                        ' bookings on the day first.
                         If myrow = vbYes Then
+                            For i8 = 0 To DataGridView1.RowCount - 1
+                                If (DataGridView1.Rows(i8).Cells(1).Value = "Occupy by:" OrElse DataGridView1.Rows(i8).Cells(1).Value = "Commited to:") AndAlso DataGridView1.Rows(i8).Cells(2).Value = mystudent Then
+                                    DataGridView1.Rows(i8).Cells(1).Value = "Unoccupyed:"
+                                    DataGridView1.Rows(i8).Cells(2).Value = ""
+                                End If
+                            Next
                             Dim ii, iii, iiii As Integer
 
                             For Each row As DataGridViewRow In DataGridView1.SelectedRows
