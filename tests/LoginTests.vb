@@ -50,6 +50,15 @@ Public Class LoginTests
         UI.WaitFor(Function() UI.PostedDone())
         Assert.Equal(2, Directory.GetFiles(logs, "*.xml").Length)
         Assert.True(UI.Run(Function() Forms.Form1.PrivateToolStripButton.Visible))
+
+        ' teacher147's Base64 text starts with "/", which only doubled the "\" when its account was saved: it still signs in
+        File.WriteAllText(Path.Combine(logs, "Dxg3TYINDCP8YBWS0wU2g==.xml"), "<comments><control><Name>KZ6eONRjEn51I4qcd0N1dw==</Name></control></comments>")
+        UI.Run(Sub() Forms.Form1.PrivateToolStripButton.Visible = False)
+        UI.Post(Sub() Forms.Form1.SignInToolStripButton.PerformClick())
+        UI.WaitFor(Function() Forms.LoginForm1.Visible)
+        Enter("teacher147", "secret123")
+        UI.WaitFor(Function() UI.PostedDone())
+        Assert.True(UI.Run(Function() Forms.Form1.PrivateToolStripButton.Visible))
     End Sub
 
     <Fact>

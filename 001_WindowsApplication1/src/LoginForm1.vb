@@ -121,6 +121,7 @@ Public Class LoginForm1
             Dim NLogerDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\"
 
             Dim NLogerUser As String = AES_Encrypt(_User, _User).Replace("/", "-") ' a "/" of the Base64 text is no folder
+            If Not System.IO.File.Exists(NLogerDirectory & NLogerUser & ".xml") And System.IO.File.Exists(NLogerDirectory & NLogerUser.TrimStart("-"c) & ".xml") Then NLogerUser = NLogerUser.TrimStart("-"c) ' a leading "/" only doubled the "\": that account was saved without it
 
             'MyDocuments
             If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLogerUser & ".xml") = True Then
@@ -172,6 +173,7 @@ Public Class LoginForm1
         Dim NLogerDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\"
 
         Dim NLogerUser As String = AES_Encrypt(_User, _User).Replace("/", "-") ' a "/" of the Base64 text is no folder
+        If Not System.IO.File.Exists(NLogerDirectory & NLogerUser & ".xml") And System.IO.File.Exists(NLogerDirectory & NLogerUser.TrimStart("-"c) & ".xml") Then NLogerUser = NLogerUser.TrimStart("-"c) ' a leading "/" only doubled the "\": that account was saved without it
 
         If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLogerUser & ".xml") = True Then
             Dim Cpassword As String = ""
