@@ -129,6 +129,7 @@ Public Class LoginForm1
                 MessageBox.Show("   Selected User name has already been chosen... Please select different name and try again. ", "Creating Account", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 UsernameTextBox.Text = ""
                 PasswordTextBox.Text = ""
+                _Password = ""
                 Exit Sub
             End If
 
@@ -162,6 +163,8 @@ Public Class LoginForm1
             keyword = _Password
 
         Catch
+            MessageBox.Show("   Your account couldn't be created. Please try again... ", "Creating Account", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+            _Password = ""
         End Try
     End Sub
 
