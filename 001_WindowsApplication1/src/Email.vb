@@ -164,7 +164,7 @@ Public Class EMail
         Array.Copy(temp, 0, hash, 0, 16) : Array.Copy(temp, 0, hash, 15, 16)
         AES.Key = hash : AES.Mode = CipherMode.ECB
         Dim DESEncrypter As ICryptoTransform = AES.CreateEncryptor
-        Dim Buffer As Byte() = System.Text.ASCIIEncoding.ASCII.GetBytes(input)
+        Dim Buffer As Byte() = System.Text.Encoding.UTF8.GetBytes(input) ' the same bytes as ASCII for ASCII text
         output = Convert.ToBase64String(DESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
         Return output
     End Function
@@ -176,7 +176,7 @@ Public Class EMail
             AES.Key = hash : AES.Mode = CipherMode.ECB
             Dim DESDecrypter As ICryptoTransform = AES.CreateDecryptor
             Dim Buffer As Byte() = Convert.FromBase64String(input)
-            output = System.Text.ASCIIEncoding.ASCII.GetString(DESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
+            output = System.Text.Encoding.UTF8.GetString(DESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
             Return output
         Catch
             MsgBox("   An error occurred while accessing your crudentials, please try again. ", MsgBoxStyle.Critical, "Decrypt Text...")
