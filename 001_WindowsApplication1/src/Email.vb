@@ -70,16 +70,19 @@ Public Class EMail
             Next
         End If
         Try
-            Dim SmtpServer As New SmtpClient("smtp.gmail.com")
-            SmtpServer.EnableSsl = True
-            SmtpServer.Credentials = New NetworkCredential(TextBox1.Text, TextBox2.Text) ' TextBox1 is 'Email' TextBox2 is 'password' ...
-            SmtpServer.Port = "587"
-            SmtpServer.Send(mail)
+            Using SmtpServer As New SmtpClient("smtp.gmail.com")
+                SmtpServer.EnableSsl = True
+                SmtpServer.Credentials = New NetworkCredential(TextBox1.Text, TextBox2.Text) ' TextBox1 is 'Email' TextBox2 is 'password' ...
+                SmtpServer.Port = "587"
+                SmtpServer.Send(mail)
+            End Using
         Catch ex As SmtpException
             Me.Cursor = Cursors.Arrow
             MessageBox.Show("   Invalid Login credentials !  Please try again... ", "D-Mail Login...", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             TextBox1.Text = "" : TextBox2.Text = "" : TextBox1.Focus()
             Exit Sub
+        Finally
+            mail.Dispose() ' lets go of the attached files
         End Try
         If CheckBox1.CheckState = CheckState.Checked Then
             Call CreatNewLoger() ' Creating a login credentials file ...
@@ -130,21 +133,21 @@ Public Class EMail
             If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92) & "Credentials.xml") Then
                 Dim _fineName As String = "", _credentials As String = ""
                 Dim _EMail As String = ""
-                Dim xmlReader As New XmlTextReader(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92) & "Credentials.xml")
-                Do While (xmlReader.Read())
-                    Select Case xmlReader.NodeType
-                        Case XmlNodeType.Element
-                            _EMail = xmlReader.Name
-                        Case XmlNodeType.Text
-                            If _EMail = "name" Then
-                                _fineName = xmlReader.Value : End If
-                            If _EMail = "credentials" Then
-                                _credentials = xmlReader.Value
-                            End If
-                        Case XmlNodeType.EndElement
-                    End Select
-                Loop
-                xmlReader.Close()
+                Using xmlReader As New XmlTextReader(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92) & "Credentials.xml")
+                    Do While (xmlReader.Read())
+                        Select Case xmlReader.NodeType
+                            Case XmlNodeType.Element
+                                _EMail = xmlReader.Name
+                            Case XmlNodeType.Text
+                                If _EMail = "name" Then
+                                    _fineName = xmlReader.Value : End If
+                                If _EMail = "credentials" Then
+                                    _credentials = xmlReader.Value
+                                End If
+                            Case XmlNodeType.EndElement
+                        End Select
+                    Loop
+                End Using
                 Dim _Email1 As String = AES_Decrypt(_fineName, "YOUR_ENCRYPTION_PASSPHRASE")
                 Dim _empassgmail As String = AES_Decrypt(_credentials, "YOUR_ENCRYPTION_PASSPHRASE")
                 TextBox1.Text = _Email1 : TextBox2.Text = _empassgmail
