@@ -121,6 +121,7 @@ Public Class LoginForm1
             Dim NLogerDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\"
 
             Dim NLogerUser As String = AES_Encrypt(_User, _User).Replace("/", "-") ' a "/" of the Base64 text is no folder
+            If Not System.IO.File.Exists(NLogerDirectory & NLogerUser & ".xml") And System.IO.File.Exists(NLogerDirectory & NLogerUser.TrimStart("-"c) & ".xml") Then NLogerUser = NLogerUser.TrimStart("-"c) ' a leading "/" only doubled the "\": that account was saved without it
 
             'MyDocuments
             If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLogerUser & ".xml") = True Then
@@ -128,6 +129,7 @@ Public Class LoginForm1
                 MessageBox.Show("   Selected User name has already been chosen... Please select different name and try again. ", "Creating Account", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 UsernameTextBox.Text = ""
                 PasswordTextBox.Text = ""
+                _Password = ""
                 Exit Sub
             End If
 
@@ -161,6 +163,8 @@ Public Class LoginForm1
             keyword = _Password
 
         Catch
+            MessageBox.Show("   Your account couldn't be created. Please try again... ", "Creating Account", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+            _Password = ""
         End Try
     End Sub
 
@@ -172,6 +176,7 @@ Public Class LoginForm1
         Dim NLogerDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\"
 
         Dim NLogerUser As String = AES_Encrypt(_User, _User).Replace("/", "-") ' a "/" of the Base64 text is no folder
+        If Not System.IO.File.Exists(NLogerDirectory & NLogerUser & ".xml") And System.IO.File.Exists(NLogerDirectory & NLogerUser.TrimStart("-"c) & ".xml") Then NLogerUser = NLogerUser.TrimStart("-"c) ' a leading "/" only doubled the "\": that account was saved without it
 
         If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLogerUser & ".xml") = True Then
             Dim Cpassword As String = ""
