@@ -209,6 +209,8 @@ Public Class ScheduleTests
     <Fact>
     Public Sub LessonLengthOfSixtyMarksTheGrid()
         Dim d = OpenWednesdayGraph()
+        ' from Monday's graph, Wednesday's 60 shows Wednesday again and books 60 minutes
+        UI.Run(Sub() Raise(d.TextBox1, "OnClick", EventArgs.Empty))
         UI.Run(Sub() d.RadioButton9.PerformClick())
         Assert.Equal("60min", UI.Run(Function() d.TextBox14.Text))
         Assert.Equal("Selected by:|Anna Smith", Status(d, 59))

@@ -140,13 +140,15 @@ Partial Public Class Dialog1
             TextBox20.Text = "Thursday"
             TextBox19.Text = TextBox20.Text
 
+            ' The new duration is checked, and the saved one is put back on failure.
+            TextBox15.Text = "60min"
             mouseuphandler()
 
             If _errorrespond = 1 Then
                 _errorrespond = 0
+                TextBox15.Text = durationchange
 
-                ' TextBox15 is not written on this path until the end of the method, so it still
-                ' holds the previous duration and the matching button can be rechecked directly.
+                ' TextBox15 holds the previous duration again, and the matching button is rechecked.
                 RadioButton12.Checked = False
                 If TextBox15.Text.ToString.Contains("30") Then
                     RadioButton10.Checked = True
@@ -285,10 +287,13 @@ Partial Public Class Dialog1
             TextBox20.Text = "Friday"
             TextBox19.Text = TextBox20.Text
 
+            ' The new duration is checked, and the saved one is put back on failure.
+            TextBox16.Text = "60min"
             mouseuphandler()
 
             If _errorrespond = 1 Then
                 _errorrespond = 0
+                TextBox16.Text = durationchange
 
                 RadioButton15.Checked = False
                 If TextBox16.Text.ToString.Contains("30") Then
@@ -422,9 +427,12 @@ Partial Public Class Dialog1
             TextBox20.Text = "Saturday"
             TextBox19.Text = TextBox20.Text
 
+            ' The new duration is checked, and the saved one is put back on failure.
+            TextBox17.Text = "60min"
             mouseuphandler()
             If _errorrespond = 1 Then
                 _errorrespond = 0
+                TextBox17.Text = durationchange
 
                 RadioButton18.Checked = False
                 If TextBox17.Text.ToString.Contains("30") Then
@@ -558,9 +566,12 @@ Partial Public Class Dialog1
             TextBox20.Text = "Sunday"
             TextBox19.Text = TextBox20.Text
 
+            ' The new duration is checked, and the saved one is put back on failure.
+            TextBox18.Text = "60min"
             mouseuphandler()
             If _errorrespond = 1 Then
                 _errorrespond = 0
+                TextBox18.Text = durationchange
 
                 RadioButton21.Checked = False
                 If TextBox18.Text.ToString.Contains("30") Then

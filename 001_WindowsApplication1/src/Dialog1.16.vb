@@ -173,11 +173,11 @@ Partial Public Class Dialog1
         Dim drewGraph As Boolean = False
         If DataGridView1.DataSource Is graph AndAlso timeBox.Text <> "" Then
             ' The day is already on the grid: only the length changes, and it is set before
-            ' mouseuphandler checks the booking (as Monday to Thursday do, unlike Friday's RadioButton13).
+            ' mouseuphandler checks the booking.
             lengthBox.Text = minutes & "min"
         ElseIf Val(timeBox.Text) <> 0 Then
             ' Show the day's graph scrolled to the start time (four rows an hour, PM from row 48);
-            ' mouseuphandler then checks the booking with the previous length.
+            ' mouseuphandler then checks the booking with the new length.
             Dim num1 As Integer = Val(timeBox.Text)
             If timeBox.Text.ToString.Contains("PM") Then
                 num1 = If(num1 = 12, num1 * 4, num1 * 4 + 48)
@@ -217,6 +217,7 @@ Partial Public Class Dialog1
             TextBox20.Text = dayName
             TextBox19.Text = TextBox20.Text
             drewGraph = True
+            lengthBox.Text = minutes & "min"
         Else
             ' No start time: nothing to check, the length is only noted below.
             checkedBooking = False
@@ -225,9 +226,8 @@ Partial Public Class Dialog1
             mouseuphandler()
             If _errorrespond = 1 Then
                 _errorrespond = 0
-                ' Rejected: the old length comes back (only where it was already replaced),
-                ' and the buttons are set to match it.
-                If Not drewGraph Then lengthBox.Text = temp
+                ' Rejected: the old length comes back, and the buttons are set to match it.
+                lengthBox.Text = temp
                 own.Checked = False
                 If lengthBox.Text.ToString.Contains("30") Then
                     r30.Checked = True
