@@ -414,6 +414,19 @@ Public Class WorkShopTests
                    Assert.Equal(f1.TabControl3.Width, Forms.Form3.Panel1.Width)
                    Assert.Equal("double", Forms.Form5._DisplayIs)
                End Sub)
+        ' opened again after later switches, the sheet shows the style chosen last
+        Dim tile = Tiles(Function() Forms.Form5._PanelF5, "Active_").Single()
+        UI.Run(Sub()
+                   Dim f5 = Forms.Form5
+                   f5.SingleTabsModeToolStripMenuItem.PerformClick()
+                   f5.BookStyleToolStripMenuItem.PerformClick()
+                   Raise(tile, "OnDoubleClick", EventArgs.Empty)
+                   Assert.Equal("PageFlip", Forms.Form1.TabControl3.TabPages(1).Text)
+                   f5.SingleTabsModeToolStripMenuItem.PerformClick()
+                   f5.AutoScrollToolStripMenuItem.PerformClick()
+                   Raise(tile, "OnDoubleClick", EventArgs.Empty)
+                   Assert.Equal("Scroll", Forms.Form1.TabControl3.TabPages(1).Text)
+               End Sub)
     End Sub
 
     <Fact>

@@ -11,7 +11,7 @@ Partial Public Class Form5
             ' ToString throws if _whatPathSheetM is Nothing. The other branches assign it
             ' directly.
             Form1._senderTag = _whatPathSheetM.ToString
-            ' The layout is rebuilt only when _DisplayIs changes between "single" and "double". A
+            ' The layout is rebuilt only when _DisplayIs names another style than the one checked. A
             ' repeat double-click in the same mode only runs the lines after End If.
             If _DisplayIs <> "single" Then
                 _F5Active = True
@@ -69,9 +69,9 @@ Partial Public Class Form5
             Form1.T5tickJ = 1
             Form1.TabControl3.Dock = Windows.Forms.DockStyle.None
             Form1._senderTag = _whatPathSheetM
-            If _DisplayIs <> "single" Then
+            If _DisplayIs <> "auto" Then
                 _F5Active = True
-                _DisplayIs = "single"
+                _DisplayIs = "auto"
                 Form1.TabControl3.Width = 1040
                 Form1.TabControl3.Height = My.Computer.Screen.Bounds.Height
                 Form1.SingleTabsStyleToolStripMenuItem1.CheckState = CheckState.Unchecked
@@ -147,11 +147,11 @@ Partial Public Class Form5
         ElseIf BookStyleToolStripMenuItem.Checked = True Then
             Form1.TabControl3.Dock = Windows.Forms.DockStyle.None
             Form1._senderTag = _whatPathSheetM
-            ' Book, fading and double all record "double". Switching among these three therefore
-            ' skips this block, including the Form1 menu states and BeginLesson_Click.
-            If _DisplayIs <> "double" Then
+            ' Book and fading record a marker of their own, so a switch among the double-page
+            ' styles runs this block again, with the Form1 menu states and BeginLesson_Click.
+            If _DisplayIs <> "book" Then
                 _F5Active = True
-                _DisplayIs = "double"
+                _DisplayIs = "book"
                 Form1.TabControl3.Width = 1752
                 Form1.TabControl3.Height = My.Computer.Screen.Bounds.Height
                 Form1.SingleTabsStyleToolStripMenuItem1.CheckState = CheckState.Unchecked
@@ -187,9 +187,9 @@ Partial Public Class Form5
         ElseIf FadingStayleToolStripMenuItem.Checked = True Then
             Form1.TabControl3.Dock = Windows.Forms.DockStyle.None
             Form1._senderTag = _whatPathSheetM
-            If _DisplayIs <> "double" Then
+            If _DisplayIs <> "fading" Then
                 _F5Active = True
-                _DisplayIs = "double"
+                _DisplayIs = "fading"
                 Form1.TabControl3.Width = 1752
                 Form1.TabControl3.Height = My.Computer.Screen.Bounds.Height
                 Form1.SingleTabsStyleToolStripMenuItem1.CheckState = CheckState.Unchecked
