@@ -430,6 +430,28 @@ Public Class WorkShopTests
     End Sub
 
     <Fact>
+    Public Sub PagePointerMarksTheHigherPageOfTheBook()
+        SaveList("myWorkShop.xml", "WorkShop", Sheet("Frederic.Chopin", "Nocturne", MakeTiff("Nocturne.tif")))
+        Enter()
+        UI.Run(Sub() Forms.Form5.BookStyleToolStripMenuItem.PerformClick())
+        UI.Run(Sub() Raise(Tiles(Function() Forms.Form5._PanelF5, "Active_").Single(), "OnDoubleClick", EventArgs.Empty))
+        UI.Run(Sub()
+                   Dim f1 = Forms.Form1, f5 = Forms.Form5, f3 = Forms.Form3
+                   ' pages 9 and 10 of a longer score: their numbers decide, not their text
+                   f1.TestPicture1.Tag = "pg9"
+                   f1.TestPicture2.Tag = "pg10"
+                   f1.firstload = 0
+                   f5.ToolStripButton12.PerformClick()
+                   Assert.True(f3.Label2.Visible AndAlso Not f3.Label3.Visible)
+                   ' a right press on the mode button in user mode
+                   f5.ToolStripButton10.Text = "U"
+                   GetType(ToolStripItem).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).
+                       Invoke(f5.ToolStripButton10, {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)})
+                   Assert.True(f3.Label3.Visible AndAlso Not f3.Label2.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BackgroundTileIsKeptForTheNextStart()
         Enter()
         UI.Run(Sub() Forms.Form5.PianoToolStripMenuItem.PerformClick())
