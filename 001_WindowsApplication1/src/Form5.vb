@@ -262,9 +262,9 @@ Partial Public Class Form5
     ''' </summary>
     Private Declare Auto Function SendMessage Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal Msg As UInt32, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
 
-    Private Declare Function waveOutGetNumDevs Lib "winmm.dll" () As Long
+    Private Declare Function waveOutGetNumDevs Lib "winmm.dll" () As Integer
 
-    Public Declare Sub mouse_event Lib "user32.dll" (ByVal dwFlags As Long, ByVal dx As Long, ByVal dy As Long, ByVal cButtons As Long, ByVal dwExtraInfo As Long)
+    Public Declare Sub mouse_event Lib "user32.dll" (ByVal dwFlags As Integer, ByVal dx As Integer, ByVal dy As Integer, ByVal cButtons As Integer, ByVal dwExtraInfo As IntPtr)
 
     ''' <summary>
     ''' The mouse_event flags are bit masks and can be ORed together. A full click needs a DOWN flag
