@@ -57,6 +57,9 @@ Partial Public Class Form5
             Timer2.Enabled = False
             Label3.Visible = False
 
+            RemoveHandler bluelabel.MouseEnter, AddressOf blulelabel_MouseEnter
+            RemoveHandler bluelabel.MouseHover, AddressOf blulelabel_MouseHover
+            RemoveHandler bluelabel.MouseLeave, AddressOf blulelabel_MouseLeave
             AddHandler bluelabel.MouseEnter, AddressOf blulelabel_MouseEnter
             AddHandler bluelabel.MouseHover, AddressOf blulelabel_MouseHover
             AddHandler bluelabel.MouseLeave, AddressOf blulelabel_MouseLeave
@@ -282,7 +285,7 @@ Partial Public Class Form5
             ' From testing you can adjust the number of steps from 0 to 100. In this case it
             ' is set to 50 meaning that the incremate value i will be mutiplied by 2.
 
-            For i As Integer = valueDown2 To 1 Step -1
+            For i As Integer = valueDown2 To 0 Step -1
                 ToolStripLabel2.Text = (i * 2) & "%"
                 valueDown = i
 
