@@ -347,7 +347,7 @@ Partial Public Class Form5
         AutomaticToolStripMenuItem.Checked = False
     End Sub
     Private Sub UserToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles UserToolStripMenuItem.Click
-        If ToolStripButton10.Image Is My.Resources.User_Musician_icon Then Exit Sub
+        If ToolStripButton10.Text = "U" Then Exit Sub
         ' Book, fading and auto-scroll modes all turn pages forward. With the next-page button
         ' disabled, the current page is the last one and the mode is refused.
         If AutoScrollToolStripMenuItem.Checked = True AndAlso ToolStripButton5.Enabled = False Then
@@ -383,7 +383,7 @@ Partial Public Class Form5
         Timer3.Enabled = True
     End Sub
     Private Sub AutomaticToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AutomaticToolStripMenuItem.Click
-        If ToolStripButton10.Image Is My.Resources.AutoMode_icon Then Exit Sub
+        If ToolStripButton10.Text = "A" Then AutomaticToolStripMenuItem.Checked = True : Exit Sub
         MouseToolStripMenuItem.Checked = False
         UserToolStripMenuItem.Checked = False
         ' Auto mode keeps the page buttons as they are, unlike user mode.
