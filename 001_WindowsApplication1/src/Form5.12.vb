@@ -56,7 +56,6 @@ Partial Public Class Form5
         Else
 
 
-            Form1.AudacitySoundRecorderToolStripMenuItem.CheckState = CheckState.Checked
             Try
                 ' The 64-bit Program Files folder is tried first and wins when both exist.
                 If My.Computer.FileSystem.DirectoryExists("C:\Program Files\Audacity\") Or My.Computer.FileSystem.DirectoryExists("C:\Program Files (x86)\Audacity\") Then
@@ -71,6 +70,7 @@ Partial Public Class Form5
                     proc.CreateNoWindow = True
                     proc.WindowStyle = ProcessWindowStyle.Normal
                     Dim process1 As Process = System.Diagnostics.Process.Start(proc)
+                    Form1.AudacitySoundRecorderToolStripMenuItem.CheckState = CheckState.Checked
                     ' The toolbar button is switched only when the Windows recorder was selected.
                     If Form1.WindowsSoundRecorderToolStripMenuItem.CheckState = CheckState.Checked Then
                         Form1.WindowsSoundRecorderToolStripMenuItem.CheckState = CheckState.Unchecked
@@ -99,7 +99,7 @@ Partial Public Class Form5
                 End If
 
             Catch ex As Exception
-
+                MsgBox("   The Audacity Audio Recorder cannot be started. " & ex.Message, MsgBoxStyle.Exclamation, "Audacity Audio Recorder")
             End Try
 
         End If
