@@ -34,12 +34,12 @@ Public Class Form4Tests
     End Function
 
     ''' <summary>
-    ''' Shows Form1 in the Single Page > Tabs style, opens a sheet of three pages through File > Open and the open
-    ''' dialog, and goes full screen, so that Form3 and the toolbar Form4 are up.
+    ''' Shows Form1 in the Single Page > Tabs style, opens a sheet of three pages (or the given number) through File > Open
+    ''' and the open dialog, and goes full screen, so that Form3 and the toolbar Form4 are up.
     ''' </summary>
-    Private Shared Sub FullScreen()
+    Private Shared Sub FullScreen(Optional pages As Integer = 3)
         UI.Messages.Clear()
-        Dim sheet = MakeSheet(3)
+        Dim sheet = MakeSheet(pages)
         UI.Run(Sub()
                    Forms.Form1.Show()
                    Forms.Form1.SingleTabsStyleToolStripMenuItem1.PerformClick()
@@ -252,6 +252,47 @@ Public Class Form4Tests
             Assert.Equal("Hide Page Pointer", UI.Run(Function() Forms.Form4.ToolStripButton13.ToolTipText))
             UI.Run(Sub() Forms.Form4.ToolStripButton13.PerformClick())
             Assert.False(UI.Run(Function() Forms.Form3.Label2.Visible Or Forms.Form3.Label3.Visible))
+            ' pages 9 and 10: the pointer goes by the page numbers, shown from the button and again from the menu
+            ' (whose first show reads no pages)
+            UI.Run(Sub()
+                       Forms.Form1.TestPicture1.Tag = "pg9"
+                       Forms.Form1.TestPicture2.Tag = "pg10"
+                       Forms.Form4.ToolStripButton13.PerformClick()
+                   End Sub)
+            Assert.Equal({True, False}, UI.Run(Function() {Forms.Form3.Label2.Visible, Forms.Form3.Label3.Visible}))
+            UI.Run(Sub()
+                       Forms.Form4.ToolStripButton13.PerformClick()
+                       For i = 1 To 3
+                           ClickItem(Forms.Form4.ViewPagePointerToolStripMenuItem)
+                       Next
+                   End Sub)
+            Assert.Equal({True, False}, UI.Run(Function() {Forms.Form3.Label2.Visible, Forms.Form3.Label3.Visible}))
+        Finally
+            ReturnHome()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' In user mode the right button marks the higher page of the spread, in the book and the fading layout; on a sheet of
+    ''' two pages no page turns, so the spread keeps pages 9 and 10.
+    ''' </summary>
+    <Fact>
+    Public Sub UserRightClickMarksTheHigherPage()
+        FullScreen(2)
+        Try
+            Dim b = UI.Run(Function() Forms.Form4.ToolStripButton4)
+            UI.Run(Sub() Mouse(b, "MouseDown"))
+            UI.WaitFor(Function() b.Text = "U" AndAlso Not Forms.Form4.Timer1.Enabled)
+            For Each book In {True, False}
+                UI.Run(Sub()
+                           If book Then Forms.Form4.BookToolStripMenuItem4.PerformClick() Else Forms.Form4.FadingToolStripMenuItem4.PerformClick()
+                           Dim pics = If(book, {Forms.Form1.TestPicture1, Forms.Form1.TestPicture2}, {Forms.Form1.TestPicture3, Forms.Form1.TestPicture4})
+                           pics(0).Tag = "pg9"
+                           pics(1).Tag = "pg10"
+                           Mouse(b, "MouseDown", MouseButtons.Right)
+                       End Sub)
+                Assert.Equal({False, True}, UI.Run(Function() {Forms.Form3.Label2.Visible, Forms.Form3.Label3.Visible}))
+            Next
         Finally
             ReturnHome()
         End Try
