@@ -473,6 +473,19 @@ Public Class Form4Tests
         End Try
     End Sub
 
+    ''' <summary>Page Up and Page Down click the mouse; a key typed after them still goes on to the toolbar.</summary>
+    <Fact>
+    Public Sub KeysAfterPageUpAreNotSwallowed()
+        FullScreen()
+        Try
+            Dim press = Function(k As Keys) UI.Run(Function() Forms.Form4.PreProcessMessage(Message.Create(Forms.Form4.Handle, &H100, New IntPtr(k), IntPtr.Zero)))
+            Assert.True(press(Keys.PageUp))
+            Assert.False(press(Keys.D9))
+        Finally
+            ReturnHome()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub AudacityWithoutInstallerWarns()
         FullScreen()

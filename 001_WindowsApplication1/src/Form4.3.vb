@@ -430,6 +430,8 @@ Partial Public Class Form4
             Case Keys.PageDown
                 Do_LMouseClick()
                 bHandled = True
+            Case Else
+                bHandled = MyBase.ProcessCmdKey(msg, keyData)
 
         End Select
         Return bHandled
