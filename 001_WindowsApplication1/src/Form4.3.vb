@@ -12,7 +12,7 @@ Partial Public Class Form4
     ''' Win32 mouse_event. The dx and dy arguments are passed as 0 without the move flag, so clicks
     ''' land wherever the cursor already is.
     ''' </summary>
-    Public Declare Sub mouse_event Lib "user32.dll" Alias "mouse_event" (ByVal dwFlags As Long, ByVal dx As Long, ByVal dy As Long, ByVal cButtons As Long, ByVal dwExtraInfo As Long)
+    Public Declare Sub mouse_event Lib "user32.dll" Alias "mouse_event" (ByVal dwFlags As Integer, ByVal dx As Integer, ByVal dy As Integer, ByVal cButtons As Integer, ByVal dwExtraInfo As IntPtr)
 
 
     ''' <summary>
