@@ -121,10 +121,9 @@ Partial Public Class Form4
             End If
 
 
-            ' Unlike the single and auto-scroll branches, width is not reset to 1752 here. size2
-            ' below uses the control's current width.
             Form1.TabControl3.SuspendLayout()
             Form1.TabControl3.Visible = False
+            Form1.TabControl3.Width = 1752
             Form1.BookStyleToolStripMenuItem1.CheckState = System.Windows.Forms.CheckState.Unchecked
             Form1.DoubleTabsStyleToolStripMenuItem1.CheckState = System.Windows.Forms.CheckState.Checked
             Form1.imgx = 0
@@ -160,6 +159,7 @@ Partial Public Class Form4
 
             Form1.TabControl3.SuspendLayout()
             Form1.TabControl3.Visible = False
+            Form1.TabControl3.Width = 1752
             Form1.FadingStyleToolStripMenuItem1.CheckState = System.Windows.Forms.CheckState.Unchecked
             Form1.DoubleTabsStyleToolStripMenuItem1.CheckState = System.Windows.Forms.CheckState.Checked
             Form1.imgx = 0
