@@ -255,8 +255,7 @@ Partial Public Class Form4
 
             Form1.imgx = 0
             Form1.imgy = 1
-            ' In this branch the 100% text goes to ToolStripButton14, not ToolStripLabel1.
-            ToolStripButton14.Text = 100 & "%"
+            ToolStripLabel1.Text = 100 & "%"
             Dim size2 = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
             If size2.X <= 0 Then
                 Form1.TabControl3.Size = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width, Screen.PrimaryScreen.Bounds.Height)
@@ -295,7 +294,7 @@ Partial Public Class Form4
 
             Form1.imgx = 0
             Form1.imgy = 1
-            ToolStripButton14.Text = 100 & "%"
+            ToolStripLabel1.Text = 100 & "%"
             Form1._FadingStyleToolStrip()
             Form1._FadingStyleZoomPlus()
             Form5._DisplayIs = "double"
@@ -317,7 +316,7 @@ Partial Public Class Form4
 
             Form1.imgx = 0
             Form1.imgy = 1
-            ToolStripButton14.Text = 100 & "%"
+            ToolStripLabel1.Text = 100 & "%"
             Form1._FadingStyleToolStrip()
             Form1._FadingStyleZoomPlus()
             Form5._DisplayIs = "double"

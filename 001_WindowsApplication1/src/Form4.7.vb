@@ -32,7 +32,7 @@ Partial Public Class Form4
             Form1.imgy = 1
 
             ' After a layout switch the zoom label reads 100%.
-            ToolStripButton14.Text = "100%"
+            ToolStripLabel1.Text = "100%"
 
             ' Centres a 1752-wide area on the screen. At 1920 wide, 960 - 876 = 84, so it is
             ' centred at x 84. At 1600 wide, 800 - 876 = -76, so it fills the screen from 0,0
@@ -74,7 +74,7 @@ Partial Public Class Form4
             Form1.imgx = 0
             Form1.imgy = 1
 
-            ToolStripButton14.Text = "100%"
+            ToolStripLabel1.Text = "100%"
 
             Dim currentPointxxx As New Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
             If currentPointxxx.X <= 0 Then
@@ -111,7 +111,7 @@ Partial Public Class Form4
             Form1.imgx = 0
             Form1.imgy = 1
 
-            ToolStripButton14.Text = "100%"
+            ToolStripLabel1.Text = "100%"
 
             Form1._BookFormToolStrip()
             Form1._BookStyle_ImageToImage()
@@ -140,7 +140,7 @@ Partial Public Class Form4
             Form1.imgx = 0
             Form1.imgy = 1
 
-            ToolStripButton14.Text = "100%"
+            ToolStripLabel1.Text = "100%"
 
             Form1._BookFormToolStrip()
             Form1._BookStyle_ImageToImage()
