@@ -108,7 +108,7 @@ Partial Public Class Form4
         If Not NumericUpDown1.Visible Then
             NumericUpDown1.Visible = True
         Else
-            ToolStripButton9.Font = New System.Drawing.Font("Segoe UI", 11, System.Drawing.FontStyle.Bold)
+            If ToolStripButton9.Font.Size <> 11 Then ToolStripButton9.Font = New System.Drawing.Font("Segoe UI", 11, System.Drawing.FontStyle.Bold)
             NumericUpDown1.Visible = False
             ToolStripButton9.Text = "  " & NumericUpDown1.Value & "     "
         End If
