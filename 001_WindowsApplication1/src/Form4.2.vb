@@ -89,13 +89,14 @@ Partial Public Class Form4
             ' Same centring as the tab styles, but with a 14 px margin.
             posCenter = (Form1.tab3size.X / 2) - (Form1.TestPictureD.Width / 2) - 14
             If posCenter < 0 Then posCenter = 0
-            ' The stream stays open in fs1 because an Image built by FromStream reads from that
-            ' stream for as long as the image is used.
+            ' The page is shown as a copy, so the image and its stream are released at once.
             fs1 = System.IO.File.OpenRead(Form1.pathload)
             srcBmp = System.Drawing.Image.FromStream(fs1)
             ' Shows one page of a multi-page image. An index past the last page throws.
             srcBmp.SelectActiveFrame(Imaging.FrameDimension.Page, currentdouble)
-            Form1.TestPictureD.Image = srcBmp
+            Form1.TestPictureD.Image = New Bitmap(srcBmp)
+            srcBmp.Dispose()
+            fs1.Close()
             ' Only overlays whose Tag equals the picture's Tag stay visible, which means the
             ' overlays of the current page.
             For Each boxes As PictureBox In Form1.TestPictureD.Controls
