@@ -492,7 +492,7 @@ Public Class Form4Tests
         Try
             UI.Run(Sub() Forms.Form4.ToolStripButton14.PerformClick())
             Assert.Contains("cannot install Audacity", UI.NextMessage())
-            Assert.True(UI.Run(Function() Forms.Form1.AudacitySoundRecorderToolStripMenuItem.Checked))
+            Assert.False(UI.Run(Function() Forms.Form1.AudacitySoundRecorderToolStripMenuItem.Checked))
         Finally
             UI.Run(Sub() Forms.Form1.AudacitySoundRecorderToolStripMenuItem.Checked = False)
             ReturnHome()

@@ -252,9 +252,6 @@ Partial Public Class Form4
             End While
 
         Else
-            ' The Audacity item is checked here even if the user later declines the install or
-            ' nothing can be launched.
-            Form1.AudacitySoundRecorderToolStripMenuItem.CheckState = CheckState.Checked
 
             Try
 
@@ -271,6 +268,7 @@ Partial Public Class Form4
                     PSI.CreateNoWindow = True
                     PSI.WindowStyle = ProcessWindowStyle.Normal
                     Dim PR2 As Process = Process.Start(PSI)
+                    Form1.AudacitySoundRecorderToolStripMenuItem.CheckState = CheckState.Checked
 
                     ' Swaps the recorder icon and tooltip to Audacity only when the Windows
                     ' recorder was the selected one.
@@ -301,7 +299,9 @@ Partial Public Class Form4
                         Dim PR2 As Process = Process.Start(PSI)
                     End If
                 End If
-            Catch : End Try
+            Catch ex As Exception
+                MsgBox("   The Audacity Audio Recorder cannot be started. " & ex.Message, MsgBoxStyle.Exclamation, "Audacity Audio Recorder")
+            End Try
         End If
     End Sub
 
