@@ -266,17 +266,6 @@ Public Class ScheduleTests
         CloseDialog(d)
     End Sub
 
-    ' The step's first message box is answered Yes (the UI module's timer closes any later one).
-    Private Shared Sub AnswerYes(action As Action)
-        UI.Post(action)
-        UI.Post(Sub()
-                    For Each f In Application.OpenForms.Cast(Of Form).Where(Function(m) m.GetType().Name = "MessageBoxForm").ToList()
-                        f.DialogResult = DialogResult.Yes
-                    Next
-                End Sub)
-        UI.WaitFor(AddressOf UI.PostedDone)
-    End Sub
-
     <Fact>
     Public Sub AmendingACommittedSlotKeepsTheStudent()
         WriteStudents(Anna, Tom)
@@ -284,7 +273,8 @@ Public Class ScheduleTests
         Dim d = OpenSchedule(1)
         UI.Run(Sub() d.Button4.PerformClick())
         UI.Run(Sub() d.TextBox7.Text = "10:30AM")
-        AnswerYes(Sub() d.RadioButton7.PerformClick())
+        WorkShopTests.PostAnsweredYes(Sub() d.RadioButton7.PerformClick())
+        UI.WaitFor(AddressOf UI.PostedDone)
         Assert.Equal("Selected by:|Tom Brown", Status(d, 43))
         Assert.Equal("Unoccupyed:|", Status(d, 40))
         CloseDialog(d)
@@ -304,7 +294,8 @@ Public Class ScheduleTests
                    d.DataGridView1.Rows(56).Cells(2).Value = "Anna Smith"
                    d.TextBox7.Text = "10:00AM"
                End Sub)
-        AnswerYes(Sub() d.RadioButton9.PerformClick())
+        WorkShopTests.PostAnsweredYes(Sub() d.RadioButton9.PerformClick())
+        UI.WaitFor(AddressOf UI.PostedDone)
         Assert.Equal("Commited to:_Selected by:|Eve Green_Anna Smith", Status(d, 43))
         Assert.Equal("Unoccupyed:|", Status(d, 56))
         ' a new selection gives each committed row back to its own student

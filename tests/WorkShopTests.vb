@@ -102,7 +102,7 @@ Public Class WorkShopTests
     End Sub
 
     ''' <summary>Answers Yes to the message box that the step opens, before the UI module's timer closes it.</summary>
-    Private Shared Sub PostAnsweredYes(action As Action)
+    Friend Shared Sub PostAnsweredYes(action As Action)
         UI.Post(action)
         UI.Post(Sub()
                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
