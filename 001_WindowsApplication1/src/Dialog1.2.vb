@@ -161,8 +161,8 @@ Partial Public Class Dialog1
             Dim thisday As Integer
             thisyear = CInt(set2.GetValue(0))
             thisday = CInt(set2.GetValue(1))
-            ' A February 29 birthday throws here in a non-leap year.
-            BirthDayItem.Date = New Date(thismonth, thisyear, thisday)
+            ' A February 29 birthday falls on February 28 in a non-leap year.
+            BirthDayItem.Date = New Date(thismonth, thisyear, Math.Min(thisday, Date.DaysInMonth(thismonth, thisyear)))
 
             Dim checkforsame As Boolean = False
 
