@@ -71,7 +71,7 @@ Partial Public Class Dialog1
         cellX = Form1.DataGridView10.CurrentCell.ColumnIndex
 
         ' Skips all filling only when all three cells are DBNull. If any one has a value, all
-        ' three are read as strings.
+        ' three are read as strings, a DBNull one as "".
         If IsDBNull(Form1.DataGridView10.CurrentRow.Cells.Item(3).Value) = True AndAlso IsDBNull(Form1.DataGridView10.CurrentRow.Cells.Item(4).Value) = True AndAlso IsDBNull(Form1.DataGridView10.CurrentRow.Cells.Item(5).Value) = True Then
 
         Else
@@ -79,9 +79,9 @@ Partial Public Class Dialog1
             '4 - time
             '5 - duration
 
-            strday = Form1.DataGridView10.CurrentRow.Cells.Item(3).Value
-            strtime = Form1.DataGridView10.CurrentRow.Cells.Item(4).Value
-            strdur = Form1.DataGridView10.CurrentRow.Cells.Item(5).Value
+            strday = Form1.DataGridView10.CurrentRow.Cells.Item(3).Value.ToString
+            strtime = Form1.DataGridView10.CurrentRow.Cells.Item(4).Value.ToString
+            strdur = Form1.DataGridView10.CurrentRow.Cells.Item(5).Value.ToString
 
             ' Matches the three-letter day name anywhere in the days string, so the day list needs
             ' no particular order or separator.

@@ -219,8 +219,8 @@ Partial Public Class Dialog1
                     TextBox20.Text = "" : TextBox21.Text = "" : TextBox22.Text = ""
                 Else
                     TextBox20.Text = CType(Form1.DataGridView10.Rows(flemail).Cells(3).Value, String)
-                    TextBox21.Text = CType(Form1.DataGridView10.Rows(flemail).Cells(4).Value, String)
-                    TextBox22.Text = CType(Form1.DataGridView10.Rows(flemail).Cells(5).Value, String)
+                    TextBox21.Text = Form1.DataGridView10.Rows(flemail).Cells(4).Value.ToString
+                    TextBox22.Text = Form1.DataGridView10.Rows(flemail).Cells(5).Value.ToString
                     Form1.TextBox4.Text = TextBox20.Text & " Tutaj"
                 End If
             Catch
