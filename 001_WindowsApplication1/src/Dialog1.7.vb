@@ -43,9 +43,9 @@ Partial Public Class Dialog1
             GroupBox1.Visible = True
             Label7.Visible = True
             TextBox19.Text = "Monday"
-            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value
-            TextBox21.Text = Form1.DataGridView10.CurrentRow.Cells(4).Value
-            TextBox22.Text = Form1.DataGridView10.CurrentRow.Cells(5).Value
+            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value.ToString
+            TextBox21.Text = Form1.DataGridView10.CurrentRow.Cells(4).Value.ToString
+            TextBox22.Text = Form1.DataGridView10.CurrentRow.Cells(5).Value.ToString
             TextBox1.Focus()
         ElseIf CheckBox14.CheckState = CheckState.Checked And TextBox1.Text = "" Then
             chb14 = "Mon" + "\"
@@ -97,7 +97,7 @@ Partial Public Class Dialog1
             ' "Selected by:" row in the grid becomes "Unoccupyed:" with column 2 cleared, whoever
             ' chose it.
             For c As Integer = 0 To DataGridView1.RowCount - 1 Step +1
-                If DataGridView1.Rows(c).Cells(1).Value = "Selected by:" Then
+                If DataGridView1.Rows(c).Cells(1).Value.ToString = "Selected by:" Then
                     DataGridView1.Rows(c).Cells(1).Value = "Unoccupyed:"
                     DataGridView1.Rows(c).Cells(2).Value = ""
                 End If
@@ -109,9 +109,9 @@ Partial Public Class Dialog1
             GroupBox1.Visible = False
             ' Restores TextBox20 to TextBox22 from the current row, replacing any day name written
             ' there while ticking.
-            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value
-            TextBox21.Text = Form1.DataGridView10.CurrentRow.Cells(4).Value
-            TextBox22.Text = Form1.DataGridView10.CurrentRow.Cells(5).Value
+            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value.ToString
+            TextBox21.Text = Form1.DataGridView10.CurrentRow.Cells(4).Value.ToString
+            TextBox22.Text = Form1.DataGridView10.CurrentRow.Cells(5).Value.ToString
             DataGridView1.Visible = True
             DataGridView1.ClearSelection()
         End If
@@ -160,7 +160,7 @@ Partial Public Class Dialog1
             TextBox19.Text = "Tuesday"
             ' Unlike Monday, only column 3 is copied when ticking, and TextBox21 and TextBox22
             ' keep their values.
-            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value
+            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value.ToString
             TextBox6.Focus()
         ElseIf CheckBox13.CheckState = CheckState.Checked And TextBox6.Text = "" Then
             chb13 = "Tue" + "\"
@@ -197,7 +197,7 @@ Partial Public Class Dialog1
             ' This must stay after the greying loop, as in the Monday handler, because rows greyed
             ' there no longer equal "Selected by:".
             For c As Integer = 0 To DataGridView1.RowCount - 1 Step +1
-                If DataGridView1.Rows(c).Cells(1).Value = "Selected by:" Then
+                If DataGridView1.Rows(c).Cells(1).Value.ToString = "Selected by:" Then
                     DataGridView1.Rows(c).Cells(1).Value = "Unoccupyed:"
                     DataGridView1.Rows(c).Cells(2).Value = ""
                 End If
@@ -207,9 +207,9 @@ Partial Public Class Dialog1
             TextBox6.Visible = False
             GroupBox2.Visible = False
             Label8.Visible = False
-            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value
-            TextBox21.Text = Form1.DataGridView10.CurrentRow.Cells(4).Value
-            TextBox22.Text = Form1.DataGridView10.CurrentRow.Cells(5).Value
+            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value.ToString
+            TextBox21.Text = Form1.DataGridView10.CurrentRow.Cells(4).Value.ToString
+            TextBox22.Text = Form1.DataGridView10.CurrentRow.Cells(5).Value.ToString
             DataGridView1.Visible = True
             DataGridView1.ClearSelection()
         End If
@@ -248,7 +248,7 @@ Partial Public Class Dialog1
             TextBox7.Visible = True
             Label9.Visible = True
             GroupBox3.Visible = True
-            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value
+            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value.ToString
             TextBox7.Focus()
         Else
             chb12 = "Wed" + "\"
@@ -285,7 +285,7 @@ Partial Public Class Dialog1
             ' This must stay after the greying loop, because rows greyed there no longer equal
             ' "Selected by:".
             For c As Integer = 0 To DataGridView1.RowCount - 1 Step +1
-                If DataGridView1.Rows(c).Cells(1).Value = "Selected by:" Then
+                If DataGridView1.Rows(c).Cells(1).Value.ToString = "Selected by:" Then
                     DataGridView1.Rows(c).Cells(1).Value = "Unoccupyed:"
                     DataGridView1.Rows(c).Cells(2).Value = ""
                 End If
@@ -295,9 +295,9 @@ Partial Public Class Dialog1
             Label9.Visible = False
             TextBox7.Visible = False
             GroupBox3.Visible = False
-            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value
-            TextBox21.Text = Form1.DataGridView10.CurrentRow.Cells(4).Value
-            TextBox22.Text = Form1.DataGridView10.CurrentRow.Cells(5).Value
+            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value.ToString
+            TextBox21.Text = Form1.DataGridView10.CurrentRow.Cells(4).Value.ToString
+            TextBox22.Text = Form1.DataGridView10.CurrentRow.Cells(5).Value.ToString
             DataGridView1.Visible = True
             DataGridView1.ClearSelection()
         End If
@@ -335,7 +335,7 @@ Partial Public Class Dialog1
             Label10.Visible = True
             TextBox8.Visible = True
             GroupBox4.Visible = True
-            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value
+            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value.ToString
             TextBox8.Focus()
         Else
             chb11 = "Thu" + "\"
@@ -374,7 +374,7 @@ Partial Public Class Dialog1
             ' This must stay after the greying loop, because rows greyed there no longer equal
             ' "Selected by:".
             For c As Integer = 0 To DataGridView1.RowCount - 1 Step +1
-                If DataGridView1.Rows(c).Cells(1).Value = "Selected by:" Then
+                If DataGridView1.Rows(c).Cells(1).Value.ToString = "Selected by:" Then
                     DataGridView1.Rows(c).Cells(1).Value = "Unoccupyed:"
                     DataGridView1.Rows(c).Cells(2).Value = ""
                 End If
@@ -384,9 +384,9 @@ Partial Public Class Dialog1
             Label10.Visible = False
             TextBox8.Visible = False
             GroupBox4.Visible = False
-            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value
-            TextBox21.Text = Form1.DataGridView10.CurrentRow.Cells(4).Value
-            TextBox22.Text = Form1.DataGridView10.CurrentRow.Cells(5).Value
+            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value.ToString
+            TextBox21.Text = Form1.DataGridView10.CurrentRow.Cells(4).Value.ToString
+            TextBox22.Text = Form1.DataGridView10.CurrentRow.Cells(5).Value.ToString
             DataGridView1.Visible = True
             DataGridView1.ClearSelection()
         End If
