@@ -44,7 +44,7 @@ Partial Public Class Dialog1
                 DataGridView1.Rows(r).Cells(1).Style.BackColor = Color.DodgerBlue
                 DataGridView1.Rows(r).Cells(2).Style.BackColor = Color.DodgerBlue
                 DataGridView1.Rows(r).Cells(1).Style.ForeColor = Color.DodgerBlue
-            ElseIf DataGridView1.Rows(r).Cells(1).Value.Contains("Occupy by:") = True Then
+            ElseIf DataGridView1.Rows(r).Cells(1).Value.ToString.Contains("Occupy by:") = True Then
                 DataGridView1.Rows(r).Cells(1).Value = "Occupy by:"
                 DataGridView1.Rows(r).Cells(0).Style.BackColor = Color.OrangeRed
                 DataGridView1.Rows(r).Cells(1).Style.BackColor = Color.OrangeRed
@@ -170,7 +170,7 @@ Partial Public Class Dialog1
                 DataGridView1.Rows(r).Cells(1).Style.BackColor = Color.DodgerBlue
                 DataGridView1.Rows(r).Cells(2).Style.BackColor = Color.DodgerBlue
                 DataGridView1.Rows(r).Cells(1).Style.ForeColor = Color.DodgerBlue
-            ElseIf DataGridView1.Rows(r).Cells(1).Value.Contains("Occupy by:") = True Then
+            ElseIf DataGridView1.Rows(r).Cells(1).Value.ToString.Contains("Occupy by:") = True Then
                 DataGridView1.Rows(r).Cells(1).Value = "Occupy by:"
                 DataGridView1.Rows(r).Cells(0).Style.BackColor = Color.OrangeRed
                 DataGridView1.Rows(r).Cells(1).Style.BackColor = Color.OrangeRed
@@ -280,7 +280,7 @@ Partial Public Class Dialog1
                 DataGridView1.Rows(r).Cells(1).Style.BackColor = Color.DodgerBlue
                 DataGridView1.Rows(r).Cells(2).Style.BackColor = Color.DodgerBlue
                 DataGridView1.Rows(r).Cells(1).Style.ForeColor = Color.DodgerBlue
-            ElseIf DataGridView1.Rows(r).Cells(1).Value.Contains("Occupy by:") = True Then
+            ElseIf DataGridView1.Rows(r).Cells(1).Value.ToString.Contains("Occupy by:") = True Then
                 DataGridView1.Rows(r).Cells(1).Value = "Occupy by:"
                 DataGridView1.Rows(r).Cells(0).Style.BackColor = Color.OrangeRed
                 DataGridView1.Rows(r).Cells(1).Style.BackColor = Color.OrangeRed
@@ -391,7 +391,7 @@ Partial Public Class Dialog1
                 DataGridView1.Rows(r).Cells(1).Style.BackColor = Color.DodgerBlue
                 DataGridView1.Rows(r).Cells(2).Style.BackColor = Color.DodgerBlue
                 DataGridView1.Rows(r).Cells(1).Style.ForeColor = Color.DodgerBlue
-            ElseIf DataGridView1.Rows(r).Cells(1).Value.Contains("Occupy by:") = True Then
+            ElseIf DataGridView1.Rows(r).Cells(1).Value.ToString.Contains("Occupy by:") = True Then
                 DataGridView1.Rows(r).Cells(1).Value = "Occupy by:"
                 DataGridView1.Rows(r).Cells(0).Style.BackColor = Color.OrangeRed
                 DataGridView1.Rows(r).Cells(1).Style.BackColor = Color.OrangeRed
