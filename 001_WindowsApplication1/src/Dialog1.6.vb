@@ -11,7 +11,7 @@ Partial Public Class Dialog1
         Dim i As Integer
 
         For i = 0 To DataGridView1.RowCount - 1
-            If DataGridView1.Rows(i).Cells(1).Value = "Selected by:" Then
+            If DataGridView1.Rows(i).Cells(1).Value.ToString = "Selected by:" Then
                 ' The warning appears at most once, however many rows are marked, because the loop
                 ' exits after the first match.
                 MsgBox("         Only entries marked  {Selected by:}   will be cancel from the      {24Hr. Daily Graph}. To cancel entries marked  {Commited to:},  click the   [ Cancel ]  button in the {Students:} folder and then select  [ No ] when asked if you wish to save changes...", MsgBoxStyle.Information, "Cancel...")
@@ -23,30 +23,37 @@ Partial Public Class Dialog1
         ' grid shows none of the seven, no file is read.
         If DataGridView1.DataSource Is graph0 Then
             '---this re-sets the tempdataset back to default---
+            graph0.Clear()
             graph0.ReadXml(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\Mazurka\User\Schedule\Mondaygraph.xml")
 
         ElseIf DataGridView1.DataSource Is graph1 Then
             '---this re-sets the tempdataset back to default---
+            graph1.Clear()
             graph1.ReadXml(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\Mazurka\User\Schedule\Tuesdaygraph.xml")
 
         ElseIf DataGridView1.DataSource Is graph2 Then
             '---this re-sets the tempdataset back to default---
+            graph2.Clear()
             graph2.ReadXml(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\Mazurka\User\Schedule\Wednesdaygraph.xml")
 
         ElseIf DataGridView1.DataSource Is graph3 Then
             '---this re-sets the tempdataset back to default---
+            graph3.Clear()
             graph3.ReadXml(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\Mazurka\User\Schedule\Thursdaygraph.xml")
 
         ElseIf DataGridView1.DataSource Is graph4 Then
             '---this re-sets the tempdataset back to default---
+            graph4.Clear()
             graph4.ReadXml(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\Mazurka\User\Schedule\Fridaygraph.xml")
 
         ElseIf DataGridView1.DataSource Is graph5 Then
             '---this re-sets the tempdataset back to default---
+            graph5.Clear()
             graph5.ReadXml(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\Mazurka\User\Schedule\Saturdaygraph.xml")
 
         ElseIf DataGridView1.DataSource Is graph6 Then
             '---this re-sets the tempdataset back to default---
+            graph6.Clear()
             graph6.ReadXml(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\Mazurka\User\Schedule\Sundaygraph.xml")
 
         Else
@@ -118,9 +125,9 @@ Partial Public Class Dialog1
         TextBox19.Text = ""
         ' The student grid is hidden before the reload and shown again only when the reload
         ' succeeds. A failed read leaves it hidden.
-        Form1.DataGridView11.Hide()
+        Form1.DataGridView10.Hide()
 
-        ' Any failure in this block, such as a missing file or no "Student" table, is swallowed,
+        ' Any failure in this block, such as a missing file or no "Student" table, is reported,
         ' and the dialog still closes.
         Try
             '---reload the student list to deletion---
@@ -134,14 +141,12 @@ Partial Public Class Dialog1
             Form1.DataGridView10.DataMember = "Student"
 
             'apply color formatting for blank fields...
-            For i = 0 To Form1.DataGridView10.RowCount - 2
-                ' The outer loop stops one short of the last row, which is the grid's new-row
-                ' placeholder when adding rows is allowed. With zero or one row, nothing is
-                ' greyed.
+            For i = 0 To Form1.DataGridView10.RowCount - 1
+                ' The student grid allows no new rows, so the last row is a student too.
                 For j = 0 To Form1.DataGridView10.ColumnCount - 1
                     ' Only cells whose value is exactly "-none-" are greyed, and the colour is set
-                    ' on each cell's own style.
-                    If Form1.DataGridView10.Rows(i).Cells(j).Value = "-none-" Then
+                    ' on each cell's own style. An empty (DBNull) cell is read as "".
+                    If Form1.DataGridView10.Rows(i).Cells(j).Value.ToString = "-none-" Then
                         Form1.DataGridView10.Rows(i).Cells(j).Style.ForeColor = Color.Gray
                     Else
                     End If
@@ -149,7 +154,8 @@ Partial Public Class Dialog1
             Next
 
             Form1.DataGridView10.Show()
-        Catch
+        Catch ex As Exception
+            MsgBox("Unable to reload the student list: " & ex.Message, MsgBoxStyle.Exclamation, "Cancel...")
         End Try
 
         ' The flag is set before closing, so code that reads it after the dialog closes can tell
