@@ -36,23 +36,23 @@ Partial Public Class Dialog1
         Dim N As Integer
         Dim lastElement As Integer = 0
         ' This offset is added to PM rows; the worked numbers are in the day blocks below.
-        Dim sTartIt As Integer = 43 + 4
+        Dim sTartIt As Integer = 48
         Dim GoTo_Row As Integer
         ' Form1.DataGridView10 must have a current row. These reads and the title at 68 are
         ' outside any Try, so a missing row throws out of the handler.
         N = Form1.DataGridView10.CurrentRow.Index
         DayIndex = Form1.DataGridView10.CurrentRow.Index
         Try
-            ' Only column 3 is tested for DBNull. If it has a value but column 4 or 5 is DBNull,
-            ' CType throws and the Catch leaves the remaining boxes with their earlier text.
+            ' Only column 3 is tested for DBNull. If it has a value, a DBNull column 4 or 5 is
+            ' shown as empty.
             If IsDBNull(Form1.DataGridView10.CurrentRow.Cells(3).Value) = True Then
                 TextBox20.Text = ""
                 TextBox21.Text = ""
                 TextBox22.Text = ""
             Else
                 TextBox20.Text = CType(Form1.DataGridView10.Rows(DayIndex).Cells(3).Value, String)
-                TextBox21.Text = CType(Form1.DataGridView10.Rows(DayIndex).Cells(4).Value, String)
-                TextBox22.Text = CType(Form1.DataGridView10.Rows(DayIndex).Cells(5).Value, String)
+                TextBox21.Text = Form1.DataGridView10.Rows(DayIndex).Cells(4).Value.ToString
+                TextBox22.Text = Form1.DataGridView10.Rows(DayIndex).Cells(5).Value.ToString
             End If
         Catch
         End Try
@@ -75,7 +75,7 @@ Partial Public Class Dialog1
             If lastElement = 1 Then
                 TextBox19.Text = "Monday"
                 ' Empty text goes to the PM branch, not the AM one. Val("") is 0, so R becomes 0 *
-                ' 4 + 47 = 47. Every day block below follows the same rule.
+                ' 4 + 48 = 48. Every day block below follows the same rule.
                 If (TextBox1.Text <> "") AndAlso InStr(TextBox1.Text, "PM") = 0 Then
                     N = Val(TextBox1.Text)
                     If N = 12 Then
@@ -90,7 +90,7 @@ Partial Public Class Dialog1
                     If N = 12 Then
                         R = 0 + 48
                     Else
-                        ' PM rows are offset by sTartIt (47), so "3 PM" gives 3 * 4 + 47 = 59,
+                        ' PM rows are offset by sTartIt (48), so "3 PM" gives 3 * 4 + 48 = 60,
                         ' while "12 PM" is pinned to 48 above. Val stops at the first non-numeric
                         ' character, so "3:30 PM" also gives N = 3.
                         R = (N * 4) + sTartIt
@@ -268,25 +268,25 @@ Partial Public Class Dialog1
             DataGridView1.Columns(2).Width = 200
             For GoTo_Row = 0 To DataGridView1.RowCount - 1
                 ' Values are matched against exact status strings, including the combined "Occupy
-                ' by:_" forms. Any other value falls to Gray.
-                If DataGridView1.Rows(GoTo_Row).Cells(1).Value = "Occupy by:" Then
+                ' by:_" forms. Any other value, an empty (DBNull) one too, falls to Gray.
+                If DataGridView1.Rows(GoTo_Row).Cells(1).Value.ToString = "Occupy by:" Then
                     DataGridView1.Rows(GoTo_Row).Cells(0).Style.BackColor = Color.OrangeRed
                     DataGridView1.Rows(GoTo_Row).Cells(1).Style.BackColor = Color.OrangeRed
                     DataGridView1.Rows(GoTo_Row).Cells(2).Style.BackColor = Color.OrangeRed
                     ' Setting the text colour equal to the background hides the status word in
                     ' column 1, leaving only the colour.
                     DataGridView1.Rows(GoTo_Row).Cells(1).Style.ForeColor = Color.OrangeRed
-                ElseIf (DataGridView1.Rows(GoTo_Row).Cells(1).Value = "Commited to:") OrElse (DataGridView1.Rows(GoTo_Row).Cells(1).Value = "Occupy by:_Commited to:") Then
+                ElseIf (DataGridView1.Rows(GoTo_Row).Cells(1).Value.ToString = "Commited to:") OrElse (DataGridView1.Rows(GoTo_Row).Cells(1).Value.ToString = "Occupy by:_Commited to:") Then
                     DataGridView1.Rows(GoTo_Row).Cells(0).Style.BackColor = Color.DarkOrange
                     DataGridView1.Rows(GoTo_Row).Cells(1).Style.BackColor = Color.DarkOrange
                     DataGridView1.Rows(GoTo_Row).Cells(2).Style.BackColor = Color.DarkOrange
                     DataGridView1.Rows(GoTo_Row).Cells(1).Style.ForeColor = Color.DarkOrange
-                ElseIf (DataGridView1.Rows(GoTo_Row).Cells(1).Value = "Selected by:") OrElse (DataGridView1.Rows(GoTo_Row).Cells(1).Value = "Occupy by:_Selected by:") Then
+                ElseIf (DataGridView1.Rows(GoTo_Row).Cells(1).Value.ToString = "Selected by:") OrElse (DataGridView1.Rows(GoTo_Row).Cells(1).Value.ToString = "Occupy by:_Selected by:") Then
                     DataGridView1.Rows(GoTo_Row).Cells(0).Style.BackColor = Color.DodgerBlue
                     DataGridView1.Rows(GoTo_Row).Cells(1).Style.BackColor = Color.DodgerBlue
                     DataGridView1.Rows(GoTo_Row).Cells(2).Style.BackColor = Color.DodgerBlue
                     DataGridView1.Rows(GoTo_Row).Cells(1).Style.ForeColor = Color.DodgerBlue
-                ElseIf DataGridView1.Rows(GoTo_Row).Cells(1).Value = "Unoccupyed:" Then
+                ElseIf DataGridView1.Rows(GoTo_Row).Cells(1).Value.ToString = "Unoccupyed:" Then
                     DataGridView1.Rows(GoTo_Row).Cells(0).Style.BackColor = Color.PaleGreen
                     DataGridView1.Rows(GoTo_Row).Cells(1).Style.BackColor = Color.PaleGreen
                     DataGridView1.Rows(GoTo_Row).Cells(2).Style.BackColor = Color.PaleGreen
