@@ -107,6 +107,21 @@ Public Class ScheduleTests
         Assert.EndsWith("* School of Music", UI.Run(Function() d.Label14.Text))
         CloseDialog(d)
         Assert.Equal(0, UI.Run(Function() Forms.Form1._iconclick))
+        ' a student with days but no times or lengths yet, and one with none of the three
+        WriteStudents(Anna, "<Student><Last>Green</Last><First>Eve</First><Instrument>Violin</Instrument><Days>Mon\</Days></Student>",
+                      "<Student><Last>White</Last><First>Joe</First><Instrument>-none-</Instrument></Student>")
+        d = OpenSchedule(1)
+        Assert.True(UI.Run(Function() d.CheckBox14.Checked AndAlso d.TextBox1.Text = ""))
+        CloseDialog(d)
+        d = OpenSchedule(2)
+        UI.Run(Sub()
+                   d.TextBox1.Text = "9:00AM"
+                   d.CheckBox14.Checked = True
+                   d.CheckBox14.Checked = False
+               End Sub)
+        Assert.False(UI.Run(Function() d.GroupBox1.Visible))
+        Assert.Equal("", UI.Run(Function() d.TextBox20.Text))
+        CloseDialog(d)
     End Sub
 
     <Fact>
@@ -114,13 +129,19 @@ Public Class ScheduleTests
         Dim d = OpenWednesdayGraph()
         Assert.Equal("Student Anna Smith", UI.Run(Function() d.GroupBox9.Text))
         Assert.Equal(96, UI.Run(Function() d.DataGridView1.RowCount))
-        Assert.Equal(55, UI.Run(Function() d.DataGridView1.FirstDisplayedScrollingRowIndex))
+        Assert.Equal(56, UI.Run(Function() d.DataGridView1.FirstDisplayedScrollingRowIndex))
         Assert.Equal(Drawing.Color.OrangeRed, UI.Run(Function() d.DataGridView1.Rows(40).Cells(2).Style.BackColor))
         Assert.Equal(Drawing.Color.PaleGreen, UI.Run(Function() d.DataGridView1.Rows(39).Cells(2).Style.BackColor))
         Assert.False(UI.Run(Function() d.Button4.Enabled))
         ' pointing at Tom's slot shows his contacts from Daily\Wednesday.xml
         UI.Run(Sub() Raise(d.DataGridView1, "OnCellMouseEnter", New DataGridViewCellEventArgs(2, 41)))
         Assert.Contains("E-mail: tom@example.org", UI.Run(Function() d.DataGridView1.Rows(41).Cells(2).ToolTipText))
+        ' a slot with no status in the day's file is shown free when the day is picked again
+        UI.Run(Sub()
+                   d.graph2.Tables(0).Rows(50)(1) = DBNull.Value
+                   Raise(d.TextBox7, "OnClick", EventArgs.Empty)
+               End Sub)
+        Assert.Equal(Drawing.Color.PaleGreen, UI.Run(Function() d.DataGridView1.Rows(50).Cells(1).Style.BackColor))
         CloseDialog(d)
     End Sub
 
@@ -244,12 +265,15 @@ Public Class ScheduleTests
     Public Sub CancelReloadsTheStudentListAndCloses()
         Dim d = OpenWednesdayGraph()
         Drag(d, 36, 37)
-        WriteStudents(Anna, Tom, "<Student><Last>Green</Last><First>Eve</First><Instrument>-none-</Instrument><Days>-none-</Days><Times>-none-</Times><Lengths>-none-</Lengths></Student>")
+        WriteStudents(Anna, Tom, "<Student><Last>White</Last><First>Joe</First><Instrument>-none-</Instrument></Student>", "<Student><Last>Green</Last><First>Eve</First><Instrument>-none-</Instrument><Days>-none-</Days><Times>-none-</Times><Lengths>-none-</Lengths></Student>")
         UI.Run(Sub() d.Button40.PerformClick())
         Assert.Contains("Only entries marked  {Selected by:}   will be cancel", UI.NextMessage())
         Assert.True(UI.Run(Function() d.IsDisposed))
-        Assert.Equal(3, UI.Run(Function() Forms.Form1.DataGridView10.RowCount))
+        Assert.Equal(4, UI.Run(Function() Forms.Form1.DataGridView10.RowCount))
         Assert.Equal(Drawing.Color.Gray, UI.Run(Function() Forms.Form1.DataGridView10.Rows(1).Cells(2).Style.ForeColor))
+        Assert.Equal(Drawing.Color.Gray, UI.Run(Function() Forms.Form1.DataGridView10.Rows(3).Cells(2).Style.ForeColor))
+        ' the day's graph is read back from its file, not added to
+        Assert.Equal("96 Unoccupyed:", UI.Run(Function() d.graph2.Tables(0).Rows.Count & " " & d.graph2.Tables(0).Rows(37)(1)))
     End Sub
 
     <Fact>
@@ -283,6 +307,7 @@ Public Class ScheduleTests
                    Forms.Form1.Show()
                    Forms.Form1._BirthdayList.Clear() : Forms.Form1._EventList.Clear() : Forms.Form1._PinNoteList.Clear()
                    Forms.Form1._BirthdayList.Add("Anna_Smith_" & birthday.Month & "/3/2001")
+                   Forms.Form1._BirthdayList.Add("Leo_Gray_2/29/2000")
                    Forms.Form1._EventList.Add("Spring _Recital_" & eventDay.Month & "/10/" & eventDay.Year)
                    Forms.Form1.PinNoteToolStripButton.PerformClick()
                    Forms.SplashScreen1.Button1.PerformClick()
@@ -302,6 +327,7 @@ Public Class ScheduleTests
         UI.Run(Sub() Forms.SplashScreen1.Button1.PerformClick())
         d = UI.Run(Function() Forms.Dialog1)
         Assert.StartsWith("BR..|Smith Anna" & vbCrLf & "Celebrating Birthday", ItemOn(d, birthday))
+        Assert.StartsWith("BR..|Gray Leo", ItemOn(d, New Date(today.Year, 2, Date.DaysInMonth(today.Year, 2))))
         Assert.Equal("EV..|Spring Recital " & eventDay.Month & "/10/" & eventDay.Year, ItemOn(d, eventDay))
         Assert.StartsWith("PN..|Bring the violin", ItemOn(d, pinDay))
         ' a second note on the same day is refused
