@@ -118,8 +118,11 @@ Public Class ScheduleTests
                    d.TextBox1.Text = "9:00AM"
                    d.CheckBox14.Checked = True
                    d.CheckBox14.Checked = False
+                   d.TextBox9.Text = "9:00AM"
+                   d.CheckBox10.Checked = True
+                   d.CheckBox10.Checked = False
                End Sub)
-        Assert.False(UI.Run(Function() d.GroupBox1.Visible))
+        Assert.False(UI.Run(Function() d.GroupBox1.Visible OrElse d.GroupBox5.Visible))
         Assert.Equal("", UI.Run(Function() d.TextBox20.Text))
         CloseDialog(d)
     End Sub

@@ -42,7 +42,7 @@ Partial Public Class Dialog1
                 DataGridView1.Rows(x).Cells(1).Style.BackColor = Color.DodgerBlue
                 DataGridView1.Rows(x).Cells(2).Style.BackColor = Color.DodgerBlue
                 DataGridView1.Rows(x).Cells(1).Style.ForeColor = Color.DodgerBlue
-            ElseIf DataGridView1.Rows(x).Cells(1).Value.Contains("Occupy by:") = True Then
+            ElseIf DataGridView1.Rows(x).Cells(1).Value.ToString.Contains("Occupy by:") = True Then
                 DataGridView1.Rows(x).Cells(1).Value = "Occupy by:"
                 DataGridView1.Rows(x).Cells(0).Style.BackColor = Color.OrangeRed
                 DataGridView1.Rows(x).Cells(1).Style.BackColor = Color.OrangeRed
@@ -184,7 +184,7 @@ Partial Public Class Dialog1
                 DataGridView1.Rows(x).Cells(1).Style.BackColor = Color.DodgerBlue
                 DataGridView1.Rows(x).Cells(2).Style.BackColor = Color.DodgerBlue
                 DataGridView1.Rows(x).Cells(1).Style.ForeColor = Color.DodgerBlue
-            ElseIf DataGridView1.Rows(x).Cells(1).Value.Contains("Occupy by:") = True Then
+            ElseIf DataGridView1.Rows(x).Cells(1).Value.ToString.Contains("Occupy by:") = True Then
                 DataGridView1.Rows(x).Cells(1).Value = "Occupy by:"
                 DataGridView1.Rows(x).Cells(0).Style.BackColor = Color.OrangeRed
                 DataGridView1.Rows(x).Cells(1).Style.BackColor = Color.OrangeRed
@@ -306,7 +306,7 @@ Partial Public Class Dialog1
                 DataGridView1.Rows(x).Cells(1).Style.BackColor = Color.DodgerBlue
                 DataGridView1.Rows(x).Cells(2).Style.BackColor = Color.DodgerBlue
                 DataGridView1.Rows(x).Cells(1).Style.ForeColor = Color.DodgerBlue
-            ElseIf DataGridView1.Rows(x).Cells(1).Value.Contains("Occupy by:") = True Then
+            ElseIf DataGridView1.Rows(x).Cells(1).Value.ToString.Contains("Occupy by:") = True Then
                 DataGridView1.Rows(x).Cells(1).Value = "Occupy by:"
                 DataGridView1.Rows(x).Cells(0).Style.BackColor = Color.OrangeRed
                 DataGridView1.Rows(x).Cells(1).Style.BackColor = Color.OrangeRed

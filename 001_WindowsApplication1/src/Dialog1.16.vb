@@ -29,7 +29,7 @@ Partial Public Class Dialog1
             timeLabel.Visible = True
             timeBox.Visible = True
             group.Visible = True
-            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value
+            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value.ToString
             timeBox.Focus()
         ElseIf box.CheckState = CheckState.Checked And timeBox.Text = "" Then
             chb = day + "\"
@@ -64,7 +64,7 @@ Partial Public Class Dialog1
             ' This must stay after the greying loop, because rows greyed there no longer equal
             ' "Selected by:".
             For c As Integer = 0 To DataGridView1.RowCount - 1 Step +1
-                If DataGridView1.Rows(c).Cells(1).Value = "Selected by:" Then
+                If DataGridView1.Rows(c).Cells(1).Value.ToString = "Selected by:" Then
                     DataGridView1.Rows(c).Cells(1).Value = "Unoccupyed:"
                     DataGridView1.Rows(c).Cells(2).Value = ""
                 End If
@@ -74,9 +74,9 @@ Partial Public Class Dialog1
             timeLabel.Visible = False
             timeBox.Visible = False
             group.Visible = False
-            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value
-            TextBox21.Text = Form1.DataGridView10.CurrentRow.Cells(4).Value
-            TextBox22.Text = Form1.DataGridView10.CurrentRow.Cells(5).Value
+            TextBox20.Text = Form1.DataGridView10.CurrentRow.Cells(3).Value.ToString
+            TextBox21.Text = Form1.DataGridView10.CurrentRow.Cells(4).Value.ToString
+            TextBox22.Text = Form1.DataGridView10.CurrentRow.Cells(5).Value.ToString
             DataGridView1.Visible = True
             DataGridView1.ClearSelection()
         End If

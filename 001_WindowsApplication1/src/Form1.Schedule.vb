@@ -30,7 +30,7 @@ Partial Public Class Form1
             DataGridView10.DataMember = "Student"
             For i As Integer = 0 To DataGridView10.RowCount - 1
                 For j As Integer = 0 To DataGridView10.ColumnCount - 1
-                    If DataGridView10.Rows(i).Cells(j).Value = "-none-" Then
+                    If DataGridView10.Rows(i).Cells(j).Value.ToString = "-none-" Then
                         DataGridView10.Rows(i).Cells(j).Style.ForeColor = Color.Gray
                     End If
                 Next
