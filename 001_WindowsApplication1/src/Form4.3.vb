@@ -146,7 +146,8 @@ Partial Public Class Form4
     End Sub
 
     Private Sub MouseToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles MouseToolStripMenuItem.Click
-        If ToolStripButton4.Image Is My.Resources.Resources.Mouse_icon Then
+        If ToolStripButton4.Text = "M" Then
+            MouseToolStripMenuItem.Checked = True
             Return
         End If
         MouseToolStripMenuItem.Checked = True
@@ -159,7 +160,7 @@ Partial Public Class Form4
     End Sub
 
     Private Sub UserToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles UserToolStripMenuItem.Click
-        If ToolStripButton4.Image Is My.Resources.Resources.User_Musician_icon Then
+        If ToolStripButton4.Text = "U" Then
             Return
         End If
 
@@ -206,7 +207,7 @@ Partial Public Class Form4
     End Sub
 
     Private Sub AutoToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AutoToolStripMenuItem.Click
-        If ToolStripButton4.Image Is My.Resources.Resources.AutoMode_icon Then
+        If ToolStripButton4.Text = "A" Then
             Return
         End If
         MouseToolStripMenuItem.Checked = False

@@ -337,7 +337,7 @@ Partial Public Class Form5
         Form1._NextPage()
     End Sub
     Private Sub MouseToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MouseToolStripMenuItem.Click
-        If ToolStripButton10.Image Is My.Resources.Mouse_icon Then Exit Sub
+        If ToolStripButton10.Text = "M" Then MouseToolStripMenuItem.Checked = True : Exit Sub
         ' The three mode items act as one choice, so checking one unchecks the other two.
         MouseToolStripMenuItem.Checked = True
         ToolStripButton10.Text = "M"
