@@ -51,10 +51,10 @@ Public Class ScheduleTests
     End Function
 
     ' Anna, Wednesday's graph shown (Tom holds 10:00-11:00AM).
-    Private Shared Function OpenWednesdayGraph() As WindowsApplication1.Dialog1
+    Private Shared Function OpenWednesdayGraph(Optional student As Integer = 0, Optional status As String = "Occupy by:") As WindowsApplication1.Dialog1
         WriteStudents(Anna, Tom)
-        WriteWednesday(40, 43)
-        Dim d = OpenSchedule(0)
+        WriteWednesday(40, 43, status)
+        Dim d = OpenSchedule(student)
         UI.Run(Sub() d.Button4.PerformClick())
         Return d
     End Function
@@ -270,10 +270,7 @@ Public Class ScheduleTests
 
     <Fact>
     Public Sub ASecondSlotOnTheSameDayAsksToAmend()
-        WriteStudents(Anna, Tom)
-        WriteWednesday(40, 43)
-        Dim d = OpenSchedule(1)
-        UI.Run(Sub() d.Button4.PerformClick())
+        Dim d = OpenWednesdayGraph(1)
         Drag(d, 50, 51)
         Assert.Contains("The current student Tom Brown has a time slot already assigned", UI.NextMessage())
         Assert.Equal("Unoccupyed:|", Status(d, 50))
@@ -292,10 +289,7 @@ Public Class ScheduleTests
 
     <Fact>
     Public Sub AmendingACommittedSlotKeepsTheStudent()
-        WriteStudents(Anna, Tom)
-        WriteWednesday(40, 43, "Commited to:")
-        Dim d = OpenSchedule(1)
-        UI.Run(Sub() d.Button4.PerformClick())
+        Dim d = OpenWednesdayGraph(1, "Commited to:")
         UI.Run(Sub() d.TextBox7.Text = "10:30AM")
         WorkShopTests.PostAnsweredYes(Sub() d.RadioButton7.PerformClick())
         UI.WaitFor(AddressOf UI.PostedDone)
@@ -306,10 +300,7 @@ Public Class ScheduleTests
 
     <Fact>
     Public Sub DoubleBookingKeepsEachOwnerAndOneSlot()
-        WriteStudents(Anna, Tom)
-        WriteWednesday(40, 43, "Commited to:")
-        Dim d = OpenSchedule(0)
-        UI.Run(Sub() d.Button4.PerformClick())
+        Dim d = OpenWednesdayGraph(0, "Commited to:")
         ' Eve holds 10:30AM of Tom's hour, and Anna already has 2:00PM
         UI.Run(Sub()
                    d.DataGridView1.Rows(42).Cells(2).Value = "Eve Green"
