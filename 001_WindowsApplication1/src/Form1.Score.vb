@@ -202,6 +202,12 @@ Partial Public Class Form1
         Return "pg" & i
     End Function
 
+    ''' <summary>The page number of a tag's part after "pg", "last" above every page.</summary>
+    Friend Function _PageNumber(ByVal part As String) As Integer
+        If part = "last" Then Return totalPages1
+        Return Val(part)
+    End Function
+
     ''' <summary>The zoom in percent: 100 at imgx 0, 10 more or less per step.</summary>
     Private Function _Percent() As Integer
         Return 100 + 10 * imgx

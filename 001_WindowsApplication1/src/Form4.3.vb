@@ -54,8 +54,8 @@ Partial Public Class Form4
                 End If
                 ' Tags have the form "pg<n>". Splitting on "g" gives {"p", "<n>"}, so index 1 is
                 ' the page part; for example, "pg3" gives 3. "pglast" ranks above every number.
-                TestPicture1Tag = If(IsNumeric(TestPicture1Number.GetValue(1)), CInt(TestPicture1Number.GetValue(1)), Integer.MaxValue)
-                TestPictureD1Tag = If(IsNumeric(TestPicture2Number.GetValue(1)), CInt(TestPicture2Number.GetValue(1)), Integer.MaxValue)
+                TestPicture1Tag = Form1._PageNumber(TestPicture1Number.GetValue(1))
+                TestPictureD1Tag = Form1._PageNumber(TestPicture2Number.GetValue(1))
 
                 ' Label3 is shown when the first picture's page part is greater, and Label2 when
                 ' the second one's is. If they are equal, neither label changes.
@@ -114,8 +114,8 @@ Partial Public Class Form4
                             End If
                         End If
                     End If
-                    TestPicture1Tag = If(IsNumeric(TestPicture1Number.GetValue(1)), CInt(TestPicture1Number.GetValue(1)), Integer.MaxValue)
-                    TestPictureD1Tag = If(IsNumeric(TestPicture2Number.GetValue(1)), CInt(TestPicture2Number.GetValue(1)), Integer.MaxValue)
+                    TestPicture1Tag = Form1._PageNumber(TestPicture1Number.GetValue(1))
+                    TestPictureD1Tag = Form1._PageNumber(TestPicture2Number.GetValue(1))
 
                     If TestPicture1Tag > TestPictureD1Tag And ViewPagePointerToolStripMenuItem.CheckState = 1 Then
                         Form3.Label3.BringToFront()

@@ -160,8 +160,8 @@ Partial Public Class Form4
                     ' _BeginPageChange returns.
                     Dim neww1 As Array = Split(Form1.TestPicture1.Tag, "g")
                     Dim neww2 As Array = Split(Form1.TestPicture2.Tag, "g")
-                    Dim pageTurn1 As Object = If(IsNumeric(neww1.GetValue(1)), CInt(neww1.GetValue(1)), Integer.MaxValue)
-                    Dim pageTurn2 As Object = If(IsNumeric(neww2.GetValue(1)), CInt(neww2.GetValue(1)), Integer.MaxValue)
+                    Dim pageTurn1 As Object = Form1._PageNumber(neww1.GetValue(1))
+                    Dim pageTurn2 As Object = Form1._PageNumber(neww2.GetValue(1))
                     ' Label3 is shown when TestPicture2 holds the higher value, and Label2 when
                     ' TestPicture1 does. With equal values both labels keep their current state.
                     ' The values are compared as numbers; "pglast" ranks above every page.
@@ -237,8 +237,8 @@ Partial Public Class Form4
                     ' TestPicture4 after _BeginPageChange returns.
                     Dim neww3 As Array = Split(Form1.TestPicture3.Tag, "g")
                     Dim neww4 As Array = Split(Form1.TestPicture4.Tag, "g")
-                    Dim pageTurn3 As Object = If(IsNumeric(neww3.GetValue(1)), CInt(neww3.GetValue(1)), Integer.MaxValue)
-                    Dim pageTurn4 As Object = If(IsNumeric(neww4.GetValue(1)), CInt(neww4.GetValue(1)), Integer.MaxValue)
+                    Dim pageTurn3 As Object = Form1._PageNumber(neww3.GetValue(1))
+                    Dim pageTurn4 As Object = Form1._PageNumber(neww4.GetValue(1))
                     ' Label3 is shown when TestPicture4's value is higher, and Label2 when
                     ' TestPicture3's is. Equal values leave both labels as they are, and unlike
                     ' the book layout neither label is sent to the back.

@@ -157,8 +157,8 @@ Partial Public Class Form5
                         comparePages1 = Split(CStr(Form1.TestPicture1.Tag), "g")
                         comparePages2 = Split(CStr(Form1.TestPicture2.Tag), "g")
                     End If
-                    Dim num1 As Object = If(comparePages1.GetValue(1) = "last", Form1.totalPages1, Val(comparePages1.GetValue(1)))
-                    Dim num2 As Object = If(comparePages2.GetValue(1) = "last", Form1.totalPages1, Val(comparePages2.GetValue(1)))
+                    Dim num1 As Object = Form1._PageNumber(comparePages1.GetValue(1))
+                    Dim num2 As Object = Form1._PageNumber(comparePages2.GetValue(1))
                     ' Label3 marks picture 1's page when its number is higher, and Label2 marks
                     ' the other page. When both numbers are equal, neither branch runs and the
                     ' labels keep their last state.
@@ -221,8 +221,8 @@ Partial Public Class Form5
                         comparePages1 = Split(CStr(Form1.TestPicture1.Tag), "g")
                         comparePages2 = Split(CStr(Form1.TestPicture2.Tag), "g")
                     End If
-                    Dim num1 As Object = If(comparePages1.GetValue(1) = "last", Form1.totalPages1, Val(comparePages1.GetValue(1)))
-                    Dim num2 As Object = If(comparePages2.GetValue(1) = "last", Form1.totalPages1, Val(comparePages2.GetValue(1)))
+                    Dim num1 As Object = Form1._PageNumber(comparePages1.GetValue(1))
+                    Dim num2 As Object = Form1._PageNumber(comparePages2.GetValue(1))
                     If num1 > num2 _
                     AndAlso ViewPagePointerToolStripMenuItem.CheckState = CheckState.Checked Then
                         Form3.Label3.BringToFront()

@@ -124,8 +124,8 @@ Partial Public Class Form5
                     ' splits into "p" and "12", so index 1 gives "12".
                     arr1 = Split(Form1.TestPicture1.Tag, "g")
                     arr2 = Split(Form1.TestPicture2.Tag, "g")
-                    ret = If(arr1.GetValue(1) = "last", Form1.totalPages1, Val(arr1.GetValue(1)))
-                    ret1 = If(arr2.GetValue(1) = "last", Form1.totalPages1, Val(arr2.GetValue(1)))
+                    ret = Form1._PageNumber(arr1.GetValue(1))
+                    ret1 = Form1._PageNumber(arr2.GetValue(1))
                     ' The picture with the higher number decides the label: TestPicture2 higher
                     ' shows Label3, TestPicture1 higher shows Label2. The values are compared as
                     ' numbers, "last" above every page. When they are equal, neither label changes.
@@ -186,8 +186,8 @@ Partial Public Class Form5
                     ' book layout and must contain a "g".
                     arr3 = Split(Form1.TestPicture3.Tag, "g")
                     arr4 = Split(Form1.TestPicture4.Tag, "g")
-                    iTeTe = If(arr3.GetValue(1) = "last", Form1.totalPages1, Val(arr3.GetValue(1)))
-                    iTeTe1 = If(arr4.GetValue(1) = "last", Form1.totalPages1, Val(arr4.GetValue(1)))
+                    iTeTe = Form1._PageNumber(arr3.GetValue(1))
+                    iTeTe1 = Form1._PageNumber(arr4.GetValue(1))
                     ' TestPicture4 higher shows Label3, TestPicture3 higher shows Label2, and
                     ' equal values leave both as they are. Unlike the book layout, the hidden
                     ' label is not sent to the back.
