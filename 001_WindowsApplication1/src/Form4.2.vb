@@ -306,7 +306,7 @@ Partial Public Class Form4
         Form1.TrackBar1.Value = 50 - valueUp
         Application.DoEvents()
     End Sub
-    Private Sub ToolStripButton11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton11.MouseDown
+    Private Sub ToolStripButton11_VolumeUp_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton11.MouseDown
 
         buttUp = 0
 
@@ -325,7 +325,7 @@ Partial Public Class Form4
             Next
         End If
     End Sub
-    Private Sub ToolStripButton12_ValueDown_MouseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton12.MouseUp
+    Private Sub ToolStripButton12_VolumeDown_MouseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton12.MouseUp
 
         buttUp = 1
         valueDown2 = valueDown
@@ -333,7 +333,7 @@ Partial Public Class Form4
         Form1.TrackBar1.Value = 50 - valueDown
         Application.DoEvents()
     End Sub
-    Private Sub ToolStripButton12_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton12.MouseDown
+    Private Sub ToolStripButton12_VolumeDown_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton12.MouseDown
         buttUp = 0
 
         valueDown2 = 50 - Form1.TrackBar1.Value

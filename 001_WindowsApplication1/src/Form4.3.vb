@@ -227,11 +227,10 @@ Partial Public Class Form4
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handles MouseLeave. Leaving the button resumes the mode selected in
-    ''' the Tabs menu, refreshes Previous/Next, and then always resets the page-turn option to
-    ''' Mouse.
+    ''' Leaving the button resumes the mode selected in the Tabs menu, refreshes Previous/Next, and
+    ''' then always resets the page-turn option to Mouse.
     ''' </summary>
-    Private Sub ToolStripButton4_Click_1(sender As System.Object, e As System.EventArgs) Handles ToolStripButton4.MouseLeave
+    Private Sub ToolStripButton4_MouseLeave(sender As System.Object, e As System.EventArgs) Handles ToolStripButton4.MouseLeave
         If AutoScrollToolStripMenuItem4.Checked = True And ToolStripButton4.Text = "U" Then
 
             ' It resumes only if scrolling was running or paused. Otherwise only the navigation

@@ -6,7 +6,7 @@ Partial Public Class Form4
     ''' item picks the set of page-turn actions. The button Text ("M", "U" or "A") holds the current
     ''' control mode. Timer1 being enabled marks the short window after a mode change.
     ''' </summary>
-    Private Sub ToolStripButton4_Click_2(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ToolStripButton4.MouseDown
+    Private Sub ToolStripButton4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ToolStripButton4.MouseDown
         ' Z is 0 for single or double tabs, 1 for auto scroll, 2 for book and 3 for fading.
         Dim Z As Integer
         ' The first checked item in this order wins. Every branch also needs Form1.pathload to

@@ -120,7 +120,7 @@ Partial Public Class Form4
     ''' Switches this menu and Form1's to auto-scroll view. The branch structure and the Form3 rule
     ''' match the single-page handler.
     ''' </summary>
-    Private Sub ScrollToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoScrollToolStripMenuItem4.Click
+    Private Sub AutoScrollToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoScrollToolStripMenuItem4.Click
         ' Leaving single view needs no resize, because only double, book and fading change the
         ' page area's size.
         If SingleTabsToolStripMenuItem4.Checked = True Then

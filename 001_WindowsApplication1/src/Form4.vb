@@ -93,10 +93,10 @@ Partial Public Class Form4
         toolStripBrush.Dispose()
     End Sub
     ''' <summary>
-    ''' This runs on every visibility change, not on mouse entry. It sets full opacity and focuses
+    ''' This runs on every visibility change. It sets full opacity and focuses
     ''' the editor both when it appears and after it is hidden.
     ''' </summary>
-    Private Sub NumericUpDown1_MouseEnter(sender As System.Object, e As System.EventArgs) Handles NumericUpDown1.VisibleChanged
+    Private Sub NumericUpDown1_VisibleChanged(sender As System.Object, e As System.EventArgs) Handles NumericUpDown1.VisibleChanged
         Me.Opacity = 0.95
         NumericUpDown1.Focus()
     End Sub
@@ -129,7 +129,7 @@ Partial Public Class Form4
     ''' When the drop-down closes, the toolbar fades only while Form3 is visible. Otherwise it stays
     ''' at its current opacity.
     ''' </summary>
-    Private Sub me_ToolStripDropDownButton1(sender As System.Object, e As System.EventArgs) Handles ToolStripDropDownButton1.DropDownClosed
+    Private Sub ToolStripDropDownButton1_DropDownClosed(sender As System.Object, e As System.EventArgs) Handles ToolStripDropDownButton1.DropDownClosed
         If Form3.Visible Then
             Me.Opacity = 0.05
             Me.Focus()
