@@ -83,8 +83,8 @@ Partial Public Class Form4
         ElseIf Form1.AutoScrollToolStripMenuItem1.CheckState = CheckState.Checked Then
             ' Element 1 is the text between the first and second "g" of the Tag. A Tag like "xg3"
             ' gives page 3. A Tag without "g" makes GetValue(1) throw.
-            Dim getlarge As Array = Split(Form1.TestPictureD.Tag, "g")
-            Dim currentdouble As Integer = CInt(getlarge.GetValue(1))
+            Dim tagParts As Array = Split(Form1.TestPictureD.Tag, "g")
+            Dim pageIndex As Integer = CInt(tagParts.GetValue(1))
             Dim posCenter As Integer
             ' Same centring as the tab styles, but with a 14 px margin.
             posCenter = (Form1.tab3size.X / 2) - (Form1.TestPictureD.Width / 2) - 14
@@ -93,7 +93,7 @@ Partial Public Class Form4
             fs1 = System.IO.File.OpenRead(Form1.pathload)
             srcBmp = System.Drawing.Image.FromStream(fs1)
             ' Shows one page of a multi-page image. An index past the last page throws.
-            srcBmp.SelectActiveFrame(Imaging.FrameDimension.Page, currentdouble)
+            srcBmp.SelectActiveFrame(Imaging.FrameDimension.Page, pageIndex)
             Form1.TestPictureD.Image = New Bitmap(srcBmp)
             srcBmp.Dispose()
             fs1.Close()

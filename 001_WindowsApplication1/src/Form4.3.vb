@@ -34,38 +34,38 @@ Partial Public Class Form4
             Else
                 ViewPagePointerToolStripMenuItem.CheckState = CheckState.Checked
                 ViewPagePointerToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.Text
-                Dim TestPicture1Tag, TestPictureD1Tag
-                Dim TestPicture1Number, TestPicture2Number As Array
+                Dim firstPage, secondPage
+                Dim firstTagParts, secondTagParts As Array
                 ' Picks the picture pair from the text of Form1's second tab. "and" and "PageFlip"
                 ' both use TestPicture1/2, and "Fading" uses TestPicture3/4.
                 If Form1.TabControl3.TabPages.Item(1).Text.ToString.Contains("and") Then
-                    TestPicture1Number = Split(Form1.TestPicture1.Tag, "g")
-                    TestPicture2Number = Split(Form1.TestPicture2.Tag, "g")
+                    firstTagParts = Split(Form1.TestPicture1.Tag, "g")
+                    secondTagParts = Split(Form1.TestPicture2.Tag, "g")
                 Else
                     If Form1.TabControl3.TabPages.Item(1).Text.ToString.Contains("Fading") Then
-                        TestPicture1Number = Split(Form1.TestPicture3.Tag, "g")
-                        TestPicture2Number = Split(Form1.TestPicture4.Tag, "g")
+                        firstTagParts = Split(Form1.TestPicture3.Tag, "g")
+                        secondTagParts = Split(Form1.TestPicture4.Tag, "g")
                     Else
                         If Form1.TabControl3.TabPages.Item(1).Text.ToString.Contains("PageFlip") Then
-                            TestPicture1Number = Split(Form1.TestPicture1.Tag, "g")
-                            TestPicture2Number = Split(Form1.TestPicture2.Tag, "g")
+                            firstTagParts = Split(Form1.TestPicture1.Tag, "g")
+                            secondTagParts = Split(Form1.TestPicture2.Tag, "g")
                         End If
                     End If
                 End If
                 ' Tags have the form "pg<n>". Splitting on "g" gives {"p", "<n>"}, so index 1 is
                 ' the page part; for example, "pg3" gives 3. "pglast" ranks above every number.
-                TestPicture1Tag = Form1._PageNumber(TestPicture1Number.GetValue(1))
-                TestPictureD1Tag = Form1._PageNumber(TestPicture2Number.GetValue(1))
+                firstPage = Form1._PageNumber(firstTagParts.GetValue(1))
+                secondPage = Form1._PageNumber(secondTagParts.GetValue(1))
 
                 ' Label3 is shown when the first picture's page part is greater, and Label2 when
                 ' the second one's is. If they are equal, neither label changes.
-                If TestPicture1Tag > TestPictureD1Tag And ViewPagePointerToolStripMenuItem.CheckState = 1 Then
+                If firstPage > secondPage And ViewPagePointerToolStripMenuItem.CheckState = 1 Then
                     Form3.Label3.BringToFront()
                     Form3.Label3.Visible = True
                     Form3.Label2.Visible = False
                     Form3.Label2.SendToBack()
                 Else
-                    If TestPictureD1Tag > TestPicture1Tag And ViewPagePointerToolStripMenuItem.CheckState = 1 Then
+                    If secondPage > firstPage And ViewPagePointerToolStripMenuItem.CheckState = 1 Then
                         Form3.Label3.Visible = False
                         Form3.Label3.SendToBack()
                         Form3.Label2.BringToFront()
@@ -98,32 +98,32 @@ Partial Public Class Form4
                     Form3.Label3.Visible = False
                     Form1.firstload = 0
                 Else
-                    Dim TestPicture1Tag, TestPictureD1Tag
-                    Dim TestPicture1Number, TestPicture2Number As Array
+                    Dim firstPage, secondPage
+                    Dim firstTagParts, secondTagParts As Array
                     If Form1.TabControl3.TabPages.Item(1).Text.ToString.Contains("and") Then
-                        TestPicture1Number = Split(Form1.TestPicture1.Tag, "g")
-                        TestPicture2Number = Split(Form1.TestPicture2.Tag, "g")
+                        firstTagParts = Split(Form1.TestPicture1.Tag, "g")
+                        secondTagParts = Split(Form1.TestPicture2.Tag, "g")
                     Else
                         If Form1.TabControl3.TabPages.Item(1).Text.ToString.Contains("Fading") Then
-                            TestPicture1Number = Split(Form1.TestPicture3.Tag, "g")
-                            TestPicture2Number = Split(Form1.TestPicture4.Tag, "g")
+                            firstTagParts = Split(Form1.TestPicture3.Tag, "g")
+                            secondTagParts = Split(Form1.TestPicture4.Tag, "g")
                         Else
                             If Form1.TabControl3.TabPages.Item(1).Text.ToString.Contains("PageFlip") Then
-                                TestPicture1Number = Split(Form1.TestPicture1.Tag, "g")
-                                TestPicture2Number = Split(Form1.TestPicture2.Tag, "g")
+                                firstTagParts = Split(Form1.TestPicture1.Tag, "g")
+                                secondTagParts = Split(Form1.TestPicture2.Tag, "g")
                             End If
                         End If
                     End If
-                    TestPicture1Tag = Form1._PageNumber(TestPicture1Number.GetValue(1))
-                    TestPictureD1Tag = Form1._PageNumber(TestPicture2Number.GetValue(1))
+                    firstPage = Form1._PageNumber(firstTagParts.GetValue(1))
+                    secondPage = Form1._PageNumber(secondTagParts.GetValue(1))
 
-                    If TestPicture1Tag > TestPictureD1Tag And ViewPagePointerToolStripMenuItem.CheckState = 1 Then
+                    If firstPage > secondPage And ViewPagePointerToolStripMenuItem.CheckState = 1 Then
                         Form3.Label3.BringToFront()
                         Form3.Label3.Visible = True
                         Form3.Label2.Visible = False
                         Form3.Label2.SendToBack()
                     Else
-                        If TestPictureD1Tag > TestPicture1Tag And ViewPagePointerToolStripMenuItem.CheckState = 1 Then
+                        If secondPage > firstPage And ViewPagePointerToolStripMenuItem.CheckState = 1 Then
                             Form3.Label3.Visible = False
                             Form3.Label3.SendToBack()
                             Form3.Label2.BringToFront()

@@ -7,27 +7,27 @@ Partial Public Class Form4
     ''' control mode. Timer1 being enabled marks the short window after a mode change.
     ''' </summary>
     Private Sub ToolStripButton4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ToolStripButton4.MouseDown
-        ' Z is 0 for single or double tabs, 1 for auto scroll, 2 for book and 3 for fading.
-        Dim Z As Integer
+        ' pageStyle is 0 for single or double tabs, 1 for auto scroll, 2 for book and 3 for fading.
+        Dim pageStyle As Integer
         ' The first checked item in this order wins. Every branch also needs Form1.pathload to
         ' differ from "", otherwise the click is ignored.
         If SingleTabsToolStripMenuItem4.Checked = True AndAlso Form1.pathload <> "" Then
-            Z = 0
+            pageStyle = 0
         ElseIf DoubleTabsToolStripMenuItem4.Checked = True AndAlso Form1.pathload <> "" Then
-            Z = 0
+            pageStyle = 0
         ElseIf AutoScrollToolStripMenuItem4.Checked = True AndAlso Form1.pathload <> "" Then
-            Z = 1
+            pageStyle = 1
         ElseIf BookToolStripMenuItem4.Checked = True AndAlso Form1.pathload <> "" Then
-            Z = 2
+            pageStyle = 2
         ElseIf FadingToolStripMenuItem4.Checked = True AndAlso Form1.pathload <> "" Then
-            Z = 3
+            pageStyle = 3
         Else : Exit Sub
         End If
 
         ' Each case follows the same pattern. In "U" with Timer1 stopped, the left and right
         ' buttons act on the score. In "A" with Timer1 stopped, the right button starts auto mode.
         ' Any other left click may advance the mode, and a right click in "M" does nothing.
-        Select Case Z
+        Select Case pageStyle
             Case 0
                 ' In the tab layouts the left button goes to the previous page and the right
                 ' button to the next.
@@ -158,10 +158,10 @@ Partial Public Class Form4
                     ' gives {"p", "12"}, so GetValue(1) is "12". A Tag with no "g" yields one
                     ' element and GetValue(1) throws. The Tags are read only after
                     ' _BeginPageChange returns.
-                    Dim neww1 As Array = Split(Form1.TestPicture1.Tag, "g")
-                    Dim neww2 As Array = Split(Form1.TestPicture2.Tag, "g")
-                    Dim pageTurn1 As Object = Form1._PageNumber(neww1.GetValue(1))
-                    Dim pageTurn2 As Object = Form1._PageNumber(neww2.GetValue(1))
+                    Dim tagParts1 As Array = Split(Form1.TestPicture1.Tag, "g")
+                    Dim tagParts2 As Array = Split(Form1.TestPicture2.Tag, "g")
+                    Dim pageTurn1 As Object = Form1._PageNumber(tagParts1.GetValue(1))
+                    Dim pageTurn2 As Object = Form1._PageNumber(tagParts2.GetValue(1))
                     ' Label3 is shown when TestPicture2 holds the higher value, and Label2 when
                     ' TestPicture1 does. With equal values both labels keep their current state.
                     ' The values are compared as numbers; "pglast" ranks above every page.
@@ -235,10 +235,10 @@ Partial Public Class Form4
                     Form1._BeginPageChange()
                     ' Same Tag rule as the book layout, read here from TestPicture3 and
                     ' TestPicture4 after _BeginPageChange returns.
-                    Dim neww3 As Array = Split(Form1.TestPicture3.Tag, "g")
-                    Dim neww4 As Array = Split(Form1.TestPicture4.Tag, "g")
-                    Dim pageTurn3 As Object = Form1._PageNumber(neww3.GetValue(1))
-                    Dim pageTurn4 As Object = Form1._PageNumber(neww4.GetValue(1))
+                    Dim tagParts3 As Array = Split(Form1.TestPicture3.Tag, "g")
+                    Dim tagParts4 As Array = Split(Form1.TestPicture4.Tag, "g")
+                    Dim pageTurn3 As Object = Form1._PageNumber(tagParts3.GetValue(1))
+                    Dim pageTurn4 As Object = Form1._PageNumber(tagParts4.GetValue(1))
                     ' Label3 is shown when TestPicture4's value is higher, and Label2 when
                     ' TestPicture3's is. Equal values leave both labels as they are, and unlike
                     ' the book layout neither label is sent to the back.

@@ -27,7 +27,7 @@ Partial Public Class Form4
             ' both.
             Form1.TabControl3.SuspendLayout()
             Form1.TabControl3.Visible = False
-            ' Width must be 1752 before size2 is computed, because the centring test reads this
+            ' Width must be 1752 before centredLocation is computed, because the centring test reads this
             ' width.
             Form1.TabControl3.Width = 1752
             Form1.TabControl3.Height = Screen.PrimaryScreen.Bounds.Height
@@ -42,10 +42,10 @@ Partial Public Class Form4
             ' The left offset that centres the control. With a 1920-pixel screen it is 960 - 876 =
             ' 84. With 1680 it is 840 - 876 = -36. "/" divides as Double, and the result is
             ' rounded to Integer for the Point.
-            Dim size2 = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
+            Dim centredLocation = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
             ' When the fixed width does not fit the screen, the control fills the whole screen
             ' from 0,0 instead of being centred.
-            If size2.X <= 0 Then
+            If centredLocation.X <= 0 Then
                 Form1.TabControl3.Size = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width, Screen.PrimaryScreen.Bounds.Height)
                 Form1.TabControl3.Location = New System.Drawing.Point(0, 0)
                 ' Both branches call the same two routines after sizing, so they see the final
@@ -86,8 +86,8 @@ Partial Public Class Form4
             Form1.imgx = 0
             Form1.imgy = 1
             ToolStripLabel1.Text = 100 & "%"
-            Dim size2 = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
-            If size2.X <= 0 Then
+            Dim centredLocation = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
+            If centredLocation.X <= 0 Then
                 Form1.TabControl3.Size = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width, Screen.PrimaryScreen.Bounds.Height)
                 Form1.TabControl3.Location = New System.Drawing.Point(0, 0)
                 Form1._DoubleTabsToolStrip_Click()
@@ -129,8 +129,8 @@ Partial Public Class Form4
             Form1.imgx = 0
             Form1.imgy = 1
             ToolStripLabel1.Text = 100 & "%"
-            Dim size2 = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
-            If size2.X <= 0 Then
+            Dim centredLocation = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
+            If centredLocation.X <= 0 Then
                 Form1.TabControl3.Size = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width, Screen.PrimaryScreen.Bounds.Height)
                 Form1.TabControl3.Location = New System.Drawing.Point(0, 0)
                 Form1._DoubleTabsToolStrip_Click()
@@ -165,8 +165,8 @@ Partial Public Class Form4
             Form1.imgx = 0
             Form1.imgy = 1
             ToolStripLabel1.Text = 100 & "%"
-            Dim size2 = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
-            If size2.X <= 0 Then
+            Dim centredLocation = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
+            If centredLocation.X <= 0 Then
                 Form1.TabControl3.Size = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width, Screen.PrimaryScreen.Bounds.Height)
                 Form1.TabControl3.Location = New System.Drawing.Point(0, 0)
                 Form1._DoubleTabsToolStrip_Click()
@@ -203,7 +203,7 @@ Partial Public Class Form4
                 Exit Sub
             End If
 
-            ' Set before size2 is computed, so the centring test uses 1752. For example, a
+            ' Set before centredLocation is computed, so the centring test uses 1752. For example, a
             ' 1920-pixel screen gives x = 84.
             Form1.TabControl3.Width = 1752
             Form1.TabControl3.Height = Screen.PrimaryScreen.Bounds.Height
@@ -215,8 +215,8 @@ Partial Public Class Form4
             Form1.imgx = 0
             Form1.imgy = 1
             ToolStripLabel1.Text = 100 & "%"
-            Dim size2 = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
-            If size2.X <= 0 Then
+            Dim centredLocation = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
+            If centredLocation.X <= 0 Then
                 Form1.TabControl3.Size = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width, Screen.PrimaryScreen.Bounds.Height)
                 Form1.TabControl3.Location = New System.Drawing.Point(0, 0)
                 ' Here pending messages are processed after resizing and before the fading
@@ -256,8 +256,8 @@ Partial Public Class Form4
             Form1.imgx = 0
             Form1.imgy = 1
             ToolStripLabel1.Text = 100 & "%"
-            Dim size2 = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
-            If size2.X <= 0 Then
+            Dim centredLocation = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
+            If centredLocation.X <= 0 Then
                 Form1.TabControl3.Size = New System.Drawing.Point(Screen.PrimaryScreen.Bounds.Width, Screen.PrimaryScreen.Bounds.Height)
                 Form1.TabControl3.Location = New System.Drawing.Point(0, 0)
                 Application.DoEvents()

@@ -37,8 +37,8 @@ Partial Public Class Form4
             ' Centres a 1752-wide area on the screen. At 1920 wide, 960 - 876 = 84, so it is
             ' centred at x 84. At 1600 wide, 800 - 876 = -76, so it fills the screen from 0,0
             ' instead.
-            Dim currentPointxxx As New Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
-            If currentPointxxx.X <= 0 Then
+            Dim centredLocation As New Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
+            If centredLocation.X <= 0 Then
                 Form1.TabControl3.Size = New Point(Screen.PrimaryScreen.Bounds.Width, Screen.PrimaryScreen.Bounds.Height)
                 Form1.TabControl3.Location = New Point(0, 0)
                 ' Lets pending resize messages run before the book strip and images are built for
@@ -76,8 +76,8 @@ Partial Public Class Form4
 
             ToolStripLabel1.Text = "100%"
 
-            Dim currentPointxxx As New Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
-            If currentPointxxx.X <= 0 Then
+            Dim centredLocation As New Point(Screen.PrimaryScreen.Bounds.Width / 2 - Form1.TabControl3.Width / 2, 0)
+            If centredLocation.X <= 0 Then
                 Form1.TabControl3.Size = New Point(Screen.PrimaryScreen.Bounds.Width, Screen.PrimaryScreen.Bounds.Height)
                 Form1.TabControl3.Location = New Point(0, 0)
                 Application.DoEvents()
