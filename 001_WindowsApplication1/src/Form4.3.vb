@@ -24,8 +24,8 @@ Partial Public Class Form4
 
         If FadingToolStripMenuItem4.Checked = True Or BookToolStripMenuItem4.Checked = True Or DoubleTabsToolStripMenuItem4.Checked = True Then
 
-            ' CheckState value 1 is CheckState.Checked, so this branch hides the pointer.
-            If ViewPagePointerToolStripMenuItem.CheckState = 1 Then
+            ' A checked item means the pointer is shown, so this branch hides it.
+            If ViewPagePointerToolStripMenuItem.CheckState = CheckState.Checked Then
                 ViewPagePointerToolStripMenuItem.CheckState = CheckState.Unchecked
                 ViewPagePointerToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
                 Form3.Label2.Visible = False
@@ -59,13 +59,13 @@ Partial Public Class Form4
 
                 ' Label3 is shown when the first picture's page part is greater, and Label2 when
                 ' the second one's is. If they are equal, neither label changes.
-                If firstPage > secondPage And ViewPagePointerToolStripMenuItem.CheckState = 1 Then
+                If firstPage > secondPage And ViewPagePointerToolStripMenuItem.CheckState = CheckState.Checked Then
                     Form3.Label3.BringToFront()
                     Form3.Label3.Visible = True
                     Form3.Label2.Visible = False
                     Form3.Label2.SendToBack()
                 Else
-                    If secondPage > firstPage And ViewPagePointerToolStripMenuItem.CheckState = 1 Then
+                    If secondPage > firstPage And ViewPagePointerToolStripMenuItem.CheckState = CheckState.Checked Then
                         Form3.Label3.Visible = False
                         Form3.Label3.SendToBack()
                         Form3.Label2.BringToFront()
@@ -87,7 +87,7 @@ Partial Public Class Form4
 
 
         If FadingToolStripMenuItem4.Checked = True Or BookToolStripMenuItem4.Checked = True Or DoubleTabsToolStripMenuItem4.Checked = True Then
-            If ViewPagePointerToolStripMenuItem.CheckState = 1 Then
+            If ViewPagePointerToolStripMenuItem.CheckState = CheckState.Checked Then
                 ViewPagePointerToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.Text
                 ' On the first load, Label2 is shown without reading the tags. The flag is then
                 ' cleared so later calls compare the tags.
@@ -117,13 +117,13 @@ Partial Public Class Form4
                     firstPage = Form1._PageNumber(firstTagParts.GetValue(1))
                     secondPage = Form1._PageNumber(secondTagParts.GetValue(1))
 
-                    If firstPage > secondPage And ViewPagePointerToolStripMenuItem.CheckState = 1 Then
+                    If firstPage > secondPage And ViewPagePointerToolStripMenuItem.CheckState = CheckState.Checked Then
                         Form3.Label3.BringToFront()
                         Form3.Label3.Visible = True
                         Form3.Label2.Visible = False
                         Form3.Label2.SendToBack()
                     Else
-                        If secondPage > firstPage And ViewPagePointerToolStripMenuItem.CheckState = 1 Then
+                        If secondPage > firstPage And ViewPagePointerToolStripMenuItem.CheckState = CheckState.Checked Then
                             Form3.Label3.Visible = False
                             Form3.Label3.SendToBack()
                             Form3.Label2.BringToFront()
@@ -185,7 +185,7 @@ Partial Public Class Form4
 
         ' The Then branch is empty on purpose. Previous/Next are disabled only outside Single and
         ' Double Tabs mode.
-        If SingleTabsToolStripMenuItem4.CheckState = 1 Or DoubleTabsToolStripMenuItem4.CheckState = 1 Then
+        If SingleTabsToolStripMenuItem4.CheckState = CheckState.Checked Or DoubleTabsToolStripMenuItem4.CheckState = CheckState.Checked Then
         Else
             ToolStripButtonPrevious.Enabled = False
             ToolStripButtonNext.Enabled = False
