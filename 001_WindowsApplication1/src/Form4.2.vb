@@ -287,11 +287,9 @@ Partial Public Class Form4
         ' button is held, so a held button sends one command per 50 ms step of the ramp. The
         ' command goes in the high word of lParam (655360 = 10 << 16).
         If Me.ToolStripButton11.Pressed = True Then
-            Dim topad As IntPtr = 655360
-            SendMessage(Me.Handle, WM_APPCOMMAND, &H30292, topad)
+            SendMessage(Me.Handle, WM_APPCOMMAND, &H30292, 655360)
         ElseIf Me.ToolStripButton12.Pressed = True Then
-            Dim topad As IntPtr = 589824
-            SendMessage(Me.Handle, WM_APPCOMMAND, &H30292, topad)
+            SendMessage(Me.Handle, WM_APPCOMMAND, &H30292, 589824)
         End If
     End Sub
 
