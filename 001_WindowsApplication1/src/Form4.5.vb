@@ -1,6 +1,3 @@
-Imports System.Data.Odbc
-Imports WMPLib
-
 Partial Public Class Form4
     Inherits System.Windows.Forms.Form
 

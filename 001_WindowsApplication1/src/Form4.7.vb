@@ -1,7 +1,4 @@
 Imports System.IO
-Imports System.Threading
-Imports System.Threading.Thread
-Imports System.Windows
 
 Partial Public Class Form4
     Inherits System.Windows.Forms.Form
