@@ -123,25 +123,25 @@ Partial Public Class Form4
                         If ctl.Name.Contains("PicView1_") Then
                             CType(ctl, PictureBox).BringToFront()
                             CType(ctl, PictureBox).Visible = True
-                            Dim phase3 As Control = Form1.TabControl3.GetNextControl(Form1.TabControl3, False)
-                            While phase3 IsNot Nothing
+                            Dim overlay As Control = Form1.TabControl3.GetNextControl(Form1.TabControl3, False)
+                            While overlay IsNot Nothing
                                 ' And binds tighter than Or, so this reads (formpicture_ and same
                                 ' Tag) or (notepicture_ and same Tag). Matching overlays are moved
                                 ' into the picture that owns that Tag.
-                                If phase3.Name.Contains("formpicture_") AndAlso phase3.Tag = ctl.Tag OrElse phase3.Name.Contains("notepicture_") AndAlso phase3.Tag = ctl.Tag Then
-                                    ctl.Controls.Add(phase3)
+                                If overlay.Name.Contains("formpicture_") AndAlso overlay.Tag = ctl.Tag OrElse overlay.Name.Contains("notepicture_") AndAlso overlay.Tag = ctl.Tag Then
+                                    ctl.Controls.Add(overlay)
                                 End If
-                                phase3 = Form1.TabControl3.GetNextControl(phase3, False)
+                                overlay = Form1.TabControl3.GetNextControl(overlay, False)
                             End While
                         ElseIf ctl.Name.Contains("PicView2_") Then
                             CType(ctl, PictureBox).BringToFront()
                             CType(ctl, PictureBox).Visible = True
-                            Dim phase3 As Control = Form1.TabControl3.GetNextControl(Form1.TabControl3, False)
-                            While phase3 IsNot Nothing
-                                If phase3.Name.Contains("formpicture_") AndAlso phase3.Tag = ctl.Tag OrElse phase3.Name.Contains("notepicture_") AndAlso phase3.Tag = ctl.Tag Then
-                                    ctl.Controls.Add(phase3)
+                            Dim overlay As Control = Form1.TabControl3.GetNextControl(Form1.TabControl3, False)
+                            While overlay IsNot Nothing
+                                If overlay.Name.Contains("formpicture_") AndAlso overlay.Tag = ctl.Tag OrElse overlay.Name.Contains("notepicture_") AndAlso overlay.Tag = ctl.Tag Then
+                                    ctl.Controls.Add(overlay)
                                 End If
-                                phase3 = Form1.TabControl3.GetNextControl(phase3, False)
+                                overlay = Form1.TabControl3.GetNextControl(overlay, False)
                             End While
                         End If
                     Next
@@ -152,22 +152,22 @@ Partial Public Class Form4
                     If ctl.Name.Contains("PicView1_") Then
                         CType(ctl, PictureBox).BringToFront()
                         CType(ctl, PictureBox).Visible = True
-                        Dim phase3 As Control = Form1.TabControl3.GetNextControl(Form1.TabControl3, False)
-                        While phase3 IsNot Nothing
-                            If phase3.Name.Contains("formpicture_") AndAlso phase3.Tag = ctl.Tag OrElse phase3.Name.Contains("notepicture_") AndAlso phase3.Tag = ctl.Tag Then
-                                ctl.Controls.Add(phase3)
+                        Dim overlay As Control = Form1.TabControl3.GetNextControl(Form1.TabControl3, False)
+                        While overlay IsNot Nothing
+                            If overlay.Name.Contains("formpicture_") AndAlso overlay.Tag = ctl.Tag OrElse overlay.Name.Contains("notepicture_") AndAlso overlay.Tag = ctl.Tag Then
+                                ctl.Controls.Add(overlay)
                             End If
-                            phase3 = Form1.TabControl3.GetNextControl(phase3, False)
+                            overlay = Form1.TabControl3.GetNextControl(overlay, False)
                         End While
                     ElseIf ctl.Name.Contains("PicView2_") Then
                         CType(ctl, PictureBox).BringToFront()
                         CType(ctl, PictureBox).Visible = True
-                        Dim phase3 As Control = Form1.TabControl3.GetNextControl(Form1.TabControl3, False)
-                        While phase3 IsNot Nothing
-                            If phase3.Name.Contains("formpicture_") AndAlso phase3.Tag = ctl.Tag OrElse phase3.Name.Contains("notepicture_") AndAlso phase3.Tag = ctl.Tag Then
-                                ctl.Controls.Add(phase3)
+                        Dim overlay As Control = Form1.TabControl3.GetNextControl(Form1.TabControl3, False)
+                        While overlay IsNot Nothing
+                            If overlay.Name.Contains("formpicture_") AndAlso overlay.Tag = ctl.Tag OrElse overlay.Name.Contains("notepicture_") AndAlso overlay.Tag = ctl.Tag Then
+                                ctl.Controls.Add(overlay)
                             End If
-                            phase3 = Form1.TabControl3.GetNextControl(phase3, False)
+                            overlay = Form1.TabControl3.GetNextControl(overlay, False)
                         End While
                     End If
                 Next
