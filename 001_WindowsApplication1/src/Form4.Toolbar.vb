@@ -83,8 +83,8 @@ Partial Public Class Form4
         ElseIf Form1.AutoScrollToolStripMenuItem1.CheckState = CheckState.Checked Then
             ' Element 1 is the text between the first and second "g" of the Tag. A Tag like "xg3"
             ' gives page 3. A Tag without "g" makes GetValue(1) throw.
-            Dim getlarge As Array = Split(Form1.TestPictureD.Tag, "g")
-            Dim currentdouble As Integer = CInt(getlarge.GetValue(1))
+            Dim tagParts As Array = Split(Form1.TestPictureD.Tag, "g")
+            Dim pageIndex As Integer = CInt(tagParts.GetValue(1))
             Dim posCenter As Integer
             ' Same centring as the tab styles, but with a 14 px margin.
             posCenter = (Form1.tab3size.X / 2) - (Form1.TestPictureD.Width / 2) - 14
@@ -93,7 +93,7 @@ Partial Public Class Form4
             fs1 = System.IO.File.OpenRead(Form1.pathload)
             srcBmp = System.Drawing.Image.FromStream(fs1)
             ' Shows one page of a multi-page image. An index past the last page throws.
-            srcBmp.SelectActiveFrame(Imaging.FrameDimension.Page, currentdouble)
+            srcBmp.SelectActiveFrame(Imaging.FrameDimension.Page, pageIndex)
             Form1.TestPictureD.Image = New Bitmap(srcBmp)
             srcBmp.Dispose()
             fs1.Close()
@@ -123,25 +123,25 @@ Partial Public Class Form4
                         If ctl.Name.Contains("PicView1_") Then
                             CType(ctl, PictureBox).BringToFront()
                             CType(ctl, PictureBox).Visible = True
-                            Dim phase3 As Control = Form1.TabControl3.GetNextControl(Form1.TabControl3, False)
-                            While phase3 IsNot Nothing
+                            Dim overlay As Control = Form1.TabControl3.GetNextControl(Form1.TabControl3, False)
+                            While overlay IsNot Nothing
                                 ' And binds tighter than Or, so this reads (formpicture_ and same
                                 ' Tag) or (notepicture_ and same Tag). Matching overlays are moved
                                 ' into the picture that owns that Tag.
-                                If phase3.Name.Contains("formpicture_") AndAlso phase3.Tag = ctl.Tag OrElse phase3.Name.Contains("notepicture_") AndAlso phase3.Tag = ctl.Tag Then
-                                    ctl.Controls.Add(phase3)
+                                If overlay.Name.Contains("formpicture_") AndAlso overlay.Tag = ctl.Tag OrElse overlay.Name.Contains("notepicture_") AndAlso overlay.Tag = ctl.Tag Then
+                                    ctl.Controls.Add(overlay)
                                 End If
-                                phase3 = Form1.TabControl3.GetNextControl(phase3, False)
+                                overlay = Form1.TabControl3.GetNextControl(overlay, False)
                             End While
                         ElseIf ctl.Name.Contains("PicView2_") Then
                             CType(ctl, PictureBox).BringToFront()
                             CType(ctl, PictureBox).Visible = True
-                            Dim phase3 As Control = Form1.TabControl3.GetNextControl(Form1.TabControl3, False)
-                            While phase3 IsNot Nothing
-                                If phase3.Name.Contains("formpicture_") AndAlso phase3.Tag = ctl.Tag OrElse phase3.Name.Contains("notepicture_") AndAlso phase3.Tag = ctl.Tag Then
-                                    ctl.Controls.Add(phase3)
+                            Dim overlay As Control = Form1.TabControl3.GetNextControl(Form1.TabControl3, False)
+                            While overlay IsNot Nothing
+                                If overlay.Name.Contains("formpicture_") AndAlso overlay.Tag = ctl.Tag OrElse overlay.Name.Contains("notepicture_") AndAlso overlay.Tag = ctl.Tag Then
+                                    ctl.Controls.Add(overlay)
                                 End If
-                                phase3 = Form1.TabControl3.GetNextControl(phase3, False)
+                                overlay = Form1.TabControl3.GetNextControl(overlay, False)
                             End While
                         End If
                     Next
@@ -152,22 +152,22 @@ Partial Public Class Form4
                     If ctl.Name.Contains("PicView1_") Then
                         CType(ctl, PictureBox).BringToFront()
                         CType(ctl, PictureBox).Visible = True
-                        Dim phase3 As Control = Form1.TabControl3.GetNextControl(Form1.TabControl3, False)
-                        While phase3 IsNot Nothing
-                            If phase3.Name.Contains("formpicture_") AndAlso phase3.Tag = ctl.Tag OrElse phase3.Name.Contains("notepicture_") AndAlso phase3.Tag = ctl.Tag Then
-                                ctl.Controls.Add(phase3)
+                        Dim overlay As Control = Form1.TabControl3.GetNextControl(Form1.TabControl3, False)
+                        While overlay IsNot Nothing
+                            If overlay.Name.Contains("formpicture_") AndAlso overlay.Tag = ctl.Tag OrElse overlay.Name.Contains("notepicture_") AndAlso overlay.Tag = ctl.Tag Then
+                                ctl.Controls.Add(overlay)
                             End If
-                            phase3 = Form1.TabControl3.GetNextControl(phase3, False)
+                            overlay = Form1.TabControl3.GetNextControl(overlay, False)
                         End While
                     ElseIf ctl.Name.Contains("PicView2_") Then
                         CType(ctl, PictureBox).BringToFront()
                         CType(ctl, PictureBox).Visible = True
-                        Dim phase3 As Control = Form1.TabControl3.GetNextControl(Form1.TabControl3, False)
-                        While phase3 IsNot Nothing
-                            If phase3.Name.Contains("formpicture_") AndAlso phase3.Tag = ctl.Tag OrElse phase3.Name.Contains("notepicture_") AndAlso phase3.Tag = ctl.Tag Then
-                                ctl.Controls.Add(phase3)
+                        Dim overlay As Control = Form1.TabControl3.GetNextControl(Form1.TabControl3, False)
+                        While overlay IsNot Nothing
+                            If overlay.Name.Contains("formpicture_") AndAlso overlay.Tag = ctl.Tag OrElse overlay.Name.Contains("notepicture_") AndAlso overlay.Tag = ctl.Tag Then
+                                ctl.Controls.Add(overlay)
                             End If
-                            phase3 = Form1.TabControl3.GetNextControl(phase3, False)
+                            overlay = Form1.TabControl3.GetNextControl(overlay, False)
                         End While
                     End If
                 Next
@@ -287,11 +287,9 @@ Partial Public Class Form4
         ' button is held, so a held button sends one command per 50 ms step of the ramp. The
         ' command goes in the high word of lParam (655360 = 10 << 16).
         If Me.ToolStripButton11.Pressed = True Then
-            Dim topad As IntPtr = 655360
-            SendMessage(Me.Handle, WM_APPCOMMAND, &H30292, topad)
+            SendMessage(Me.Handle, WM_APPCOMMAND, &H30292, 655360)
         ElseIf Me.ToolStripButton12.Pressed = True Then
-            Dim topad As IntPtr = 589824
-            SendMessage(Me.Handle, WM_APPCOMMAND, &H30292, topad)
+            SendMessage(Me.Handle, WM_APPCOMMAND, &H30292, 589824)
         End If
     End Sub
 
@@ -306,7 +304,7 @@ Partial Public Class Form4
         Form1.TrackBar1.Value = 50 - valueUp
         Application.DoEvents()
     End Sub
-    Private Sub ToolStripButton11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton11.MouseDown
+    Private Sub ToolStripButton11_VolumeUp_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton11.MouseDown
 
         buttUp = 0
 
@@ -325,7 +323,7 @@ Partial Public Class Form4
             Next
         End If
     End Sub
-    Private Sub ToolStripButton12_ValueDown_MouseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton12.MouseUp
+    Private Sub ToolStripButton12_VolumeDown_MouseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton12.MouseUp
 
         buttUp = 1
         valueDown2 = valueDown
@@ -333,7 +331,7 @@ Partial Public Class Form4
         Form1.TrackBar1.Value = 50 - valueDown
         Application.DoEvents()
     End Sub
-    Private Sub ToolStripButton12_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton12.MouseDown
+    Private Sub ToolStripButton12_VolumeDown_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton12.MouseDown
         buttUp = 0
 
         valueDown2 = 50 - Form1.TrackBar1.Value

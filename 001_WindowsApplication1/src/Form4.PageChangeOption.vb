@@ -24,8 +24,8 @@ Partial Public Class Form4
 
         If FadingToolStripMenuItem4.Checked = True Or BookToolStripMenuItem4.Checked = True Or DoubleTabsToolStripMenuItem4.Checked = True Then
 
-            ' CheckState value 1 is CheckState.Checked, so this branch hides the pointer.
-            If ViewPagePointerToolStripMenuItem.CheckState = 1 Then
+            ' A checked item means the pointer is shown, so this branch hides it.
+            If ViewPagePointerToolStripMenuItem.CheckState = CheckState.Checked Then
                 ViewPagePointerToolStripMenuItem.CheckState = CheckState.Unchecked
                 ViewPagePointerToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
                 Form3.Label2.Visible = False
@@ -34,38 +34,38 @@ Partial Public Class Form4
             Else
                 ViewPagePointerToolStripMenuItem.CheckState = CheckState.Checked
                 ViewPagePointerToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.Text
-                Dim TestPicture1Tag, TestPictureD1Tag
-                Dim TestPicture1Number, TestPicture2Number As Array
+                Dim firstPage, secondPage
+                Dim firstTagParts, secondTagParts As Array
                 ' Picks the picture pair from the text of Form1's second tab. "and" and "PageFlip"
                 ' both use TestPicture1/2, and "Fading" uses TestPicture3/4.
                 If Form1.TabControl3.TabPages.Item(1).Text.ToString.Contains("and") Then
-                    TestPicture1Number = Split(Form1.TestPicture1.Tag, "g")
-                    TestPicture2Number = Split(Form1.TestPicture2.Tag, "g")
+                    firstTagParts = Split(Form1.TestPicture1.Tag, "g")
+                    secondTagParts = Split(Form1.TestPicture2.Tag, "g")
                 Else
                     If Form1.TabControl3.TabPages.Item(1).Text.ToString.Contains("Fading") Then
-                        TestPicture1Number = Split(Form1.TestPicture3.Tag, "g")
-                        TestPicture2Number = Split(Form1.TestPicture4.Tag, "g")
+                        firstTagParts = Split(Form1.TestPicture3.Tag, "g")
+                        secondTagParts = Split(Form1.TestPicture4.Tag, "g")
                     Else
                         If Form1.TabControl3.TabPages.Item(1).Text.ToString.Contains("PageFlip") Then
-                            TestPicture1Number = Split(Form1.TestPicture1.Tag, "g")
-                            TestPicture2Number = Split(Form1.TestPicture2.Tag, "g")
+                            firstTagParts = Split(Form1.TestPicture1.Tag, "g")
+                            secondTagParts = Split(Form1.TestPicture2.Tag, "g")
                         End If
                     End If
                 End If
                 ' Tags have the form "pg<n>". Splitting on "g" gives {"p", "<n>"}, so index 1 is
                 ' the page part; for example, "pg3" gives 3. "pglast" ranks above every number.
-                TestPicture1Tag = Form1._PageNumber(TestPicture1Number.GetValue(1))
-                TestPictureD1Tag = Form1._PageNumber(TestPicture2Number.GetValue(1))
+                firstPage = Form1._PageNumber(firstTagParts.GetValue(1))
+                secondPage = Form1._PageNumber(secondTagParts.GetValue(1))
 
                 ' Label3 is shown when the first picture's page part is greater, and Label2 when
                 ' the second one's is. If they are equal, neither label changes.
-                If TestPicture1Tag > TestPictureD1Tag And ViewPagePointerToolStripMenuItem.CheckState = 1 Then
+                If firstPage > secondPage And ViewPagePointerToolStripMenuItem.CheckState = CheckState.Checked Then
                     Form3.Label3.BringToFront()
                     Form3.Label3.Visible = True
                     Form3.Label2.Visible = False
                     Form3.Label2.SendToBack()
                 Else
-                    If TestPictureD1Tag > TestPicture1Tag And ViewPagePointerToolStripMenuItem.CheckState = 1 Then
+                    If secondPage > firstPage And ViewPagePointerToolStripMenuItem.CheckState = CheckState.Checked Then
                         Form3.Label3.Visible = False
                         Form3.Label3.SendToBack()
                         Form3.Label2.BringToFront()
@@ -87,7 +87,7 @@ Partial Public Class Form4
 
 
         If FadingToolStripMenuItem4.Checked = True Or BookToolStripMenuItem4.Checked = True Or DoubleTabsToolStripMenuItem4.Checked = True Then
-            If ViewPagePointerToolStripMenuItem.CheckState = 1 Then
+            If ViewPagePointerToolStripMenuItem.CheckState = CheckState.Checked Then
                 ViewPagePointerToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.Text
                 ' On the first load, Label2 is shown without reading the tags. The flag is then
                 ' cleared so later calls compare the tags.
@@ -98,32 +98,32 @@ Partial Public Class Form4
                     Form3.Label3.Visible = False
                     Form1.firstload = 0
                 Else
-                    Dim TestPicture1Tag, TestPictureD1Tag
-                    Dim TestPicture1Number, TestPicture2Number As Array
+                    Dim firstPage, secondPage
+                    Dim firstTagParts, secondTagParts As Array
                     If Form1.TabControl3.TabPages.Item(1).Text.ToString.Contains("and") Then
-                        TestPicture1Number = Split(Form1.TestPicture1.Tag, "g")
-                        TestPicture2Number = Split(Form1.TestPicture2.Tag, "g")
+                        firstTagParts = Split(Form1.TestPicture1.Tag, "g")
+                        secondTagParts = Split(Form1.TestPicture2.Tag, "g")
                     Else
                         If Form1.TabControl3.TabPages.Item(1).Text.ToString.Contains("Fading") Then
-                            TestPicture1Number = Split(Form1.TestPicture3.Tag, "g")
-                            TestPicture2Number = Split(Form1.TestPicture4.Tag, "g")
+                            firstTagParts = Split(Form1.TestPicture3.Tag, "g")
+                            secondTagParts = Split(Form1.TestPicture4.Tag, "g")
                         Else
                             If Form1.TabControl3.TabPages.Item(1).Text.ToString.Contains("PageFlip") Then
-                                TestPicture1Number = Split(Form1.TestPicture1.Tag, "g")
-                                TestPicture2Number = Split(Form1.TestPicture2.Tag, "g")
+                                firstTagParts = Split(Form1.TestPicture1.Tag, "g")
+                                secondTagParts = Split(Form1.TestPicture2.Tag, "g")
                             End If
                         End If
                     End If
-                    TestPicture1Tag = Form1._PageNumber(TestPicture1Number.GetValue(1))
-                    TestPictureD1Tag = Form1._PageNumber(TestPicture2Number.GetValue(1))
+                    firstPage = Form1._PageNumber(firstTagParts.GetValue(1))
+                    secondPage = Form1._PageNumber(secondTagParts.GetValue(1))
 
-                    If TestPicture1Tag > TestPictureD1Tag And ViewPagePointerToolStripMenuItem.CheckState = 1 Then
+                    If firstPage > secondPage And ViewPagePointerToolStripMenuItem.CheckState = CheckState.Checked Then
                         Form3.Label3.BringToFront()
                         Form3.Label3.Visible = True
                         Form3.Label2.Visible = False
                         Form3.Label2.SendToBack()
                     Else
-                        If TestPictureD1Tag > TestPicture1Tag And ViewPagePointerToolStripMenuItem.CheckState = 1 Then
+                        If secondPage > firstPage And ViewPagePointerToolStripMenuItem.CheckState = CheckState.Checked Then
                             Form3.Label3.Visible = False
                             Form3.Label3.SendToBack()
                             Form3.Label2.BringToFront()
@@ -185,7 +185,7 @@ Partial Public Class Form4
 
         ' The Then branch is empty on purpose. Previous/Next are disabled only outside Single and
         ' Double Tabs mode.
-        If SingleTabsToolStripMenuItem4.CheckState = 1 Or DoubleTabsToolStripMenuItem4.CheckState = 1 Then
+        If SingleTabsToolStripMenuItem4.CheckState = CheckState.Checked Or DoubleTabsToolStripMenuItem4.CheckState = CheckState.Checked Then
         Else
             ToolStripButtonPrevious.Enabled = False
             ToolStripButtonNext.Enabled = False
@@ -227,11 +227,10 @@ Partial Public Class Form4
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handles MouseLeave. Leaving the button resumes the mode selected in
-    ''' the Tabs menu, refreshes Previous/Next, and then always resets the page-turn option to
-    ''' Mouse.
+    ''' Leaving the button resumes the mode selected in the Tabs menu, refreshes Previous/Next, and
+    ''' then always resets the page-turn option to Mouse.
     ''' </summary>
-    Private Sub ToolStripButton4_Click_1(sender As System.Object, e As System.EventArgs) Handles ToolStripButton4.MouseLeave
+    Private Sub ToolStripButton4_MouseLeave(sender As System.Object, e As System.EventArgs) Handles ToolStripButton4.MouseLeave
         If AutoScrollToolStripMenuItem4.Checked = True And ToolStripButton4.Text = "U" Then
 
             ' It resumes only if scrolling was running or paused. Otherwise only the navigation
