@@ -1,5 +1,5 @@
 ' Stand-in for the Shell32 COM interop (Microsoft Shell Controls and Automation): only the two
-' names that Form5.4.vb imports; nothing from them is used.
+' names that Form5.OpenFromCollections.vb imports; nothing from them is used.
 
 Namespace Shell32
 
