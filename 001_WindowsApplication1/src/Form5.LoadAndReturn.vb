@@ -115,17 +115,17 @@ Partial Public Class Form5
     ''' on them the marquee stands still and a tooltip shows the whole "...playing" line; leaving starts
     ''' the marquee again if the music still plays.
     ''' </summary>
-    Private Sub blulelabel_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub bluelabel_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
         Timer2.Enabled = False
     End Sub
 
-    Private Sub blulelabel_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub bluelabel_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
         If texttodisplay <> "" Then
             tooltip1.Show(texttodisplay, Me, Me.PointToClient(Cursor.Position) + New Size(0, 20), 3000)
         End If
     End Sub
 
-    Private Sub blulelabel_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub bluelabel_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
         tooltip1.Hide(Me)
         If _PlayerF5.playState = WMPLib.WMPPlayState.wmppsPlaying Then
             Timer2.Enabled = True

@@ -254,9 +254,9 @@ Partial Public Class Form5
         ' The handlers are removed here and added again below, so they stay attached exactly once
         ' however often a file is opened. RemoveHandler does nothing when the handler is not
         ' attached.
-        RemoveHandler Label4.MouseEnter, AddressOf blulelabel_MouseEnter
-        RemoveHandler Label4.MouseHover, AddressOf blulelabel_MouseHover
-        RemoveHandler Label4.MouseLeave, AddressOf blulelabel_MouseLeave
+        RemoveHandler Label4.MouseEnter, AddressOf bluelabel_MouseEnter
+        RemoveHandler Label4.MouseHover, AddressOf bluelabel_MouseHover
+        RemoveHandler Label4.MouseLeave, AddressOf bluelabel_MouseLeave
 
         currmusicsell = _whatPathAudio
 
@@ -291,9 +291,9 @@ Partial Public Class Form5
         PL_allowToclose = False
 
 
-        AddHandler Label4.MouseEnter, AddressOf blulelabel_MouseEnter
-        AddHandler Label4.MouseHover, AddressOf blulelabel_MouseHover
-        AddHandler Label4.MouseLeave, AddressOf blulelabel_MouseLeave
+        AddHandler Label4.MouseEnter, AddressOf bluelabel_MouseEnter
+        AddHandler Label4.MouseHover, AddressOf bluelabel_MouseHover
+        AddHandler Label4.MouseLeave, AddressOf bluelabel_MouseLeave
 
         ' This lets the closed menu repaint before control returns.
         Application.DoEvents()

@@ -57,12 +57,12 @@ Partial Public Class Form5
             Timer2.Enabled = False
             Label3.Visible = False
 
-            RemoveHandler bluelabel.MouseEnter, AddressOf blulelabel_MouseEnter
-            RemoveHandler bluelabel.MouseHover, AddressOf blulelabel_MouseHover
-            RemoveHandler bluelabel.MouseLeave, AddressOf blulelabel_MouseLeave
-            AddHandler bluelabel.MouseEnter, AddressOf blulelabel_MouseEnter
-            AddHandler bluelabel.MouseHover, AddressOf blulelabel_MouseHover
-            AddHandler bluelabel.MouseLeave, AddressOf blulelabel_MouseLeave
+            RemoveHandler bluelabel.MouseEnter, AddressOf bluelabel_MouseEnter
+            RemoveHandler bluelabel.MouseHover, AddressOf bluelabel_MouseHover
+            RemoveHandler bluelabel.MouseLeave, AddressOf bluelabel_MouseLeave
+            AddHandler bluelabel.MouseEnter, AddressOf bluelabel_MouseEnter
+            AddHandler bluelabel.MouseHover, AddressOf bluelabel_MouseHover
+            AddHandler bluelabel.MouseLeave, AddressOf bluelabel_MouseLeave
 
 
         ElseIf _PlayerF5.playState = WMPLib.WMPPlayState.wmppsStopped Then 'wmppsStop is chek if is stop Playing the media
