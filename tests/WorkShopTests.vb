@@ -170,7 +170,7 @@ Public Class WorkShopTests
 
         Dim tile = Tiles(Function() Forms.Form5._PanelF5, "Active_").Single()
         Assert.Equal(tiff & ",Nocturne,Frederic.Chopin", UI.Run(Function() CStr(tile.Tag)))
-        Assert.True(UI.Run(Function() Forms.Form5.BackgraundAudioToolStripMenuItem.Enabled))
+        Assert.True(UI.Run(Function() Forms.Form5.BackgroundAudioToolStripMenuItem.Enabled))
         ' and its row is in Open from List's sheet list
         Assert.Equal({"", "Frederic.Chopin", "Nocturne", tiff}, UI.Run(Function() Forms.Form3.DataGridView1.Rows.Cast(Of DataGridViewRow).Single().Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)).ToArray()))
 
@@ -238,14 +238,14 @@ Public Class WorkShopTests
         Dim song = Path.Combine(Files, "Spring Song.mp3")
         File.WriteAllBytes(song, New Byte() {0})
         Enter()
-        UI.Post(Sub() Forms.Form5.BackgraundAudioToolStripMenuItem.PerformClick())
+        UI.Post(Sub() Forms.Form5.BackgroundAudioToolStripMenuItem.PerformClick())
         PickFile("My Music Library...", song)
         ' the tags are read 1.5 s later
         UI.WaitFor(Function() Forms.Form5.PL_path.Count = 1)
         Assert.Equal("Spring Song", UI.Run(Function() Forms.Form5.PL_title(0)))
         Assert.Equal(song, UI.Run(Function() CStr(Forms.Form3.DataGridView2.Rows(0).Cells(4).Value)))
         Dim tile = Tiles(Function() Forms.Form5._PanelF6, "Real_").Single()
-        MenuStaysOpenOverItsTile(Function() Forms.Form5.BackgraundAudioToolStripMenuItem, tile)
+        MenuStaysOpenOverItsTile(Function() Forms.Form5.BackgroundAudioToolStripMenuItem, tile)
 
         UI.Run(Sub() Raise(tile, "OnDoubleClick", EventArgs.Empty))
         UI.Run(Sub()

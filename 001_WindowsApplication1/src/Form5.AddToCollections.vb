@@ -116,7 +116,7 @@ Partial Public Class Form5
     ''' <summary>
     ''' Adds one audio file to the playlist. The tags are read later by Timer4, not here.
     ''' </summary>
-    Private Sub BackgraundAudioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackgraundAudioToolStripMenuItem.Click
+    Private Sub BackgroundAudioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackgroundAudioToolStripMenuItem.Click
         If System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & _
                        "\Mazurka\User\WorkShop\Audios\") = False Then
             My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & _
@@ -215,9 +215,9 @@ Partial Public Class Form5
             VD_title.Add(TitleVD)
             VD_path.Add(VDpathtag)
             ' The video drop-down is built with the audio one, on the first add, as for sheet music.
-            If BackgraundAudioToolStripMenuItem.Enabled = False Then
-                _LoadBackgraund()
-                BackgraundAudioToolStripMenuItem.Enabled = True
+            If BackgroundAudioToolStripMenuItem.Enabled = False Then
+                _LoadBackground()
+                BackgroundAudioToolStripMenuItem.Enabled = True
             End If
             _LoadVideo()
             Me.tooltip1 = New ToolTip()
@@ -413,10 +413,10 @@ Partial Public Class Form5
             title = System.IO.Path.GetFileNameWithoutExtension(file_shtmusic)
             pathtofile = file_shtmusic
             ' The background audio item stays disabled until the first sheet music is added.
-            ' _LoadBackgraund runs only on that first add.
-            If BackgraundAudioToolStripMenuItem.Enabled = False Then
-                _LoadBackgraund()
-                BackgraundAudioToolStripMenuItem.Enabled = True
+            ' _LoadBackground runs only on that first add.
+            If BackgroundAudioToolStripMenuItem.Enabled = False Then
+                _LoadBackground()
+                BackgroundAudioToolStripMenuItem.Enabled = True
             End If
             _NeedToSave = True
         Else

@@ -14,7 +14,7 @@ Partial Class Form5
         Me.ToolStripButton1 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButton3 = New System.Windows.Forms.ToolStripDropDownButton()
         Me.SheetMusicLibraryToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.BackgraundAudioToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BackgroundAudioToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.VideoPlayerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripButton18 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButton6 = New System.Windows.Forms.ToolStripButton()
@@ -48,7 +48,7 @@ Partial Class Form5
         Me.LoadInSeqenceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ScreenOptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PrologueScreenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.BackgraundTileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BackgroundTileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.PianoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PianoCheloToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -170,7 +170,7 @@ Partial Class Form5
         '
         Me.ToolStripButton3.AutoSize = False
         Me.ToolStripButton3.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
-        Me.ToolStripButton3.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SheetMusicLibraryToolStripMenuItem, Me.BackgraundAudioToolStripMenuItem, Me.VideoPlayerToolStripMenuItem})
+        Me.ToolStripButton3.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SheetMusicLibraryToolStripMenuItem, Me.BackgroundAudioToolStripMenuItem, Me.VideoPlayerToolStripMenuItem})
         Me.ToolStripButton3.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ToolStripButton3.ForeColor = System.Drawing.SystemColors.Window
         Me.ToolStripButton3.ImageTransparentColor = System.Drawing.Color.Magenta
@@ -189,15 +189,15 @@ Partial Class Form5
         Me.SheetMusicLibraryToolStripMenuItem.Text = "Sheet Music"
         Me.SheetMusicLibraryToolStripMenuItem.ToolTipText = "Click to Open Library"
         '
-        'BackgraundAudioToolStripMenuItem
+        'BackgroundAudioToolStripMenuItem
         '
-        Me.BackgraundAudioToolStripMenuItem.Enabled = False
-        Me.BackgraundAudioToolStripMenuItem.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BackgraundAudioToolStripMenuItem.Image = My.Resources.Resources.Disc_icon
-        Me.BackgraundAudioToolStripMenuItem.Name = "BackgraundAudioToolStripMenuItem"
-        Me.BackgraundAudioToolStripMenuItem.Size = New System.Drawing.Size(173, 22)
-        Me.BackgraundAudioToolStripMenuItem.Text = "Background Music"
-        Me.BackgraundAudioToolStripMenuItem.ToolTipText = "Click to Open Library"
+        Me.BackgroundAudioToolStripMenuItem.Enabled = False
+        Me.BackgroundAudioToolStripMenuItem.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BackgroundAudioToolStripMenuItem.Image = My.Resources.Resources.Disc_icon
+        Me.BackgroundAudioToolStripMenuItem.Name = "BackgroundAudioToolStripMenuItem"
+        Me.BackgroundAudioToolStripMenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.BackgroundAudioToolStripMenuItem.Text = "Background Music"
+        Me.BackgroundAudioToolStripMenuItem.ToolTipText = "Click to Open Library"
         '
         'VideoPlayerToolStripMenuItem
         '
@@ -516,7 +516,7 @@ Partial Class Form5
         '
         'ScreenOptionsToolStripMenuItem
         '
-        Me.ScreenOptionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PrologueScreenToolStripMenuItem, Me.BackgraundTileToolStripMenuItem})
+        Me.ScreenOptionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PrologueScreenToolStripMenuItem, Me.BackgroundTileToolStripMenuItem})
         Me.ScreenOptionsToolStripMenuItem.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ScreenOptionsToolStripMenuItem.Name = "ScreenOptionsToolStripMenuItem"
         Me.ScreenOptionsToolStripMenuItem.Size = New System.Drawing.Size(193, 26)
@@ -528,12 +528,12 @@ Partial Class Form5
         Me.PrologueScreenToolStripMenuItem.Size = New System.Drawing.Size(169, 22)
         Me.PrologueScreenToolStripMenuItem.Text = "Prologue Screen..."
         '
-        'BackgraundTileToolStripMenuItem
+        'BackgroundTileToolStripMenuItem
         '
-        Me.BackgraundTileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.PianoToolStripMenuItem, Me.PianoCheloToolStripMenuItem, Me.ViolaToolStripMenuItem, Me.ViolaLightToolStripMenuItem, Me.GitarToolStripMenuItem, Me.GrayToolStripMenuItem, Me.GarSmallToolStripMenuItem})
-        Me.BackgraundTileToolStripMenuItem.Name = "BackgraundTileToolStripMenuItem"
-        Me.BackgraundTileToolStripMenuItem.Size = New System.Drawing.Size(169, 22)
-        Me.BackgraundTileToolStripMenuItem.Text = "Backgraund Tile..."
+        Me.BackgroundTileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.PianoToolStripMenuItem, Me.PianoCheloToolStripMenuItem, Me.ViolaToolStripMenuItem, Me.ViolaLightToolStripMenuItem, Me.GitarToolStripMenuItem, Me.GrayToolStripMenuItem, Me.GarSmallToolStripMenuItem})
+        Me.BackgroundTileToolStripMenuItem.Name = "BackgroundTileToolStripMenuItem"
+        Me.BackgroundTileToolStripMenuItem.Size = New System.Drawing.Size(169, 22)
+        Me.BackgroundTileToolStripMenuItem.Text = "Backgraund Tile..."
         '
         'ToolStripMenuItem1
         '

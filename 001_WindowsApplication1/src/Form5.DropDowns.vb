@@ -212,7 +212,7 @@ Partial Public Class Form5
     Public WithEvents _LabelF6 As Label
 
 
-    Private Sub _LoadBackgraund()
+    Private Sub _LoadBackground()
 
         _PanelF6 = New Panel
         _PanelF6.AutoSize = False
@@ -265,9 +265,9 @@ Partial Public Class Form5
         _cusBm.AutoSize = False
         ' Layout is suspended so that the three insertions cause a single layout pass.
         ToolStrip1.SuspendLayout()
-        BackgraundAudioToolStripMenuItem.DropDownItems.Add(_cusb2m)
-        BackgraundAudioToolStripMenuItem.DropDownItems.Add(_cusBm)
-        BackgraundAudioToolStripMenuItem.DropDownItems.Add(_cusbTip)
+        BackgroundAudioToolStripMenuItem.DropDownItems.Add(_cusb2m)
+        BackgroundAudioToolStripMenuItem.DropDownItems.Add(_cusBm)
+        BackgroundAudioToolStripMenuItem.DropDownItems.Add(_cusbTip)
 
         ToolStrip1.ResumeLayout()
 
@@ -339,7 +339,7 @@ Partial Public Class Form5
     Private Sub ContextMenuStrip2_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip2.Opening
         PL_allowToclose = False
         ToolStripButton3.DropDown.AutoClose = False
-        BackgraundAudioToolStripMenuItem.DropDown.AutoClose = False
+        BackgroundAudioToolStripMenuItem.DropDown.AutoClose = False
 
 
         Cursor.Position = New Point(Cursor.Position.X - 2, Cursor.Position.Y - 2)
@@ -491,8 +491,8 @@ Partial Public Class Form5
 
         If PL_allowToclose = True Then
             ToolStripButton3.DropDown.AutoClose = True
-            BackgraundAudioToolStripMenuItem.DropDown.Close()
-            BackgraundAudioToolStripMenuItem.DropDown.AutoClose = True
+            BackgroundAudioToolStripMenuItem.DropDown.Close()
+            BackgroundAudioToolStripMenuItem.DropDown.AutoClose = True
             ContextMenuStrip2.Close()
             If hovere <> 1 Then
                 ToolStripButton3.DropDown.Close()

@@ -63,8 +63,8 @@ Partial Public Class Form5
 
         ' The audio and video drop-downs are built as the first sheet-music add builds them.
         If SM_path.Count = 0 AndAlso _MusicFileXml Is Nothing AndAlso _VideoFileXml Is Nothing Then Exit Sub
-        _LoadBackgraund()
-        BackgraundAudioToolStripMenuItem.Enabled = True
+        _LoadBackground()
+        BackgroundAudioToolStripMenuItem.Enabled = True
 
         If _MusicFileXml IsNot Nothing Then
             For Each comp As XElement In _MusicFileXml.Root.Elements("Composition")
@@ -133,7 +133,7 @@ Partial Public Class Form5
     End Sub
 
     ''' <summary>
-    ''' Adds one video file to the video collection as BackgraundAudioToolStripMenuItem_Click adds audio:
+    ''' Adds one video file to the video collection as BackgroundAudioToolStripMenuItem_Click adds audio:
     ''' the muted hidden player loads it and Timer4 reads its tags 1.5 s later.
     ''' </summary>
     Private Sub VideoPlayerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VideoPlayerToolStripMenuItem.Click

@@ -54,14 +54,14 @@ Partial Public Class Form5
         If e.Button = Windows.Forms.MouseButtons.Left AndAlso CMS2_opened = True Then
             ToolStripButton3.DropDown.Close()
             ToolStripButton3.DropDown.AutoClose = True
-            BackgraundAudioToolStripMenuItem.DropDown.Close()
-            BackgraundAudioToolStripMenuItem.DropDown.AutoClose = True
+            BackgroundAudioToolStripMenuItem.DropDown.Close()
+            BackgroundAudioToolStripMenuItem.DropDown.AutoClose = True
             PL_hover = 0
             ContextMenuStrip2.Close()
             PL_allowToclose = False
             Application.DoEvents()
             CMS2_opened = False
-        ElseIf e.Button = Windows.Forms.MouseButtons.Right AndAlso BackgraundAudioToolStripMenuItem.Pressed = True Then
+        ElseIf e.Button = Windows.Forms.MouseButtons.Right AndAlso BackgroundAudioToolStripMenuItem.Pressed = True Then
             PL_allowToclose = False
             _whatselected = sender.tag
         End If

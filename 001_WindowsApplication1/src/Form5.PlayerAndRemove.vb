@@ -535,12 +535,12 @@ Partial Public Class Form5
                     ToolStripButton3.DropDown.Close()
                     ToolStripButton3.DropDown.AutoClose = True
 
-                    BackgraundAudioToolStripMenuItem.DropDown.Close()
-                    BackgraundAudioToolStripMenuItem.DropDown.AutoClose = True
+                    BackgroundAudioToolStripMenuItem.DropDown.Close()
+                    BackgroundAudioToolStripMenuItem.DropDown.AutoClose = True
 
                     Form3.Focus()
 
-                    BackgraundAudioToolStripMenuItem.DropDownItems.Clear()
+                    BackgroundAudioToolStripMenuItem.DropDownItems.Clear()
                     _newPanelF6()
 
                     For ii As Integer = 0 To PL_album.Count - 1

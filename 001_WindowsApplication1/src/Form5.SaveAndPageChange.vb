@@ -106,9 +106,9 @@ Partial Public Class Form5
         Dim mi9 As New ToolStripControlHost(_PlayerF5)
         mi7.AutoSize = False
         ToolStrip1.SuspendLayout()
-        BackgraundAudioToolStripMenuItem.DropDownItems.Add(mi8)
-        BackgraundAudioToolStripMenuItem.DropDownItems.Add(mi7)
-        BackgraundAudioToolStripMenuItem.DropDownItems.Add(mi9)
+        BackgroundAudioToolStripMenuItem.DropDownItems.Add(mi8)
+        BackgroundAudioToolStripMenuItem.DropDownItems.Add(mi7)
+        BackgroundAudioToolStripMenuItem.DropDownItems.Add(mi9)
 
 
         ToolStrip1.ResumeLayout()
@@ -191,8 +191,8 @@ Partial Public Class Form5
         _SavingContexMenuStrip()
         Me.ToolStripButton3.DropDown.Close()
         ToolStripButton3.DropDown.AutoClose = True
-        Me.BackgraundAudioToolStripMenuItem.DropDown.Close()
-        BackgraundAudioToolStripMenuItem.DropDown.AutoClose = True
+        Me.BackgroundAudioToolStripMenuItem.DropDown.Close()
+        BackgroundAudioToolStripMenuItem.DropDown.AutoClose = True
 
 
         Form3.Focus()

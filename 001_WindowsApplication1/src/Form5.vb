@@ -30,7 +30,7 @@ Partial Public Class Form5
     Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents BackgraundAudioToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackgroundAudioToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SheetMusicLibraryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
@@ -105,7 +105,7 @@ Partial Public Class Form5
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ScreenOptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PrologueScreenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents BackgraundTileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackgroundTileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripButton18 As System.Windows.Forms.ToolStripButton
     Friend WithEvents PianoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
