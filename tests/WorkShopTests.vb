@@ -402,7 +402,7 @@ Public Class WorkShopTests
         Enter()
         UI.Run(Sub()
                    Dim f5 = Forms.Form5, list = Forms.Form3.DataGridView1
-                   f5.LoadInSeqenceToolStripMenuItem.PerformClick()
+                   f5.LoadInSequenceToolStripMenuItem.PerformClick()
                    list.ClearSelection()
                    list.Rows(0).Selected = True
                    list.Rows(2).Selected = True

@@ -37,7 +37,7 @@ Partial Class Form5
         Me.AutoScrollToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.DoublePageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.DoubleTabsModeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.FadingStayleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.FadingStyleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.BookStyleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PageChangeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MouseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -45,7 +45,7 @@ Partial Class Form5
         Me.AutomaticToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ViewPagePointerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
-        Me.LoadInSeqenceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.LoadInSequenceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ScreenOptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PrologueScreenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.BackgroundTileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -56,7 +56,7 @@ Partial Class Form5
         Me.ViolaLightToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.GitarToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.GrayToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.GarSmallToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.GraySmallToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripButton12 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButton13 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButton14 = New System.Windows.Forms.ToolStripButton()
@@ -385,7 +385,7 @@ Partial Class Form5
         'ToolStripDropDownButton1
         '
         Me.ToolStripDropDownButton1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
-        Me.ToolStripDropDownButton1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SelectDisplayToolStripMenuItem, Me.PageChangeToolStripMenuItem, Me.ViewPagePointerToolStripMenuItem, Me.ToolStripSeparator5, Me.LoadInSeqenceToolStripMenuItem, Me.ScreenOptionsToolStripMenuItem})
+        Me.ToolStripDropDownButton1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SelectDisplayToolStripMenuItem, Me.PageChangeToolStripMenuItem, Me.ViewPagePointerToolStripMenuItem, Me.ToolStripSeparator5, Me.LoadInSequenceToolStripMenuItem, Me.ScreenOptionsToolStripMenuItem})
         Me.ToolStripDropDownButton1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ToolStripDropDownButton1.ForeColor = System.Drawing.SystemColors.Window
         Me.ToolStripDropDownButton1.Image = CType(resources.GetObject("ToolStripDropDownButton1.Image"), System.Drawing.Image)
@@ -432,7 +432,7 @@ Partial Class Form5
         '
         'DoublePageToolStripMenuItem
         '
-        Me.DoublePageToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DoubleTabsModeToolStripMenuItem, Me.FadingStayleToolStripMenuItem, Me.BookStyleToolStripMenuItem})
+        Me.DoublePageToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DoubleTabsModeToolStripMenuItem, Me.FadingStyleToolStripMenuItem, Me.BookStyleToolStripMenuItem})
         Me.DoublePageToolStripMenuItem.Name = "DoublePageToolStripMenuItem"
         Me.DoublePageToolStripMenuItem.Size = New System.Drawing.Size(141, 22)
         Me.DoublePageToolStripMenuItem.Text = "Double Page"
@@ -444,12 +444,12 @@ Partial Class Form5
         Me.DoubleTabsModeToolStripMenuItem.Size = New System.Drawing.Size(122, 22)
         Me.DoubleTabsModeToolStripMenuItem.Text = "Tabs ..."
         '
-        'FadingStayleToolStripMenuItem
+        'FadingStyleToolStripMenuItem
         '
-        Me.FadingStayleToolStripMenuItem.Image = CType(resources.GetObject("FadingStayleToolStripMenuItem.Image"), System.Drawing.Image)
-        Me.FadingStayleToolStripMenuItem.Name = "FadingStayleToolStripMenuItem"
-        Me.FadingStayleToolStripMenuItem.Size = New System.Drawing.Size(122, 22)
-        Me.FadingStayleToolStripMenuItem.Text = "Fading ..."
+        Me.FadingStyleToolStripMenuItem.Image = CType(resources.GetObject("FadingStyleToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.FadingStyleToolStripMenuItem.Name = "FadingStyleToolStripMenuItem"
+        Me.FadingStyleToolStripMenuItem.Size = New System.Drawing.Size(122, 22)
+        Me.FadingStyleToolStripMenuItem.Text = "Fading ..."
         '
         'BookStyleToolStripMenuItem
         '
@@ -507,12 +507,12 @@ Partial Class Form5
         Me.ToolStripSeparator5.Name = "ToolStripSeparator5"
         Me.ToolStripSeparator5.Size = New System.Drawing.Size(190, 6)
         '
-        'LoadInSeqenceToolStripMenuItem
+        'LoadInSequenceToolStripMenuItem
         '
-        Me.LoadInSeqenceToolStripMenuItem.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LoadInSeqenceToolStripMenuItem.Name = "LoadInSeqenceToolStripMenuItem"
-        Me.LoadInSeqenceToolStripMenuItem.Size = New System.Drawing.Size(193, 26)
-        Me.LoadInSeqenceToolStripMenuItem.Text = "Open from List...."
+        Me.LoadInSequenceToolStripMenuItem.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LoadInSequenceToolStripMenuItem.Name = "LoadInSequenceToolStripMenuItem"
+        Me.LoadInSequenceToolStripMenuItem.Size = New System.Drawing.Size(193, 26)
+        Me.LoadInSequenceToolStripMenuItem.Text = "Open from List...."
         '
         'ScreenOptionsToolStripMenuItem
         '
@@ -530,7 +530,7 @@ Partial Class Form5
         '
         'BackgroundTileToolStripMenuItem
         '
-        Me.BackgroundTileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.PianoToolStripMenuItem, Me.PianoCheloToolStripMenuItem, Me.ViolaToolStripMenuItem, Me.ViolaLightToolStripMenuItem, Me.GitarToolStripMenuItem, Me.GrayToolStripMenuItem, Me.GarSmallToolStripMenuItem})
+        Me.BackgroundTileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.PianoToolStripMenuItem, Me.PianoCheloToolStripMenuItem, Me.ViolaToolStripMenuItem, Me.ViolaLightToolStripMenuItem, Me.GitarToolStripMenuItem, Me.GrayToolStripMenuItem, Me.GraySmallToolStripMenuItem})
         Me.BackgroundTileToolStripMenuItem.Name = "BackgroundTileToolStripMenuItem"
         Me.BackgroundTileToolStripMenuItem.Size = New System.Drawing.Size(169, 22)
         Me.BackgroundTileToolStripMenuItem.Text = "Backgraund Tile..."
@@ -591,13 +591,13 @@ Partial Class Form5
         Me.GrayToolStripMenuItem.Size = New System.Drawing.Size(191, 56)
         Me.GrayToolStripMenuItem.Text = "Gray Large"
         '
-        'GarSmallToolStripMenuItem
+        'GraySmallToolStripMenuItem
         '
-        Me.GarSmallToolStripMenuItem.Image = My.Resources.Resources.Tile_GraySmall
-        Me.GarSmallToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        Me.GarSmallToolStripMenuItem.Name = "GarSmallToolStripMenuItem"
-        Me.GarSmallToolStripMenuItem.Size = New System.Drawing.Size(191, 56)
-        Me.GarSmallToolStripMenuItem.Text = "Gray-Small"
+        Me.GraySmallToolStripMenuItem.Image = My.Resources.Resources.Tile_GraySmall
+        Me.GraySmallToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.GraySmallToolStripMenuItem.Name = "GraySmallToolStripMenuItem"
+        Me.GraySmallToolStripMenuItem.Size = New System.Drawing.Size(191, 56)
+        Me.GraySmallToolStripMenuItem.Text = "Gray-Small"
         '
         'ToolStripButton12
         '

@@ -140,10 +140,10 @@ Partial Public Class Form5
             Form1._DoubleTabsToolStrip_Click()
             _DisplayIs = "double"
 
-        ElseIf FadingStayleToolStripMenuItem.Checked = True Then
-            FadingStayleToolStripMenuItem.CheckState = CheckState.Unchecked
+        ElseIf FadingStyleToolStripMenuItem.Checked = True Then
+            FadingStyleToolStripMenuItem.CheckState = CheckState.Unchecked
             DoubleTabsModeToolStripMenuItem.CheckState = CheckState.Checked
-            FadingStayleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
+            FadingStyleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
             DoubleTabsModeToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.Text
             If Form3.Panel1.Visible = True Then
                 Form3.Label1.Hide()
@@ -283,10 +283,10 @@ Partial Public Class Form5
             BookStyleToolStripMenuItem.CheckState = CheckState.Checked
             Exit Sub
 
-        ElseIf FadingStayleToolStripMenuItem.Checked = True Then
-            FadingStayleToolStripMenuItem.CheckState = CheckState.Unchecked
+        ElseIf FadingStyleToolStripMenuItem.Checked = True Then
+            FadingStyleToolStripMenuItem.CheckState = CheckState.Unchecked
             BookStyleToolStripMenuItem.CheckState = CheckState.Checked
-            FadingStayleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
+            FadingStyleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
             BookStyleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.Text
             If Form3.Panel1.Visible = True Then
                 Form3.Label1.Hide()

@@ -1,12 +1,12 @@
 Partial Public Class Form5
     Inherits System.Windows.Forms.Form
 
-    Private Sub FadingStayleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FadingStayleToolStripMenuItem.Click
+    Private Sub FadingStyleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FadingStyleToolStripMenuItem.Click
         If SingleTabsModeToolStripMenuItem.Checked = True Then
             SingleTabsModeToolStripMenuItem.CheckState = CheckState.Unchecked
-            FadingStayleToolStripMenuItem.CheckState = CheckState.Checked
+            FadingStyleToolStripMenuItem.CheckState = CheckState.Checked
             SingleTabsModeToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
-            FadingStayleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.Text
+            FadingStyleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.Text
             ' The check marks on this toolbar are already switched when this exit is taken, but
             ' Form1's menu and the layout stay unchanged.
             If Form3.Panel1.Visible = True Then
@@ -49,9 +49,9 @@ Partial Public Class Form5
             _DisplayIs = "double"
         ElseIf AutoScrollToolStripMenuItem.Checked = True Then
             AutoScrollToolStripMenuItem.CheckState = CheckState.Unchecked
-            FadingStayleToolStripMenuItem.CheckState = CheckState.Checked
+            FadingStyleToolStripMenuItem.CheckState = CheckState.Checked
             AutoScrollToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
-            FadingStayleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.Text
+            FadingStyleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.Text
             If Form3.Panel1.Visible = True Then
                 Form3.Label1.Hide()
             Else
@@ -81,9 +81,9 @@ Partial Public Class Form5
             _DisplayIs = "double"
         ElseIf DoubleTabsModeToolStripMenuItem.Checked = True Then
             DoubleTabsModeToolStripMenuItem.CheckState = CheckState.Unchecked
-            FadingStayleToolStripMenuItem.CheckState = CheckState.Checked
+            FadingStyleToolStripMenuItem.CheckState = CheckState.Checked
             DoubleTabsModeToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
-            FadingStayleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.Text
+            FadingStyleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.Text
             If Form3.Panel1.Visible = True Then
                 Form3.Label1.Hide()
             Else
@@ -101,9 +101,9 @@ Partial Public Class Form5
             _DisplayIs = "double"
         ElseIf BookStyleToolStripMenuItem.Checked = True Then
             BookStyleToolStripMenuItem.CheckState = CheckState.Unchecked
-            FadingStayleToolStripMenuItem.CheckState = CheckState.Checked
+            FadingStyleToolStripMenuItem.CheckState = CheckState.Checked
             BookStyleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
-            FadingStayleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.Text
+            FadingStyleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.Text
             If Form3.Panel1.Visible = True Then
                 Form3.Label1.Hide()
             Else
@@ -116,8 +116,8 @@ Partial Public Class Form5
             ToolStripLabel3.Text = "100%"
             Form1._FadingStyleToolStrip()
             _DisplayIs = "double"
-        ElseIf FadingStayleToolStripMenuItem.Checked = True Then
-            FadingStayleToolStripMenuItem.CheckState = CheckState.Checked
+        ElseIf FadingStyleToolStripMenuItem.Checked = True Then
+            FadingStyleToolStripMenuItem.CheckState = CheckState.Checked
         Else
             Exit Sub
         End If
@@ -126,7 +126,7 @@ Partial Public Class Form5
     Private Sub ViewPagePointerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewPagePointerToolStripMenuItem.Click
         Dim comparePages1 As Array
         Dim comparePages2 As Array
-        If FadingStayleToolStripMenuItem.Checked = True OrElse BookStyleToolStripMenuItem.Checked = True _
+        If FadingStyleToolStripMenuItem.Checked = True OrElse BookStyleToolStripMenuItem.Checked = True _
         OrElse DoubleTabsModeToolStripMenuItem.Checked = True Then
             ' This handler reads the item's current check state and does not flip it itself.
             ' ToolStripButton12 flips the same state before acting.
@@ -191,7 +191,7 @@ Partial Public Class Form5
     Private Sub ToolStripButton12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton12.Click
         Dim comparePages1 As Array
         Dim comparePages2 As Array
-        If FadingStayleToolStripMenuItem.Checked = True OrElse BookStyleToolStripMenuItem.Checked = True _
+        If FadingStyleToolStripMenuItem.Checked = True OrElse BookStyleToolStripMenuItem.Checked = True _
         OrElse DoubleTabsModeToolStripMenuItem.Checked = True Then
             ' Clicking the button toggles the menu item's check state, so both controls always
             ' show the same pointer state.

@@ -176,7 +176,7 @@ Partial Public Class Form5
                         Cursor.Position = Me.PointToScreen(New Point(ToolStripButton10.Bounds.X + 25, ToolStripButton10.Bounds.Y + 10))
                     End If
                 End If
-            ElseIf FadingStayleToolStripMenuItem.Checked = True Then
+            ElseIf FadingStyleToolStripMenuItem.Checked = True Then
                 ' In the fading layout there is no "pglast" guard, unlike the book layout.
                 If e.Button = MouseButtons.Left And ToolStripButton10.Text = "U" And Timer3.Enabled = False Then
                     Form1._PauseResume()

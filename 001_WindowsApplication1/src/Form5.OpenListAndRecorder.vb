@@ -4,7 +4,7 @@ Partial Public Class Form5
     ''' <summary>
     ''' Picks the small gray tile for Form3 and saves index 7 so the choice survives a restart.
     ''' </summary>
-    Private Sub GarSmallToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles GarSmallToolStripMenuItem.Click
+    Private Sub GraySmallToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles GraySmallToolStripMenuItem.Click
         Form1.Form5_tile_picture = My.Resources.Tile_GraySmall
         Form3.BackgroundImageLayout = ImageLayout.Tile
 
@@ -16,7 +16,7 @@ Partial Public Class Form5
     End Sub
 
 
-    Private Sub LoadInSeqenceToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles LoadInSeqenceToolStripMenuItem.Click
+    Private Sub LoadInSequenceToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles LoadInSequenceToolStripMenuItem.Click
         Dim pan As Panel = Form3.Panel2
         ' "/" divides as Double and the result is rounded on assignment, e.g. screen 1920 wide,
         ' panel 301 wide gives 960 - 150.5 = 809.5, stored as 810.

@@ -173,7 +173,7 @@ Partial Public Class Form5
 
     End Sub
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
-        _SavingContexMenuStrip()
+        _SavingContextMenuStrip()
         ' Closes the dropdown that was opened for the save. AutoClose is set back to True so it
         ' closes again on an outside click.
         Me.ToolStripButton3.DropDown.Close()
@@ -188,7 +188,7 @@ Partial Public Class Form5
 
     End Sub
     Private Sub SaveToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem1.Click
-        _SavingContexMenuStrip()
+        _SavingContextMenuStrip()
         Me.ToolStripButton3.DropDown.Close()
         ToolStripButton3.DropDown.AutoClose = True
         Me.BackgroundAudioToolStripMenuItem.DropDown.Close()
@@ -199,7 +199,7 @@ Partial Public Class Form5
 
     End Sub
     Private Sub SaveToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem2.Click
-        _SavingContexMenuStrip()
+        _SavingContextMenuStrip()
         Me.ToolStripButton3.DropDown.Close()
         ToolStripButton3.DropDown.AutoClose = True
         Me.SheetMusicLibraryToolStripMenuItem.DropDown.Close()
@@ -213,7 +213,7 @@ Partial Public Class Form5
     ''' Documents\Mazurka\User\WorkShop. An empty list skips its file entirely, so an earlier file
     ''' for that list stays on disk unchanged.
     ''' </summary>
-    Private Sub _SavingContexMenuStrip()
+    Private Sub _SavingContextMenuStrip()
         If SM_composer.Count > 0 Then
             ' The whole document is rebuilt from memory, so the file holds only the current lists.
             _SheetMusicXml = New XDocument(New XDeclaration("1.0", "utf-8", Nothing))
@@ -356,7 +356,7 @@ Partial Public Class Form5
         ElseIf BookStyleToolStripMenuItem.Checked = True AndAlso ToolStripButton5.Enabled = False Then
             MsgBox("   Book Style Mode cannot be activated, because you are on the last page of the current composition. Select any of the previous pages and try again.", MsgBoxStyle.Exclamation, "Page Change Option...")
             Exit Sub
-        ElseIf FadingStayleToolStripMenuItem.Checked = True AndAlso ToolStripButton5.Enabled = False Then
+        ElseIf FadingStyleToolStripMenuItem.Checked = True AndAlso ToolStripButton5.Enabled = False Then
             MsgBox("   Fading Style Mode cannot be activated, because you are on the last page of the current composition. Select any of the previous pages and try again.", MsgBoxStyle.Exclamation, "Page Change Option...")
             Exit Sub
         ElseIf SingleTabsModeToolStripMenuItem.CheckState = CheckState.Checked OrElse DoubleTabsModeToolStripMenuItem.CheckState = CheckState.Checked Then

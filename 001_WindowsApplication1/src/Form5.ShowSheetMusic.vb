@@ -184,7 +184,7 @@ Partial Public Class Form5
             Form1.PictureBox3.BringToFront()
             Form1.PictureBox3.Show()
             Form1.PictureBox3.Invalidate()
-        ElseIf FadingStayleToolStripMenuItem.Checked = True Then
+        ElseIf FadingStyleToolStripMenuItem.Checked = True Then
             Form1.TabControl3.Dock = Windows.Forms.DockStyle.None
             Form1._senderTag = _whatPathSheetM
             If _DisplayIs <> "fading" Then

@@ -117,12 +117,12 @@ Partial Public Class Form5
             _DisplayIs = "single"
             Exit Sub
         End If
-        If FadingStayleToolStripMenuItem.Checked = True Then
-            FadingStayleToolStripMenuItem.CheckState = CheckState.Unchecked
+        If FadingStyleToolStripMenuItem.Checked = True Then
+            FadingStyleToolStripMenuItem.CheckState = CheckState.Unchecked
             SingleTabsModeToolStripMenuItem.CheckState = CheckState.Checked
 
             SingleTabsModeToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.Text
-            FadingStayleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
+            FadingStyleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
             If Form3.Panel1.Visible = True Then
                 Form3.Label1.Hide()
 
@@ -244,11 +244,11 @@ Partial Public Class Form5
             _DisplayIs = "single"
             Exit Sub
         End If
-        If FadingStayleToolStripMenuItem.Checked = True Then
-            FadingStayleToolStripMenuItem.CheckState = CheckState.Unchecked
+        If FadingStyleToolStripMenuItem.Checked = True Then
+            FadingStyleToolStripMenuItem.CheckState = CheckState.Unchecked
             AutoScrollToolStripMenuItem.CheckState = CheckState.Checked
 
-            FadingStayleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
+            FadingStyleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
             AutoScrollToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.Text
             If Form3.Panel1.Visible = True Then
                 Form3.Label1.Hide()

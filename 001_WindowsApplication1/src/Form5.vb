@@ -86,14 +86,14 @@ Partial Public Class Form5
     Friend WithEvents DoublePageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DoubleTabsModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BookStyleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents FadingStayleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FadingStyleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PageChangeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MouseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UserToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AutomaticToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripButton10 As System.Windows.Forms.ToolStripButton
     Friend WithEvents Timer3 As System.Windows.Forms.Timer
-    Friend WithEvents LoadInSeqenceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadInSequenceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ViewPagePointerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripButton11 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton12 As System.Windows.Forms.ToolStripButton
@@ -113,7 +113,7 @@ Partial Public Class Form5
     Friend WithEvents ViolaLightToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GitarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GrayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents GarSmallToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GraySmallToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Timer4 As System.Windows.Forms.Timer
     Friend WithEvents PianoCheloToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
