@@ -5,7 +5,7 @@ Partial Public Class Form5
     ''' Only the first checked mode in this chain is handled, so if several items were checked, the
     ''' earlier branch wins and the later ones are ignored.
     ''' </summary>
-    Private Sub DoubleTabsModeToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DoubleTabsModeToolStripMenuItem.Click
+    Private Sub DoubleTabsModeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DoubleTabsModeToolStripMenuItem.Click
         If SingleTabsModeToolStripMenuItem.Checked = True Then
             SingleTabsModeToolStripMenuItem.CheckState = CheckState.Unchecked
             DoubleTabsModeToolStripMenuItem.CheckState = CheckState.Checked

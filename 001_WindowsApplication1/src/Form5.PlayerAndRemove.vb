@@ -38,7 +38,7 @@ Partial Public Class Form5
 
     End Sub
 
-    Private Sub _PlayerF5_StateXChange(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent) Handles _PlayerF5.PlayStateChange
+    Private Sub _PlayerF5_PlayStateChange(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent) Handles _PlayerF5.PlayStateChange
 
         If _PlayerF5.playState = WMPLib.WMPPlayState.wmppsReady Then 'wmppsReady is chek if is ready to play the media
 

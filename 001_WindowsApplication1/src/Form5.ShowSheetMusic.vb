@@ -228,7 +228,7 @@ Partial Public Class Form5
         Form3.Panel1.Visible = True
     End Sub
 
-    Private Sub MediaPlayerToolStripMenuItem_Down(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackgroundAudioToolStripMenuItem.MouseDown
+    Private Sub BackgroundAudioToolStripMenuItem_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackgroundAudioToolStripMenuItem.MouseDown
         ' Nothing happens without a selected track, so current playback is never interrupted.
         If currmusicsell = "" OrElse _PlayerF5.playState = WMPLib.WMPPlayState.wmppsPlaying Then Exit Sub
         _PlayerF5.URL = currmusicsell
