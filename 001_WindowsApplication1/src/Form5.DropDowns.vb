@@ -471,11 +471,11 @@ Partial Public Class Form5
             VideoPlayerToolStripMenuItem.DropDown.Close()
             VideoPlayerToolStripMenuItem.DropDown.AutoClose = True
             ContextMenuStrip1.Close()
-            ' The top drop-down stays open while the mouse is over it. hovere is 1 only between
+            ' The top drop-down stays open while the mouse is over it. hover is 1 only between
             ' its MouseHover and MouseLeave.
-            If hovere <> 1 Then
+            If hover <> 1 Then
                 ToolStripButton3.DropDown.Close()
-                hovere = 0
+                hover = 0
             End If
 
         Else
@@ -494,9 +494,9 @@ Partial Public Class Form5
             BackgroundAudioToolStripMenuItem.DropDown.Close()
             BackgroundAudioToolStripMenuItem.DropDown.AutoClose = True
             ContextMenuStrip2.Close()
-            If hovere <> 1 Then
+            If hover <> 1 Then
                 ToolStripButton3.DropDown.Close()
-                hovere = 0
+                hover = 0
             End If
         Else
 
@@ -512,9 +512,9 @@ Partial Public Class Form5
             SheetMusicLibraryToolStripMenuItem.DropDown.Close()
             SheetMusicLibraryToolStripMenuItem.DropDown.AutoClose = True
             ContextMenuStrip3.Close()
-            If hovere <> 1 Then
+            If hover <> 1 Then
                 ToolStripButton3.DropDown.Close()
-                hovere = 0
+                hover = 0
             End If
         Else
 
@@ -523,10 +523,10 @@ Partial Public Class Form5
         Me.Focus()
     End Sub
     Private Sub _ToolStripButton3DropDown_MouseHover(sender As Object, e As EventArgs)
-        hovere = 1
+        hover = 1
     End Sub
     Private Sub _ToolStripButton3DropDown_MouseLeave(sender As Object, e As EventArgs)
-        hovere = 0
+        hover = 0
     End Sub
     Private Sub _picbox_MouseHoverVideoFiles(sender As Object, e As EventArgs)
         VD_hover = 1

@@ -258,7 +258,7 @@ Partial Public Class Form5
         RemoveHandler Label4.MouseHover, AddressOf bluelabel_MouseHover
         RemoveHandler Label4.MouseLeave, AddressOf bluelabel_MouseLeave
 
-        currmusicsell = _whatPathAudio
+        currmusicsel = _whatPathAudio
 
         ToolStripButton6.Enabled = True
         ToolStripButton7.Enabled = True
@@ -276,11 +276,11 @@ Partial Public Class Form5
             ' its own.
             If _PlayerF5.playState = WMPLib.WMPPlayState.wmppsPlaying Then
                 _PlayerF5.currentPlaylist.clear()
-                _PlayerF5.URL = currmusicsell
+                _PlayerF5.URL = currmusicsel
                 _PlayerF5.settings.volume = 100
             Else
                 _PlayerF5.currentPlaylist.clear()
-                _PlayerF5.URL = currmusicsell
+                _PlayerF5.URL = currmusicsel
                 _PlayerF5.close()
                 _PlayerF5.settings.volume = 100
             End If
@@ -298,7 +298,7 @@ Partial Public Class Form5
         ' This lets the closed menu repaint before control returns.
         Application.DoEvents()
 
-        Form1.text7 = Path.GetFileNameWithoutExtension(currmusicsell)
+        Form1.text7 = Path.GetFileNameWithoutExtension(currmusicsel)
         Form1.PictureBox3.Invalidate()
 
     End Sub

@@ -15,9 +15,9 @@ Partial Public Class Form5
         ' nothing.
         If _PlayerF5.playState = WMPLib.WMPPlayState.wmppsPlaying OrElse _PlayerF5.playState = WMPLib.WMPPlayState.wmppsPaused Then
 
-            ' The URL is set back to currmusicsell before stopping, so the player keeps that track
+            ' The URL is set back to currmusicsel before stopping, so the player keeps that track
             ' afterwards.
-            _PlayerF5.URL = currmusicsell
+            _PlayerF5.URL = currmusicsel
             _PlayerF5.Ctlcontrols.stop()
 
             ToolStripButton7.Image = My.Resources.Stop_icon

@@ -230,19 +230,19 @@ Partial Public Class Form5
 
     Private Sub BackgroundAudioToolStripMenuItem_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackgroundAudioToolStripMenuItem.MouseDown
         ' Nothing happens without a selected track, so current playback is never interrupted.
-        If currmusicsell = "" OrElse _PlayerF5.playState = WMPLib.WMPPlayState.wmppsPlaying Then Exit Sub
-        _PlayerF5.URL = currmusicsell
+        If currmusicsel = "" OrElse _PlayerF5.playState = WMPLib.WMPPlayState.wmppsPlaying Then Exit Sub
+        _PlayerF5.URL = currmusicsel
         _PlayerF5.close()
     End Sub
     Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
         ' Play starts only from the Ready or Stopped state. Other states, such as MediaEnded or
         ' Transitioning, match no branch and leave the button as it is.
-        If (currmusicsell <> "" AndAlso _PlayerF5.playState = WMPLib.WMPPlayState.wmppsReady) OrElse (currmusicsell <> "" AndAlso _PlayerF5.playState = WMPLib.WMPPlayState.wmppsStopped) Then
-            ' This condition reduces to URL = currmusicsell. The URL is reassigned only when it
+        If (currmusicsel <> "" AndAlso _PlayerF5.playState = WMPLib.WMPPlayState.wmppsReady) OrElse (currmusicsel <> "" AndAlso _PlayerF5.playState = WMPLib.WMPPlayState.wmppsStopped) Then
+            ' This condition reduces to URL = currmusicsel. The URL is reassigned only when it
             ' differs, so the same media is not reloaded.
-            If _PlayerF5.URL <> "" AndAlso (_PlayerF5.URL = "" OrElse _PlayerF5.URL = currmusicsell) Then
+            If _PlayerF5.URL <> "" AndAlso (_PlayerF5.URL = "" OrElse _PlayerF5.URL = currmusicsel) Then
             Else
-                _PlayerF5.URL = currmusicsell
+                _PlayerF5.URL = currmusicsel
             End If
             _PlayerF5.Ctlcontrols.play()
             ToolStripButton6.Image = My.Resources.Pause1_icon
@@ -252,14 +252,14 @@ Partial Public Class Form5
             Timer2.Interval = 20
             Timer2.Enabled = True
             Label3.Visible = True
-        ElseIf currmusicsell <> "" AndAlso _PlayerF5.playState = WMPLib.WMPPlayState.wmppsPlaying Then
+        ElseIf currmusicsel <> "" AndAlso _PlayerF5.playState = WMPLib.WMPPlayState.wmppsPlaying Then
             _PlayerF5.Ctlcontrols.pause()
             ToolStripButton2.ForeColor = Color.FromArgb(136, 195, 249)
             ToolStripButton2.Text = "Paused"
             ToolStripButton6.Image = My.Resources.Play_icon
             ToolStripButton6.ToolTipText = "Play Backgraund Music"
             Label3.Visible = False
-        ElseIf currmusicsell <> "" AndAlso _PlayerF5.playState = WMPLib.WMPPlayState.wmppsPaused Then 'Is paused
+        ElseIf currmusicsel <> "" AndAlso _PlayerF5.playState = WMPLib.WMPPlayState.wmppsPaused Then 'Is paused
             _PlayerF5.Ctlcontrols.play()
             ToolStripButton6.Image = My.Resources.Pause1_icon
             ToolStripButton2.ForeColor = Color.FromArgb(136, 195, 249)

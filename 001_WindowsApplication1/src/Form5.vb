@@ -211,11 +211,11 @@ Partial Public Class Form5
     Private SM_hover As Integer = 0
     Private SMcheckTop As Integer = 0
     Private SMcheckBottom As Integer = 0
-    Private hovere As Integer = 0
+    Private hover As Integer = 0
 
     Private _whatselected As String = ""
     Private _whatPathVideo As String = ""
-    Private currmusicsell As String = ""
+    Private currmusicsel As String = ""
     Private _whatPathAudio As String = ""
     Public _F5Active As Boolean = False
     Public _DisplayIs As String = ""
