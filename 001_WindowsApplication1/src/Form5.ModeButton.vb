@@ -9,21 +9,21 @@ Partial Public Class Form5
     Private Sub ToolStripButton10_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles ToolStripButton10.MouseDown
         ' While Form3.Panel1 is hidden, every press is ignored.
         If Form3.Panel1.Visible = True Then
-            Dim eta As Integer
-            ' eta is 1 when either tab mode is ticked. Otherwise the auto-scroll, book and fading
+            Dim tabsMode As Integer
+            ' tabsMode is 1 when either tab mode is ticked. Otherwise the auto-scroll, book and fading
             ' layouts are tried in that order, and if none is ticked the press does nothing.
             If SingleTabsModeToolStripMenuItem.Checked = False And DoubleTabsModeToolStripMenuItem.Checked = False Then
-                eta = 0
+                tabsMode = 0
             Else
-                eta = 1
+                tabsMode = 1
             End If
             Dim ret, ret1 As Object
             Dim arr1, arr2 As Array
-            Dim iTeTe, iTeTe1 As Object
+            Dim page3, page4 As Object
             Dim arr3, arr4 As Array
             Dim recta, rect As Rectangle
             Dim pos As Point
-            If eta = 1 Then
+            If tabsMode = 1 Then
                 ' Pages turn only in "U" with Timer3 stopped: left goes back and right goes
                 ' forward. A right press in "M" or "A" does nothing.
                 If e.Button = MouseButtons.Left And ToolStripButton10.Text = "U" And Timer3.Enabled = False Then
@@ -186,16 +186,16 @@ Partial Public Class Form5
                     ' book layout and must contain a "g".
                     arr3 = Split(Form1.TestPicture3.Tag, "g")
                     arr4 = Split(Form1.TestPicture4.Tag, "g")
-                    iTeTe = Form1._PageNumber(arr3.GetValue(1))
-                    iTeTe1 = Form1._PageNumber(arr4.GetValue(1))
+                    page3 = Form1._PageNumber(arr3.GetValue(1))
+                    page4 = Form1._PageNumber(arr4.GetValue(1))
                     ' TestPicture4 higher shows Label3, TestPicture3 higher shows Label2, and
                     ' equal values leave both as they are. Unlike the book layout, the hidden
                     ' label is not sent to the back.
-                    If iTeTe < iTeTe1 Then
+                    If page3 < page4 Then
                         Form3.Label3.BringToFront()
                         Form3.Label3.Visible = True
                         Form3.Label2.Visible = False
-                    ElseIf iTeTe1 < iTeTe Then
+                    ElseIf page4 < page3 Then
                         Form3.Label3.Visible = False
                         Form3.Label2.BringToFront()
                         Form3.Label2.Visible = True
