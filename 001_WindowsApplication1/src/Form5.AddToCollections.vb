@@ -258,9 +258,7 @@ Partial Public Class Form5
         Dim FT1 As Drawing.Font = New Drawing.Font("Times New Roman", 12.5! + _
                                                         0, Drawing.FontStyle.Regular)
         Dim Rect1 As Drawing.Rectangle = New Drawing.Rectangle(0, 30, 155, 70)
-        ' MOUSEEVENTF_MIDDLEDOWN is &H20, which is 32, the same shadow top that _LoadVideo writes
-        ' as &H20.
-        Dim Rect2 As Drawing.Rectangle = New Drawing.Rectangle(2, MOUSEEVENTF_MIDDLEDOWN, 157, 72)
+        Dim Rect2 As Drawing.Rectangle = New Drawing.Rectangle(2, &H20, 157, 72)
         Dim SF1 As Drawing.StringFormat = New Drawing.StringFormat
         Dim lab As String = AlbumLabel
         SF1.Alignment = StringAlignment.Center
