@@ -194,7 +194,7 @@ Partial Public Class Form5
             ' equals the new list index.
             Dim j As Integer = PL_album.Count - 1
             Form3.DataGridView2.Rows.Add()
-            Form3.DataGridView2.Rows(j).Cells(0).Value = "".ToString
+            Form3.DataGridView2.Rows(j).Cells(0).Value = ""
             Form3.DataGridView2.Rows(j).Cells(1).Value = PL_album(j).ToString
             Form3.DataGridView2.Rows(j).Cells(2).Value = PL_artist(j).ToString
             Form3.DataGridView2.Rows(j).Cells(3).Value = PL_title(j).ToString

@@ -404,10 +404,10 @@ Partial Public Class Form5
 
                     For a As Integer = 0 To VD_album.Count - 1
 
-                        AlbumVD = CStr(VD_album(a))
-                        ArtistVD = CStr(VD_artist(a))
-                        TitleVD = CStr(VD_title(a))
-                        VDpathtag = CStr(VD_path(a))
+                        AlbumVD = VD_album(a)
+                        ArtistVD = VD_artist(a)
+                        TitleVD = VD_title(a)
+                        VDpathtag = VD_path(a)
 
 
                         ' This is the root element added just above; each Composition is appended
@@ -452,10 +452,10 @@ Partial Public Class Form5
 
                     For ii As Integer = 0 To VD_album.Count - 1
 
-                        AlbumVD = CStr(VD_album(ii))
-                        ArtistVD = CStr(VD_artist(ii))
-                        TitleVD = CStr(VD_title(ii))
-                        VDpathtag = CStr(VD_path(ii))
+                        AlbumVD = VD_album(ii)
+                        ArtistVD = VD_artist(ii)
+                        TitleVD = VD_title(ii)
+                        VDpathtag = VD_path(ii)
 
 
                         _LoadVideo()
@@ -502,10 +502,10 @@ Partial Public Class Form5
 
                     For a As Integer = 0 To PL_album.Count - 1
 
-                        AlbumLabel = CStr(PL_album(a))
-                        ArtistLabel = CStr(PL_artist(a))
-                        TitleLabel = CStr(PL_title(a))
-                        PLpathtag = CStr(PL_path(a))
+                        AlbumLabel = PL_album(a)
+                        ArtistLabel = PL_artist(a)
+                        TitleLabel = PL_title(a)
+                        PLpathtag = PL_path(a)
 
 
                         Dim improve As XElement = _MusicFileXml.Elements("Playlist").ElementAtOrDefault(0)
@@ -545,10 +545,10 @@ Partial Public Class Form5
 
                     For ii As Integer = 0 To PL_album.Count - 1
 
-                        AlbumLabel = CStr(PL_album(ii))
-                        ArtistLabel = CStr(PL_artist(ii))
-                        TitleLabel = CStr(PL_title(ii))
-                        PLpathtag = CStr(PL_path(ii))
+                        AlbumLabel = PL_album(ii)
+                        ArtistLabel = PL_artist(ii)
+                        TitleLabel = PL_title(ii)
+                        PLpathtag = PL_path(ii)
 
 
                         _BackgroundMusic()
@@ -594,9 +594,9 @@ Partial Public Class Form5
 
                     For a As Integer = 0 To SM_composer.Count - 1
 
-                        artist = CStr(SM_composer(a))
-                        title = CStr(SM_title(a))
-                        pathtofile = CStr(SM_path(a))
+                        artist = SM_composer(a)
+                        title = SM_title(a)
+                        pathtofile = SM_path(a)
 
 
                         Dim improve As XElement = _SheetMusicXml.Elements("WorkShop").ElementAtOrDefault(0)
@@ -636,9 +636,9 @@ Partial Public Class Form5
 
                     For g As Integer = 0 To SM_path.Count - 1
 
-                        comppicture = CStr(SM_composer(g))
-                        lablabel = CStr(SM_title(g))
-                        pathtag = CStr(SM_path(g))
+                        comppicture = SM_composer(g)
+                        lablabel = SM_title(g)
+                        pathtag = SM_path(g)
 
                         _LoadSheetMusic()
                         tooltip1 = New ToolTip
