@@ -22,8 +22,7 @@ Partial Public Class Form5
         ' panel 301 wide gives 960 - 150.5 = 809.5, stored as 810.
         Dim PanelX As Integer = Screen.PrimaryScreen.Bounds.Width / 2 - Form3.Panel2.Width / 2
         Dim PanelY As Integer = Screen.PrimaryScreen.Bounds.Height / 2 - Form3.Panel2.Height / 2
-        Dim loc = New Point(PanelX, PanelY)
-        pan.Location = loc
+        pan.Location = New Point(PanelX, PanelY)
         ' Brought to front so it draws above sibling controls in Form3.
         Form3.Panel2.BringToFront()
         Form3.Panel2.Show()

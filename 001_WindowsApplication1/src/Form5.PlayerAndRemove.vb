@@ -412,9 +412,9 @@ Partial Public Class Form5
 
                         ' This is the root element added just above; each Composition is appended
                         ' to it in list order.
-                        Dim improve As XElement = _VideoFileXml.Elements("Videolist").ElementAtOrDefault(0)
+                        Dim docRoot As XElement = _VideoFileXml.Elements("Videolist").ElementAtOrDefault(0)
 
-                        improve.Add(<Composition>
+                        docRoot.Add(<Composition>
                                         <Album><%= AlbumVD %></Album>
                                         <Artist><%= ArtistVD %></Artist>
                                         <Title><%= TitleVD %></Title>
@@ -508,9 +508,9 @@ Partial Public Class Form5
                         PLpathtag = PL_path(a)
 
 
-                        Dim improve As XElement = _MusicFileXml.Elements("Playlist").ElementAtOrDefault(0)
+                        Dim docRoot As XElement = _MusicFileXml.Elements("Playlist").ElementAtOrDefault(0)
 
-                        improve.Add(<Composition>
+                        docRoot.Add(<Composition>
                                         <Album><%= AlbumLabel %></Album>
                                         <Artist><%= ArtistLabel %></Artist>
                                         <Title><%= TitleLabel %></Title>
@@ -599,9 +599,9 @@ Partial Public Class Form5
                         pathtofile = SM_path(a)
 
 
-                        Dim improve As XElement = _SheetMusicXml.Elements("WorkShop").ElementAtOrDefault(0)
+                        Dim docRoot As XElement = _SheetMusicXml.Elements("WorkShop").ElementAtOrDefault(0)
 
-                        improve.Add(<Composition>
+                        docRoot.Add(<Composition>
                                         <Composer><%= artist %></Composer>
                                         <Title><%= title %></Title>
                                         <Path><%= pathtofile %></Path>

@@ -225,11 +225,10 @@ Partial Public Class Form5
                 title = SM_title.Item(a)
                 pathtofile = SM_path.Item(a)
                 Dim _XEle As XElement = _SheetMusicXml.Elements("WorkShop").ElementAtOrDefault(0)
-                Dim becauseits As New XElement("Composition", _
+                _XEle.Add(New XElement("Composition", _
                 New XElement("Composer", artist), _
                 New XElement("Title", title), _
-                New XElement("Path", pathtofile))
-                _XEle.Add(becauseits)
+                New XElement("Path", pathtofile)))
 
 
             Next
@@ -252,12 +251,11 @@ Partial Public Class Form5
                 TitleLabel = PL_title.Item(n)
                 PLpathtag = PL_path.Item(n)
                 Dim _XEle As XElement = _MusicFileXml.Elements("Playlist").ElementAtOrDefault(0)
-                Dim becauseits As New XElement("Composition", _
+                _XEle.Add(New XElement("Composition", _
                 New XElement("Album", AlbumLabel), _
                 New XElement("Artist", ArtistLabel), _
                 New XElement("Title", TitleLabel), _
-                New XElement("Path", PLpathtag))
-                _XEle.Add(becauseits)
+                New XElement("Path", PLpathtag)))
 
 
             Next
@@ -281,12 +279,11 @@ Partial Public Class Form5
                 TitleVD = VD_title.Item(n)
                 VDpathtag = VD_path.Item(n)
                 Dim _XEle As XElement = _VideoFileXml.Elements("Videolist").ElementAtOrDefault(0)
-                Dim becauseits As New XElement("Composition", _
+                _XEle.Add(New XElement("Composition", _
                 New XElement("Album", AlbumVD), _
                 New XElement("Artist", ArtistVD), _
                 New XElement("Title", TitleVD), _
-                New XElement("Path", VDpathtag))
-                _XEle.Add(becauseits)
+                New XElement("Path", VDpathtag)))
 
 
             Next
