@@ -362,11 +362,11 @@ Partial Public Class Form5
         ' Update the volume level with steps (when button pressed)
         ' 65536 is just an steps to increase the volume 
         If ToolStripButton8.Pressed Then
-            SendMessage(Me.Handle, WM_APPCOMMAND, 197266, 10 * &H10000L) ' 10 * 65536 = 655360
+            SendMessage(Me.Handle, WM_APPCOMMAND, 197266, APPCOMMAND_VOLUME_UP * &H10000L) ' 10 * 65536 = 655360
 
             ' 65536 is just an steps to decrease the volume 
         ElseIf ToolStripButton9.Pressed Then
-            SendMessage(Me.Handle, WM_APPCOMMAND, 197266, 9 * &H10000L) ' 9 * 65536 = 589824
+            SendMessage(Me.Handle, WM_APPCOMMAND, 197266, APPCOMMAND_VOLUME_DOWN * &H10000L) ' 9 * 65536 = 589824
         End If
     End Sub
 
