@@ -30,7 +30,7 @@ Partial Public Class Form5
     Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents BackgraundAudioToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackgroundAudioToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SheetMusicLibraryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
@@ -86,14 +86,14 @@ Partial Public Class Form5
     Friend WithEvents DoublePageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DoubleTabsModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BookStyleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents FadingStayleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FadingStyleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PageChangeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MouseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UserToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AutomaticToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripButton10 As System.Windows.Forms.ToolStripButton
     Friend WithEvents Timer3 As System.Windows.Forms.Timer
-    Friend WithEvents LoadInSeqenceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadInSequenceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ViewPagePointerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripButton11 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton12 As System.Windows.Forms.ToolStripButton
@@ -105,7 +105,7 @@ Partial Public Class Form5
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ScreenOptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PrologueScreenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents BackgraundTileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackgroundTileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripButton18 As System.Windows.Forms.ToolStripButton
     Friend WithEvents PianoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -113,7 +113,7 @@ Partial Public Class Form5
     Friend WithEvents ViolaLightToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GitarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GrayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents GarSmallToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GraySmallToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Timer4 As System.Windows.Forms.Timer
     Friend WithEvents PianoCheloToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
@@ -211,11 +211,11 @@ Partial Public Class Form5
     Private SM_hover As Integer = 0
     Private SMcheckTop As Integer = 0
     Private SMcheckBottom As Integer = 0
-    Private hovere As Integer = 0
+    Private hover As Integer = 0
 
     Private _whatselected As String = ""
     Private _whatPathVideo As String = ""
-    Private currmusicsell As String = ""
+    Private currmusicsel As String = ""
     Private _whatPathAudio As String = ""
     Public _F5Active As Boolean = False
     Public _DisplayIs As String = ""

@@ -116,7 +116,7 @@ Partial Public Class Form5
     ''' <summary>
     ''' Adds one audio file to the playlist. The tags are read later by Timer4, not here.
     ''' </summary>
-    Private Sub BackgraundAudioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackgraundAudioToolStripMenuItem.Click
+    Private Sub BackgroundAudioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackgroundAudioToolStripMenuItem.Click
         If System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & _
                        "\Mazurka\User\WorkShop\Audios\") = False Then
             My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & _
@@ -194,7 +194,7 @@ Partial Public Class Form5
             ' equals the new list index.
             Dim j As Integer = PL_album.Count - 1
             Form3.DataGridView2.Rows.Add()
-            Form3.DataGridView2.Rows(j).Cells(0).Value = "".ToString
+            Form3.DataGridView2.Rows(j).Cells(0).Value = ""
             Form3.DataGridView2.Rows(j).Cells(1).Value = PL_album(j).ToString
             Form3.DataGridView2.Rows(j).Cells(2).Value = PL_artist(j).ToString
             Form3.DataGridView2.Rows(j).Cells(3).Value = PL_title(j).ToString
@@ -215,9 +215,9 @@ Partial Public Class Form5
             VD_title.Add(TitleVD)
             VD_path.Add(VDpathtag)
             ' The video drop-down is built with the audio one, on the first add, as for sheet music.
-            If BackgraundAudioToolStripMenuItem.Enabled = False Then
-                _LoadBackgraund()
-                BackgraundAudioToolStripMenuItem.Enabled = True
+            If BackgroundAudioToolStripMenuItem.Enabled = False Then
+                _LoadBackground()
+                BackgroundAudioToolStripMenuItem.Enabled = True
             End If
             _LoadVideo()
             Me.tooltip1 = New ToolTip()
@@ -258,9 +258,7 @@ Partial Public Class Form5
         Dim FT1 As Drawing.Font = New Drawing.Font("Times New Roman", 12.5! + _
                                                         0, Drawing.FontStyle.Regular)
         Dim Rect1 As Drawing.Rectangle = New Drawing.Rectangle(0, 30, 155, 70)
-        ' MOUSEEVENTF_MIDDLEDOWN is &H20, which is 32, the same shadow top that _LoadVideo writes
-        ' as &H20.
-        Dim Rect2 As Drawing.Rectangle = New Drawing.Rectangle(2, MOUSEEVENTF_MIDDLEDOWN, 157, 72)
+        Dim Rect2 As Drawing.Rectangle = New Drawing.Rectangle(2, &H20, 157, 72)
         Dim SF1 As Drawing.StringFormat = New Drawing.StringFormat
         Dim lab As String = AlbumLabel
         SF1.Alignment = StringAlignment.Center
@@ -413,10 +411,10 @@ Partial Public Class Form5
             title = System.IO.Path.GetFileNameWithoutExtension(file_shtmusic)
             pathtofile = file_shtmusic
             ' The background audio item stays disabled until the first sheet music is added.
-            ' _LoadBackgraund runs only on that first add.
-            If BackgraundAudioToolStripMenuItem.Enabled = False Then
-                _LoadBackgraund()
-                BackgraundAudioToolStripMenuItem.Enabled = True
+            ' _LoadBackground runs only on that first add.
+            If BackgroundAudioToolStripMenuItem.Enabled = False Then
+                _LoadBackground()
+                BackgroundAudioToolStripMenuItem.Enabled = True
             End If
             _NeedToSave = True
         Else

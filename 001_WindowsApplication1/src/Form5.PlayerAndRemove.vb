@@ -15,9 +15,9 @@ Partial Public Class Form5
         ' nothing.
         If _PlayerF5.playState = WMPLib.WMPPlayState.wmppsPlaying OrElse _PlayerF5.playState = WMPLib.WMPPlayState.wmppsPaused Then
 
-            ' The URL is set back to currmusicsell before stopping, so the player keeps that track
+            ' The URL is set back to currmusicsel before stopping, so the player keeps that track
             ' afterwards.
-            _PlayerF5.URL = currmusicsell
+            _PlayerF5.URL = currmusicsel
             _PlayerF5.Ctlcontrols.stop()
 
             ToolStripButton7.Image = My.Resources.Stop_icon
@@ -38,7 +38,7 @@ Partial Public Class Form5
 
     End Sub
 
-    Private Sub _PlayerF5_StateXChange(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent) Handles _PlayerF5.PlayStateChange
+    Private Sub _PlayerF5_PlayStateChange(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent) Handles _PlayerF5.PlayStateChange
 
         If _PlayerF5.playState = WMPLib.WMPPlayState.wmppsReady Then 'wmppsReady is chek if is ready to play the media
 
@@ -57,12 +57,12 @@ Partial Public Class Form5
             Timer2.Enabled = False
             Label3.Visible = False
 
-            RemoveHandler bluelabel.MouseEnter, AddressOf blulelabel_MouseEnter
-            RemoveHandler bluelabel.MouseHover, AddressOf blulelabel_MouseHover
-            RemoveHandler bluelabel.MouseLeave, AddressOf blulelabel_MouseLeave
-            AddHandler bluelabel.MouseEnter, AddressOf blulelabel_MouseEnter
-            AddHandler bluelabel.MouseHover, AddressOf blulelabel_MouseHover
-            AddHandler bluelabel.MouseLeave, AddressOf blulelabel_MouseLeave
+            RemoveHandler bluelabel.MouseEnter, AddressOf bluelabel_MouseEnter
+            RemoveHandler bluelabel.MouseHover, AddressOf bluelabel_MouseHover
+            RemoveHandler bluelabel.MouseLeave, AddressOf bluelabel_MouseLeave
+            AddHandler bluelabel.MouseEnter, AddressOf bluelabel_MouseEnter
+            AddHandler bluelabel.MouseHover, AddressOf bluelabel_MouseHover
+            AddHandler bluelabel.MouseLeave, AddressOf bluelabel_MouseLeave
 
 
         ElseIf _PlayerF5.playState = WMPLib.WMPPlayState.wmppsStopped Then 'wmppsStop is chek if is stop Playing the media
@@ -362,11 +362,11 @@ Partial Public Class Form5
         ' Update the volume level with steps (when button pressed)
         ' 65536 is just an steps to increase the volume 
         If ToolStripButton8.Pressed Then
-            SendMessage(Me.Handle, WM_APPCOMMAND, 197266, 10 * &H10000L) ' 10 * 65536 = 655360
+            SendMessage(Me.Handle, WM_APPCOMMAND, 197266, APPCOMMAND_VOLUME_UP * &H10000L) ' 10 * 65536 = 655360
 
             ' 65536 is just an steps to decrease the volume 
         ElseIf ToolStripButton9.Pressed Then
-            SendMessage(Me.Handle, WM_APPCOMMAND, 197266, 9 * &H10000L) ' 9 * 65536 = 589824
+            SendMessage(Me.Handle, WM_APPCOMMAND, 197266, APPCOMMAND_VOLUME_DOWN * &H10000L) ' 9 * 65536 = 589824
         End If
     End Sub
 
@@ -404,17 +404,17 @@ Partial Public Class Form5
 
                     For a As Integer = 0 To VD_album.Count - 1
 
-                        AlbumVD = CStr(VD_album(a))
-                        ArtistVD = CStr(VD_artist(a))
-                        TitleVD = CStr(VD_title(a))
-                        VDpathtag = CStr(VD_path(a))
+                        AlbumVD = VD_album(a)
+                        ArtistVD = VD_artist(a)
+                        TitleVD = VD_title(a)
+                        VDpathtag = VD_path(a)
 
 
                         ' This is the root element added just above; each Composition is appended
                         ' to it in list order.
-                        Dim improve As XElement = _VideoFileXml.Elements("Videolist").ElementAtOrDefault(0)
+                        Dim docRoot As XElement = _VideoFileXml.Elements("Videolist").ElementAtOrDefault(0)
 
-                        improve.Add(<Composition>
+                        docRoot.Add(<Composition>
                                         <Album><%= AlbumVD %></Album>
                                         <Artist><%= ArtistVD %></Artist>
                                         <Title><%= TitleVD %></Title>
@@ -452,10 +452,10 @@ Partial Public Class Form5
 
                     For ii As Integer = 0 To VD_album.Count - 1
 
-                        AlbumVD = CStr(VD_album(ii))
-                        ArtistVD = CStr(VD_artist(ii))
-                        TitleVD = CStr(VD_title(ii))
-                        VDpathtag = CStr(VD_path(ii))
+                        AlbumVD = VD_album(ii)
+                        ArtistVD = VD_artist(ii)
+                        TitleVD = VD_title(ii)
+                        VDpathtag = VD_path(ii)
 
 
                         _LoadVideo()
@@ -502,15 +502,15 @@ Partial Public Class Form5
 
                     For a As Integer = 0 To PL_album.Count - 1
 
-                        AlbumLabel = CStr(PL_album(a))
-                        ArtistLabel = CStr(PL_artist(a))
-                        TitleLabel = CStr(PL_title(a))
-                        PLpathtag = CStr(PL_path(a))
+                        AlbumLabel = PL_album(a)
+                        ArtistLabel = PL_artist(a)
+                        TitleLabel = PL_title(a)
+                        PLpathtag = PL_path(a)
 
 
-                        Dim improve As XElement = _MusicFileXml.Elements("Playlist").ElementAtOrDefault(0)
+                        Dim docRoot As XElement = _MusicFileXml.Elements("Playlist").ElementAtOrDefault(0)
 
-                        improve.Add(<Composition>
+                        docRoot.Add(<Composition>
                                         <Album><%= AlbumLabel %></Album>
                                         <Artist><%= ArtistLabel %></Artist>
                                         <Title><%= TitleLabel %></Title>
@@ -535,20 +535,20 @@ Partial Public Class Form5
                     ToolStripButton3.DropDown.Close()
                     ToolStripButton3.DropDown.AutoClose = True
 
-                    BackgraundAudioToolStripMenuItem.DropDown.Close()
-                    BackgraundAudioToolStripMenuItem.DropDown.AutoClose = True
+                    BackgroundAudioToolStripMenuItem.DropDown.Close()
+                    BackgroundAudioToolStripMenuItem.DropDown.AutoClose = True
 
                     Form3.Focus()
 
-                    BackgraundAudioToolStripMenuItem.DropDownItems.Clear()
+                    BackgroundAudioToolStripMenuItem.DropDownItems.Clear()
                     _newPanelF6()
 
                     For ii As Integer = 0 To PL_album.Count - 1
 
-                        AlbumLabel = CStr(PL_album(ii))
-                        ArtistLabel = CStr(PL_artist(ii))
-                        TitleLabel = CStr(PL_title(ii))
-                        PLpathtag = CStr(PL_path(ii))
+                        AlbumLabel = PL_album(ii)
+                        ArtistLabel = PL_artist(ii)
+                        TitleLabel = PL_title(ii)
+                        PLpathtag = PL_path(ii)
 
 
                         _BackgroundMusic()
@@ -594,14 +594,14 @@ Partial Public Class Form5
 
                     For a As Integer = 0 To SM_composer.Count - 1
 
-                        artist = CStr(SM_composer(a))
-                        title = CStr(SM_title(a))
-                        pathtofile = CStr(SM_path(a))
+                        artist = SM_composer(a)
+                        title = SM_title(a)
+                        pathtofile = SM_path(a)
 
 
-                        Dim improve As XElement = _SheetMusicXml.Elements("WorkShop").ElementAtOrDefault(0)
+                        Dim docRoot As XElement = _SheetMusicXml.Elements("WorkShop").ElementAtOrDefault(0)
 
-                        improve.Add(<Composition>
+                        docRoot.Add(<Composition>
                                         <Composer><%= artist %></Composer>
                                         <Title><%= title %></Title>
                                         <Path><%= pathtofile %></Path>
@@ -636,9 +636,9 @@ Partial Public Class Form5
 
                     For g As Integer = 0 To SM_path.Count - 1
 
-                        comppicture = CStr(SM_composer(g))
-                        lablabel = CStr(SM_title(g))
-                        pathtag = CStr(SM_path(g))
+                        comppicture = SM_composer(g)
+                        lablabel = SM_title(g)
+                        pathtag = SM_path(g)
 
                         _LoadSheetMusic()
                         tooltip1 = New ToolTip

@@ -212,7 +212,7 @@ Partial Public Class Form5
     Public WithEvents _LabelF6 As Label
 
 
-    Private Sub _LoadBackgraund()
+    Private Sub _LoadBackground()
 
         _PanelF6 = New Panel
         _PanelF6.AutoSize = False
@@ -265,9 +265,9 @@ Partial Public Class Form5
         _cusBm.AutoSize = False
         ' Layout is suspended so that the three insertions cause a single layout pass.
         ToolStrip1.SuspendLayout()
-        BackgraundAudioToolStripMenuItem.DropDownItems.Add(_cusb2m)
-        BackgraundAudioToolStripMenuItem.DropDownItems.Add(_cusBm)
-        BackgraundAudioToolStripMenuItem.DropDownItems.Add(_cusbTip)
+        BackgroundAudioToolStripMenuItem.DropDownItems.Add(_cusb2m)
+        BackgroundAudioToolStripMenuItem.DropDownItems.Add(_cusBm)
+        BackgroundAudioToolStripMenuItem.DropDownItems.Add(_cusbTip)
 
         ToolStrip1.ResumeLayout()
 
@@ -339,7 +339,7 @@ Partial Public Class Form5
     Private Sub ContextMenuStrip2_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip2.Opening
         PL_allowToclose = False
         ToolStripButton3.DropDown.AutoClose = False
-        BackgraundAudioToolStripMenuItem.DropDown.AutoClose = False
+        BackgroundAudioToolStripMenuItem.DropDown.AutoClose = False
 
 
         Cursor.Position = New Point(Cursor.Position.X - 2, Cursor.Position.Y - 2)
@@ -471,11 +471,11 @@ Partial Public Class Form5
             VideoPlayerToolStripMenuItem.DropDown.Close()
             VideoPlayerToolStripMenuItem.DropDown.AutoClose = True
             ContextMenuStrip1.Close()
-            ' The top drop-down stays open while the mouse is over it. hovere is 1 only between
+            ' The top drop-down stays open while the mouse is over it. hover is 1 only between
             ' its MouseHover and MouseLeave.
-            If hovere <> 1 Then
+            If hover <> 1 Then
                 ToolStripButton3.DropDown.Close()
-                hovere = 0
+                hover = 0
             End If
 
         Else
@@ -491,12 +491,12 @@ Partial Public Class Form5
 
         If PL_allowToclose = True Then
             ToolStripButton3.DropDown.AutoClose = True
-            BackgraundAudioToolStripMenuItem.DropDown.Close()
-            BackgraundAudioToolStripMenuItem.DropDown.AutoClose = True
+            BackgroundAudioToolStripMenuItem.DropDown.Close()
+            BackgroundAudioToolStripMenuItem.DropDown.AutoClose = True
             ContextMenuStrip2.Close()
-            If hovere <> 1 Then
+            If hover <> 1 Then
                 ToolStripButton3.DropDown.Close()
-                hovere = 0
+                hover = 0
             End If
         Else
 
@@ -512,9 +512,9 @@ Partial Public Class Form5
             SheetMusicLibraryToolStripMenuItem.DropDown.Close()
             SheetMusicLibraryToolStripMenuItem.DropDown.AutoClose = True
             ContextMenuStrip3.Close()
-            If hovere <> 1 Then
+            If hover <> 1 Then
                 ToolStripButton3.DropDown.Close()
-                hovere = 0
+                hover = 0
             End If
         Else
 
@@ -523,10 +523,10 @@ Partial Public Class Form5
         Me.Focus()
     End Sub
     Private Sub _ToolStripButton3DropDown_MouseHover(sender As Object, e As EventArgs)
-        hovere = 1
+        hover = 1
     End Sub
     Private Sub _ToolStripButton3DropDown_MouseLeave(sender As Object, e As EventArgs)
-        hovere = 0
+        hover = 0
     End Sub
     Private Sub _picbox_MouseHoverVideoFiles(sender As Object, e As EventArgs)
         VD_hover = 1

@@ -106,9 +106,9 @@ Partial Public Class Form5
         Dim mi9 As New ToolStripControlHost(_PlayerF5)
         mi7.AutoSize = False
         ToolStrip1.SuspendLayout()
-        BackgraundAudioToolStripMenuItem.DropDownItems.Add(mi8)
-        BackgraundAudioToolStripMenuItem.DropDownItems.Add(mi7)
-        BackgraundAudioToolStripMenuItem.DropDownItems.Add(mi9)
+        BackgroundAudioToolStripMenuItem.DropDownItems.Add(mi8)
+        BackgroundAudioToolStripMenuItem.DropDownItems.Add(mi7)
+        BackgroundAudioToolStripMenuItem.DropDownItems.Add(mi9)
 
 
         ToolStrip1.ResumeLayout()
@@ -173,7 +173,7 @@ Partial Public Class Form5
 
     End Sub
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
-        _SavingContexMenuStrip()
+        _SavingContextMenuStrip()
         ' Closes the dropdown that was opened for the save. AutoClose is set back to True so it
         ' closes again on an outside click.
         Me.ToolStripButton3.DropDown.Close()
@@ -188,18 +188,18 @@ Partial Public Class Form5
 
     End Sub
     Private Sub SaveToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem1.Click
-        _SavingContexMenuStrip()
+        _SavingContextMenuStrip()
         Me.ToolStripButton3.DropDown.Close()
         ToolStripButton3.DropDown.AutoClose = True
-        Me.BackgraundAudioToolStripMenuItem.DropDown.Close()
-        BackgraundAudioToolStripMenuItem.DropDown.AutoClose = True
+        Me.BackgroundAudioToolStripMenuItem.DropDown.Close()
+        BackgroundAudioToolStripMenuItem.DropDown.AutoClose = True
 
 
         Form3.Focus()
 
     End Sub
     Private Sub SaveToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem2.Click
-        _SavingContexMenuStrip()
+        _SavingContextMenuStrip()
         Me.ToolStripButton3.DropDown.Close()
         ToolStripButton3.DropDown.AutoClose = True
         Me.SheetMusicLibraryToolStripMenuItem.DropDown.Close()
@@ -213,7 +213,7 @@ Partial Public Class Form5
     ''' Documents\Mazurka\User\WorkShop. An empty list skips its file entirely, so an earlier file
     ''' for that list stays on disk unchanged.
     ''' </summary>
-    Private Sub _SavingContexMenuStrip()
+    Private Sub _SavingContextMenuStrip()
         If SM_composer.Count > 0 Then
             ' The whole document is rebuilt from memory, so the file holds only the current lists.
             _SheetMusicXml = New XDocument(New XDeclaration("1.0", "utf-8", Nothing))
@@ -225,11 +225,10 @@ Partial Public Class Form5
                 title = SM_title.Item(a)
                 pathtofile = SM_path.Item(a)
                 Dim _XEle As XElement = _SheetMusicXml.Elements("WorkShop").ElementAtOrDefault(0)
-                Dim becauseits As New XElement("Composition", _
+                _XEle.Add(New XElement("Composition", _
                 New XElement("Composer", artist), _
                 New XElement("Title", title), _
-                New XElement("Path", pathtofile))
-                _XEle.Add(becauseits)
+                New XElement("Path", pathtofile)))
 
 
             Next
@@ -252,12 +251,11 @@ Partial Public Class Form5
                 TitleLabel = PL_title.Item(n)
                 PLpathtag = PL_path.Item(n)
                 Dim _XEle As XElement = _MusicFileXml.Elements("Playlist").ElementAtOrDefault(0)
-                Dim becauseits As New XElement("Composition", _
+                _XEle.Add(New XElement("Composition", _
                 New XElement("Album", AlbumLabel), _
                 New XElement("Artist", ArtistLabel), _
                 New XElement("Title", TitleLabel), _
-                New XElement("Path", PLpathtag))
-                _XEle.Add(becauseits)
+                New XElement("Path", PLpathtag)))
 
 
             Next
@@ -281,12 +279,11 @@ Partial Public Class Form5
                 TitleVD = VD_title.Item(n)
                 VDpathtag = VD_path.Item(n)
                 Dim _XEle As XElement = _VideoFileXml.Elements("Videolist").ElementAtOrDefault(0)
-                Dim becauseits As New XElement("Composition", _
+                _XEle.Add(New XElement("Composition", _
                 New XElement("Album", AlbumVD), _
                 New XElement("Artist", ArtistVD), _
                 New XElement("Title", TitleVD), _
-                New XElement("Path", VDpathtag))
-                _XEle.Add(becauseits)
+                New XElement("Path", VDpathtag)))
 
 
             Next
@@ -356,7 +353,7 @@ Partial Public Class Form5
         ElseIf BookStyleToolStripMenuItem.Checked = True AndAlso ToolStripButton5.Enabled = False Then
             MsgBox("   Book Style Mode cannot be activated, because you are on the last page of the current composition. Select any of the previous pages and try again.", MsgBoxStyle.Exclamation, "Page Change Option...")
             Exit Sub
-        ElseIf FadingStayleToolStripMenuItem.Checked = True AndAlso ToolStripButton5.Enabled = False Then
+        ElseIf FadingStyleToolStripMenuItem.Checked = True AndAlso ToolStripButton5.Enabled = False Then
             MsgBox("   Fading Style Mode cannot be activated, because you are on the last page of the current composition. Select any of the previous pages and try again.", MsgBoxStyle.Exclamation, "Page Change Option...")
             Exit Sub
         ElseIf SingleTabsModeToolStripMenuItem.CheckState = CheckState.Checked OrElse DoubleTabsModeToolStripMenuItem.CheckState = CheckState.Checked Then

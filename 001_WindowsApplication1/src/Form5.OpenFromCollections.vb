@@ -54,14 +54,14 @@ Partial Public Class Form5
         If e.Button = Windows.Forms.MouseButtons.Left AndAlso CMS2_opened = True Then
             ToolStripButton3.DropDown.Close()
             ToolStripButton3.DropDown.AutoClose = True
-            BackgraundAudioToolStripMenuItem.DropDown.Close()
-            BackgraundAudioToolStripMenuItem.DropDown.AutoClose = True
+            BackgroundAudioToolStripMenuItem.DropDown.Close()
+            BackgroundAudioToolStripMenuItem.DropDown.AutoClose = True
             PL_hover = 0
             ContextMenuStrip2.Close()
             PL_allowToclose = False
             Application.DoEvents()
             CMS2_opened = False
-        ElseIf e.Button = Windows.Forms.MouseButtons.Right AndAlso BackgraundAudioToolStripMenuItem.Pressed = True Then
+        ElseIf e.Button = Windows.Forms.MouseButtons.Right AndAlso BackgroundAudioToolStripMenuItem.Pressed = True Then
             PL_allowToclose = False
             _whatselected = sender.tag
         End If
@@ -254,11 +254,11 @@ Partial Public Class Form5
         ' The handlers are removed here and added again below, so they stay attached exactly once
         ' however often a file is opened. RemoveHandler does nothing when the handler is not
         ' attached.
-        RemoveHandler Label4.MouseEnter, AddressOf blulelabel_MouseEnter
-        RemoveHandler Label4.MouseHover, AddressOf blulelabel_MouseHover
-        RemoveHandler Label4.MouseLeave, AddressOf blulelabel_MouseLeave
+        RemoveHandler Label4.MouseEnter, AddressOf bluelabel_MouseEnter
+        RemoveHandler Label4.MouseHover, AddressOf bluelabel_MouseHover
+        RemoveHandler Label4.MouseLeave, AddressOf bluelabel_MouseLeave
 
-        currmusicsell = _whatPathAudio
+        currmusicsel = _whatPathAudio
 
         ToolStripButton6.Enabled = True
         ToolStripButton7.Enabled = True
@@ -276,11 +276,11 @@ Partial Public Class Form5
             ' its own.
             If _PlayerF5.playState = WMPLib.WMPPlayState.wmppsPlaying Then
                 _PlayerF5.currentPlaylist.clear()
-                _PlayerF5.URL = currmusicsell
+                _PlayerF5.URL = currmusicsel
                 _PlayerF5.settings.volume = 100
             Else
                 _PlayerF5.currentPlaylist.clear()
-                _PlayerF5.URL = currmusicsell
+                _PlayerF5.URL = currmusicsel
                 _PlayerF5.close()
                 _PlayerF5.settings.volume = 100
             End If
@@ -291,14 +291,14 @@ Partial Public Class Form5
         PL_allowToclose = False
 
 
-        AddHandler Label4.MouseEnter, AddressOf blulelabel_MouseEnter
-        AddHandler Label4.MouseHover, AddressOf blulelabel_MouseHover
-        AddHandler Label4.MouseLeave, AddressOf blulelabel_MouseLeave
+        AddHandler Label4.MouseEnter, AddressOf bluelabel_MouseEnter
+        AddHandler Label4.MouseHover, AddressOf bluelabel_MouseHover
+        AddHandler Label4.MouseLeave, AddressOf bluelabel_MouseLeave
 
         ' This lets the closed menu repaint before control returns.
         Application.DoEvents()
 
-        Form1.text7 = Path.GetFileNameWithoutExtension(currmusicsell)
+        Form1.text7 = Path.GetFileNameWithoutExtension(currmusicsel)
         Form1.PictureBox3.Invalidate()
 
     End Sub

@@ -5,7 +5,7 @@ Partial Public Class Form5
     ''' Only the first checked mode in this chain is handled, so if several items were checked, the
     ''' earlier branch wins and the later ones are ignored.
     ''' </summary>
-    Private Sub DoubleTabsModeToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DoubleTabsModeToolStripMenuItem.Click
+    Private Sub DoubleTabsModeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DoubleTabsModeToolStripMenuItem.Click
         If SingleTabsModeToolStripMenuItem.Checked = True Then
             SingleTabsModeToolStripMenuItem.CheckState = CheckState.Unchecked
             DoubleTabsModeToolStripMenuItem.CheckState = CheckState.Checked
@@ -140,10 +140,10 @@ Partial Public Class Form5
             Form1._DoubleTabsToolStrip_Click()
             _DisplayIs = "double"
 
-        ElseIf FadingStayleToolStripMenuItem.Checked = True Then
-            FadingStayleToolStripMenuItem.CheckState = CheckState.Unchecked
+        ElseIf FadingStyleToolStripMenuItem.Checked = True Then
+            FadingStyleToolStripMenuItem.CheckState = CheckState.Unchecked
             DoubleTabsModeToolStripMenuItem.CheckState = CheckState.Checked
-            FadingStayleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
+            FadingStyleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
             DoubleTabsModeToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.Text
             If Form3.Panel1.Visible = True Then
                 Form3.Label1.Hide()
@@ -283,10 +283,10 @@ Partial Public Class Form5
             BookStyleToolStripMenuItem.CheckState = CheckState.Checked
             Exit Sub
 
-        ElseIf FadingStayleToolStripMenuItem.Checked = True Then
-            FadingStayleToolStripMenuItem.CheckState = CheckState.Unchecked
+        ElseIf FadingStyleToolStripMenuItem.Checked = True Then
+            FadingStyleToolStripMenuItem.CheckState = CheckState.Unchecked
             BookStyleToolStripMenuItem.CheckState = CheckState.Checked
-            FadingStayleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
+            FadingStyleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
             BookStyleToolStripMenuItem.DisplayStyle = ToolStripItemDisplayStyle.Text
             If Form3.Panel1.Visible = True Then
                 Form3.Label1.Hide()
