@@ -125,7 +125,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>Shows the prologue page, tab 0, with its titles.</summary>
-    Public Sub SellectPrologScreen()
+    Public Sub SelectPrologScreen()
         _MarkerStop()
         TabControl3.SelectedIndex = 0
         PictureBox3.Dock = DockStyle.Fill

@@ -248,7 +248,7 @@ Partial Public Class Form5
     End Sub
 
     Private Sub PrologueScreenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrologueScreenToolStripMenuItem.Click
-        Form1.SellectPrologScreen()
+        Form1.SelectPrologScreen()
     End Sub
 
     Private Sub ToolStripButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton14.Click
