@@ -924,7 +924,7 @@ Partial Public Class Form1
         _markerPaused = False
         _markerHost = 0
         _markerRow = 0
-        _markerX = markerofset
+        _markerX = markerOffset
         ' "Begin with Countdown": three beats are counted before the marker moves.
         _countdown = If(Ticker321ToolStripMenuItem.Checked, 3, 0)
         _markerTimer.Interval = CInt(60000 / _Bpm())
@@ -978,7 +978,7 @@ Partial Public Class Form1
         If Not _markerRunning Then Exit Sub
         _markerHost = 0
         _markerRow = 0
-        _markerX = markerofset
+        _markerX = markerOffset
         _MarkerPlace()
     End Sub
 
@@ -1026,7 +1026,7 @@ Partial Public Class Form1
         Dim host As PictureBox = pages(Math.Min(_markerHost, pages.Count - 1))
         _markerX += Math.Max(1, host.Width \ MarkerSteps)
         If _markerX > host.Width - 6 Then
-            _markerX = markerofset
+            _markerX = markerOffset
             _markerRow += 1
             If _markerRow >= MarkerRows Then
                 _markerRow = 0

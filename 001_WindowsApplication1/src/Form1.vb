@@ -23,7 +23,7 @@ Public Class Form1
     Public _WhichTimer As Integer = 0
     Public _fadeOpacity As Double = 0
     Public _autoStart As Integer = 0
-    Public markerofset As Integer = 0
+    Public markerOffset As Integer = 0
     Public book_parzysty As Integer = 0
     Public book_nieparzysty As Integer = 0
     Public Book1X As Integer = 0

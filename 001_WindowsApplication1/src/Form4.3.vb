@@ -401,7 +401,7 @@ Partial Public Class Form4
             PositionMarkerWithSoundToolStripMenuItem.CheckState = CheckState.Checked
             Form1.SoundToolStripMenuItem.CheckState = CheckState.Checked
             Form1.Start_Stop_AutoMode()
-            Form1.markerofset = 35
+            Form1.markerOffset = 35
         End If
 
     End Sub
