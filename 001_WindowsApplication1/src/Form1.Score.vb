@@ -1072,7 +1072,7 @@ Partial Public Class Form1
         _MarkerStop()
         tab3location = TabControl3.Location
         tab3size = New Point(TabControl3.Width, TabControl3.Height)
-        Spliter1 = SplitContainer1.SplitterDistance
+        Splitter1Distance = SplitContainer1.SplitterDistance
         tofullScreen = 1
         SplitContainer1.Visible = False
 

@@ -28,7 +28,7 @@ Partial Public Class Form1
     Private Sub WorkShopToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WorkShopToolStripButton.Click
         tab3location = TabControl3.Location
         tab3size = New Point(TabControl3.Width, TabControl3.Height)
-        Spliter1 = SplitContainer1.SplitterDistance
+        Splitter1Distance = SplitContainer1.SplitterDistance
         tofullScreen = 1
         ' Form5 sizes the score area itself, one step at a time, as for an undocked control that
         ' follows no anchors; anchored to all sides it would grow with each resize of Form3.Panel1.

@@ -8,7 +8,7 @@ Public Class Form1
     Public imgy As Integer = 1
     Public tab3size As Point
     Public tab3location As Point
-    Public Spliter1 As Integer
+    Public Splitter1Distance As Integer
     Public tofullScreen As Integer = 0
 
     '--- the loaded score and its page-turn state

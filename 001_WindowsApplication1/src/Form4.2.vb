@@ -203,7 +203,7 @@ Partial Public Class Form4
         ' Form1 starts almost transparent and is faded in by the loop below.
         Form1.Opacity = 0.01
         Me.Close()
-        Form1.SplitContainer1.SplitterDistance = Form1.Spliter1
+        Form1.SplitContainer1.SplitterDistance = Form1.Splitter1Distance
         ' TabControl3 goes back into Form1 with its saved location and size.
         Form1.Controls.Add(Form1.TabControl3)
         Form1.TabControl3.Location = Form1.tab3location

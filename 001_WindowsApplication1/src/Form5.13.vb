@@ -171,7 +171,7 @@ Partial Public Class Form5
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         Form1.tofullScreen = 0
         Form1.SplitContainer1.Visible = True
-        Form1.SplitContainer1.SplitterDistance = Form1.Spliter1
+        Form1.SplitContainer1.SplitterDistance = Form1.Splitter1Distance
         Form1.Controls.Add(Form1.TabControl3)
         Form1.TabControl3.Location = Form1.tab3location
         Form1.TabControl3.Size = Form1.tab3size
