@@ -791,14 +791,14 @@ Partial Public Class Form1
 #Region " Zoom "
 
     ''' <summary>Zoom-in: one step of 10 percent up, to 200%.</summary>
-    Public Sub _ZoomOutPlusClick()
+    Public Sub _ZoomPlusClick()
         If imgx >= 10 Then Exit Sub
         imgx += 1
         _ApplyZoom()
     End Sub
 
     ''' <summary>Zoom-out: one step of 10 percent down, to 50%.</summary>
-    Public Sub _ZoomInMinusClick()
+    Public Sub _ZoomMinusClick()
         If imgx <= -5 Then Exit Sub
         imgx -= 1
         _ApplyZoom()
@@ -833,11 +833,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
-        _ZoomOutPlusClick()
+        _ZoomPlusClick()
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        _ZoomInMinusClick()
+        _ZoomMinusClick()
     End Sub
 
 #End Region

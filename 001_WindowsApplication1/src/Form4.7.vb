@@ -157,7 +157,7 @@ Partial Public Class Form4
         Form1.BookEnded11_F4 = 0
         Form1.BookEnded22_F4 = 0
 
-        Form1._ZoomOutPlusClick()
+        Form1._ZoomPlusClick()
 
     End Sub
     Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
@@ -167,7 +167,7 @@ Partial Public Class Form4
         Form1.BookEnded11_F4 = 0
         Form1.BookEnded22_F4 = 0
 
-        Form1._ZoomInMinusClick()
+        Form1._ZoomMinusClick()
 
     End Sub
     Private Sub NumericUpDown1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged

@@ -279,11 +279,11 @@ Partial Public Class Form5
     End Sub
 
     Private Sub ToolStripButton16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton16.Click
-        Form1._ZoomOutPlusClick()
+        Form1._ZoomPlusClick()
     End Sub
 
     Private Sub ToolStripButton17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton17.Click
-        Form1._ZoomInMinusClick()
+        Form1._ZoomMinusClick()
     End Sub
 
     Private Sub RestoreToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
