@@ -127,8 +127,8 @@ Partial Public Class Dialog1
         Else : End If
         Form1._iconclick = 0
         Button4.Enabled = True
-        ' Unlike Dialog1_Close, closing through Button11 also resets SplashScreen1.goinback.
-        SplashScreen1.goinback = 0
+        ' Unlike Dialog1_Close, closing through Button11 also resets SplashScreen1.goingBack.
+        SplashScreen1.goingBack = 0
         Me.Close()
 
     End Sub

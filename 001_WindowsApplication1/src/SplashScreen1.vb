@@ -10,7 +10,7 @@ Public Class SplashScreen1
     Public Text_original As String
     Public TargetDate_original As Date
     ' 1 while the calendar was opened from here.
-    Public goinback As Integer
+    Public goingBack As Integer
 
     Private Sub SplashScreen1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Label8.ForeColor = Color.DimGray
@@ -29,7 +29,7 @@ Public Class SplashScreen1
 
     ' Opens the calendar for reference, where a double-click picks the date of a new note.
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        goinback = 1
+        goingBack = 1
         Form1._iconclick = 1
         Dialog1.Show()
         ' The editor stays in front of the calendar it takes its dates from.
