@@ -79,7 +79,7 @@ Public Class LoginForm1
 
 
         If CheckBox1.CheckState = System.Windows.Forms.CheckState.Checked Then
-            CreatNewLoger()
+            CreateNewLogin()
             UsernameTextBox.Text = ""
             PasswordTextBox.Text = ""
             If keyword = "" Then
@@ -89,7 +89,7 @@ Public Class LoginForm1
                 CheckBox1.CheckState = System.Windows.Forms.CheckState.Unchecked
             End If
         Else
-            ReadExistingLoger()
+            ReadExistingLogin()
             UsernameTextBox.Text = ""
             PasswordTextBox.Text = ""
             If keyword = "" Then
@@ -112,19 +112,19 @@ Public Class LoginForm1
         Me.Close()
     End Sub
 
-    Private Sub CreatNewLoger()
+    Private Sub CreateNewLogin()
         Try
 
             If System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\") = False Then
                 My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\")
             End If
-            Dim NLogerDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\"
+            Dim NLoginDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\"
 
-            Dim NLogerUser As String = AES_Encrypt(_User, _User).Replace("/", "-") ' a "/" of the Base64 text is no folder
-            If Not System.IO.File.Exists(NLogerDirectory & NLogerUser & ".xml") And System.IO.File.Exists(NLogerDirectory & NLogerUser.TrimStart("-"c) & ".xml") Then NLogerUser = NLogerUser.TrimStart("-"c) ' a leading "/" only doubled the "\": that account was saved without it
+            Dim NLoginUser As String = AES_Encrypt(_User, _User).Replace("/", "-") ' a "/" of the Base64 text is no folder
+            If Not System.IO.File.Exists(NLoginDirectory & NLoginUser & ".xml") And System.IO.File.Exists(NLoginDirectory & NLoginUser.TrimStart("-"c) & ".xml") Then NLoginUser = NLoginUser.TrimStart("-"c) ' a leading "/" only doubled the "\": that account was saved without it
 
             'MyDocuments
-            If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLogerUser & ".xml") = True Then
+            If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLoginUser & ".xml") = True Then
 
                 MessageBox.Show("   Selected User name has already been chosen... Please select different name and try again. ", "Creating Account", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 UsernameTextBox.Text = ""
@@ -134,7 +134,7 @@ Public Class LoginForm1
             End If
 
 
-            Dim NLogerPassword As String = AES_Encrypt(_Password, _Password)
+            Dim NLoginPassword As String = AES_Encrypt(_Password, _Password)
 
             'Create the document with the XML declaration.
             xml = New XDocument(New XDeclaration("1.0", "utf-8", Nothing))
@@ -147,17 +147,17 @@ Public Class LoginForm1
            
             'Create new element
             Dim user As New XElement("control")
-            user.Add(New XElement("Name", NLogerPassword))
+            user.Add(New XElement("Name", NLoginPassword))
 
             'Add new elemene
             comments.Add(user)
 
             'Save the XML in the logs directory under the encrypted user name
-            If System.IO.Directory.Exists(NLogerDirectory) = True Then
-                xml.Save(NLogerDirectory & NLogerUser & ".xml")
-            ElseIf System.IO.Directory.Exists(NLogerDirectory) = False Then
-                My.Computer.FileSystem.CreateDirectory(NLogerDirectory)
-                xml.Save(NLogerDirectory & NLogerUser & ".xml")
+            If System.IO.Directory.Exists(NLoginDirectory) = True Then
+                xml.Save(NLoginDirectory & NLoginUser & ".xml")
+            ElseIf System.IO.Directory.Exists(NLoginDirectory) = False Then
+                My.Computer.FileSystem.CreateDirectory(NLoginDirectory)
+                xml.Save(NLoginDirectory & NLoginUser & ".xml")
             End If
 
             keyword = _Password
@@ -169,19 +169,19 @@ Public Class LoginForm1
     End Sub
 
     'Verify the selected user and password against the stored ones
-    Private Sub ReadExistingLoger()
+    Private Sub ReadExistingLogin()
         If System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\") = False Then
             My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\")
         End If
-        Dim NLogerDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\"
+        Dim NLoginDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\"
 
-        Dim NLogerUser As String = AES_Encrypt(_User, _User).Replace("/", "-") ' a "/" of the Base64 text is no folder
-        If Not System.IO.File.Exists(NLogerDirectory & NLogerUser & ".xml") And System.IO.File.Exists(NLogerDirectory & NLogerUser.TrimStart("-"c) & ".xml") Then NLogerUser = NLogerUser.TrimStart("-"c) ' a leading "/" only doubled the "\": that account was saved without it
+        Dim NLoginUser As String = AES_Encrypt(_User, _User).Replace("/", "-") ' a "/" of the Base64 text is no folder
+        If Not System.IO.File.Exists(NLoginDirectory & NLoginUser & ".xml") And System.IO.File.Exists(NLoginDirectory & NLoginUser.TrimStart("-"c) & ".xml") Then NLoginUser = NLoginUser.TrimStart("-"c) ' a leading "/" only doubled the "\": that account was saved without it
 
-        If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLogerUser & ".xml") = True Then
+        If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLoginUser & ".xml") = True Then
             Dim Cpassword As String = ""
             Dim ele As String = ""
-            Dim vrt1 As New XmlTextReader(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLogerUser & ".xml")
+            Dim vrt1 As New XmlTextReader(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLoginUser & ".xml")
             vrt1.XmlResolver = Nothing
 
             While (vrt1.Read())
