@@ -20,7 +20,7 @@ Public Class EMail
     End Sub
     Public mail As New MailMessage()
     Private Sub EMail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ReadExistingLoger()
+        ReadExistingLogin()
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         _UserName = TextBox1.Text
@@ -85,13 +85,13 @@ Public Class EMail
             mail.Dispose() ' lets go of the attached files
         End Try
         If CheckBox1.CheckState = CheckState.Checked Then
-            Call CreatNewLoger() ' Creating a login credentials file ...
+            Call CreateNewLogin() ' Creating a login credentials file ...
         End If
         Me.Close() : Me.Cursor = Cursors.Arrow
         MsgBox("Your mail has been send...", MsgBoxStyle.Information, "D-Mail Status...")
     End Sub
 #Region "Creat..."
-    Private Sub CreatNewLoger()
+    Private Sub CreateNewLogin()
         Try 'Creating a login crudentials file in folder... 
             If Not System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92)) Then
                 My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92))
@@ -124,7 +124,7 @@ Public Class EMail
     End Sub
 #End Region
 #Region "Read.."
-    Private Sub ReadExistingLoger()
+    Private Sub ReadExistingLogin()
         Try
             If Not System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92)) Then
                 My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92))
