@@ -166,9 +166,9 @@ Public Class EMail
         Dim hash(31) As Byte, temp As Byte() = md5.ComputeHash(System.Text.ASCIIEncoding.ASCII.GetBytes(pass))
         Array.Copy(temp, 0, hash, 0, 16) : Array.Copy(temp, 0, hash, 15, 16)
         AES.Key = hash : AES.Mode = CipherMode.ECB
-        Dim DESEncrypter As ICryptoTransform = AES.CreateEncryptor
+        Dim AESEncrypter As ICryptoTransform = AES.CreateEncryptor
         Dim Buffer As Byte() = System.Text.Encoding.UTF8.GetBytes(input) ' the same bytes as ASCII for ASCII text
-        output = Convert.ToBase64String(DESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
+        output = Convert.ToBase64String(AESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
         Return output
     End Function
     Private Function AES_Decrypt(ByVal input As String, ByVal pass As String) As String
@@ -177,9 +177,9 @@ Public Class EMail
             Dim hash(31) As Byte, temp As Byte() = md5.ComputeHash(System.Text.ASCIIEncoding.ASCII.GetBytes(pass))
             Array.Copy(temp, 0, hash, 0, 16) : Array.Copy(temp, 0, hash, 15, 16)
             AES.Key = hash : AES.Mode = CipherMode.ECB
-            Dim DESDecrypter As ICryptoTransform = AES.CreateDecryptor
+            Dim AESDecrypter As ICryptoTransform = AES.CreateDecryptor
             Dim Buffer As Byte() = Convert.FromBase64String(input)
-            output = System.Text.Encoding.UTF8.GetString(DESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
+            output = System.Text.Encoding.UTF8.GetString(AESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
             Return output
         Catch
             MsgBox("   An error occurred while accessing your crudentials, please try again. ", MsgBoxStyle.Critical, "Decrypt Text...")

@@ -230,9 +230,9 @@ Public Class LoginForm1
         Array.Copy(temp, 0, hash, 15, 16)
         AES.Key = hash
         AES.Mode = CipherMode.ECB
-        Dim DESEncrypter As ICryptoTransform = AES.CreateEncryptor
+        Dim AESEncrypter As ICryptoTransform = AES.CreateEncryptor
         Dim Buffer As Byte() = ASCIIEncoding.ASCII.GetBytes(input)
-        encrypted = Convert.ToBase64String(DESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
+        encrypted = Convert.ToBase64String(AESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
         Return encrypted
     End Function
 
@@ -248,9 +248,9 @@ Public Class LoginForm1
             Array.Copy(temp, 0, hash, 15, 16)
             AES.Key = hash
             AES.Mode = CipherMode.ECB
-            Dim DESDecrypter As ICryptoTransform = AES.CreateDecryptor
+            Dim AESDecrypter As ICryptoTransform = AES.CreateDecryptor
             Dim Buffer As Byte() = Convert.FromBase64String(input)
-            decrypted = ASCIIEncoding.ASCII.GetString(DESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
+            decrypted = ASCIIEncoding.ASCII.GetString(AESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
             Return decrypted
         Catch
             MsgBox("   An error occurred while accessing your crudentials, please try again. ", MsgBoxStyle.Critical, "Decrypt Text...")
