@@ -12,7 +12,7 @@ Imports System.Xml.Linq
 Public Class EMail
     Public _UserName As String = ""
     Public _EMailPassword As String = ""
-    Private crudentials As Boolean = False
+    Private credentials As Boolean = False
     Dim xml As XDocument = Nothing
     Dim keyword As String = ""
     Sub New()
@@ -96,7 +96,7 @@ Public Class EMail
             If Not System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92)) Then
                 My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92))
             End If
-            Dim _PathList As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92)
+            Dim _LogsPath As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92)
             If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92) & "Credentials.xml") Then
                 Exit Sub
             End If
@@ -106,17 +106,17 @@ Public Class EMail
             xml.Add(New XElement(XName.Get("comments", ""), ""))
             ' Adding data to the 'xml' file structure...  
             Dim items As XElement = xml.Elements(XName.Get("comments", "")).ElementAtOrDefault(0)
-            Dim doc As XElement = New XElement(XName.Get("control", "")), _FileName As XElement
-            _FileName = New XElement(XName.Get("name", "")) : _FileName.Add(_EMail) : doc.Add(_FileName)
-            _FileName = New XElement(XName.Get("credentials", "")) : _FileName.Add(_Password) : doc.Add(_FileName)
+            Dim doc As XElement = New XElement(XName.Get("control", "")), _Element As XElement
+            _Element = New XElement(XName.Get("name", "")) : _Element.Add(_EMail) : doc.Add(_Element)
+            _Element = New XElement(XName.Get("credentials", "")) : _Element.Add(_Password) : doc.Add(_Element)
             items.Add(doc)
             ' Saving data in into file location...
-            If System.IO.Directory.Exists(_PathList) Then
-                xml.Save(_PathList & "Credentials.xml")
+            If System.IO.Directory.Exists(_LogsPath) Then
+                xml.Save(_LogsPath & "Credentials.xml")
             Else ' Creating folder...
-                If Not System.IO.Directory.Exists(_PathList) Then 'MyDocuments...
-                    My.Computer.FileSystem.CreateDirectory(_PathList)
-                    xml.Save(_PathList & "Credentials.xml")
+                If Not System.IO.Directory.Exists(_LogsPath) Then 'MyDocuments...
+                    My.Computer.FileSystem.CreateDirectory(_LogsPath)
+                    xml.Save(_LogsPath & "Credentials.xml")
                 End If
             End If
         Catch         ' Couldn't create 
@@ -129,26 +129,26 @@ Public Class EMail
             If Not System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92)) Then
                 My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92))
             End If
-            Dim _PathList As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92)
+            Dim _LogsPath As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92)
             If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92) & "Credentials.xml") Then
-                Dim _fineName As String = "", _credentials As String = ""
-                Dim _EMail As String = ""
+                Dim _name As String = "", _credentials As String = ""
+                Dim _element As String = ""
                 Using xmlReader As New XmlTextReader(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92) & "Credentials.xml")
                     Do While (xmlReader.Read())
                         Select Case xmlReader.NodeType
                             Case XmlNodeType.Element
-                                _EMail = xmlReader.Name
+                                _element = xmlReader.Name
                             Case XmlNodeType.Text
-                                If _EMail = "name" Then
-                                    _fineName = xmlReader.Value : End If
-                                If _EMail = "credentials" Then
+                                If _element = "name" Then
+                                    _name = xmlReader.Value : End If
+                                If _element = "credentials" Then
                                     _credentials = xmlReader.Value
                                 End If
                             Case XmlNodeType.EndElement
                         End Select
                     Loop
                 End Using
-                Dim _Email1 As String = AES_Decrypt(_fineName, "YOUR_ENCRYPTION_PASSPHRASE")
+                Dim _Email1 As String = AES_Decrypt(_name, "YOUR_ENCRYPTION_PASSPHRASE")
                 Dim _empassgmail As String = AES_Decrypt(_credentials, "YOUR_ENCRYPTION_PASSPHRASE")
                 TextBox1.Text = _Email1 : TextBox2.Text = _empassgmail
             Else
