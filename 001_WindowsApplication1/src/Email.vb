@@ -162,25 +162,23 @@ Public Class EMail
 #End Region
 #Region "Encript/ Decript..."
     Private Function AES_Encrypt(ByVal input As String, ByVal pass As String) As String
-        Dim AES As New RijndaelManaged, md5 As New MD5CryptoServiceProvider, output As String = ""
+        Dim AES As New RijndaelManaged, md5 As New MD5CryptoServiceProvider
         Dim hash(31) As Byte, temp As Byte() = md5.ComputeHash(System.Text.ASCIIEncoding.ASCII.GetBytes(pass))
         Array.Copy(temp, 0, hash, 0, 16) : Array.Copy(temp, 0, hash, 15, 16)
         AES.Key = hash : AES.Mode = CipherMode.ECB
         Dim AESEncrypter As ICryptoTransform = AES.CreateEncryptor
         Dim Buffer As Byte() = System.Text.Encoding.UTF8.GetBytes(input) ' the same bytes as ASCII for ASCII text
-        output = Convert.ToBase64String(AESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
-        Return output
+        Return Convert.ToBase64String(AESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
     End Function
     Private Function AES_Decrypt(ByVal input As String, ByVal pass As String) As String
         Try
-            Dim AES As New RijndaelManaged, md5 As New MD5CryptoServiceProvider, output As String = ""
+            Dim AES As New RijndaelManaged, md5 As New MD5CryptoServiceProvider
             Dim hash(31) As Byte, temp As Byte() = md5.ComputeHash(System.Text.ASCIIEncoding.ASCII.GetBytes(pass))
             Array.Copy(temp, 0, hash, 0, 16) : Array.Copy(temp, 0, hash, 15, 16)
             AES.Key = hash : AES.Mode = CipherMode.ECB
             Dim AESDecrypter As ICryptoTransform = AES.CreateDecryptor
             Dim Buffer As Byte() = Convert.FromBase64String(input)
-            output = System.Text.Encoding.UTF8.GetString(AESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
-            Return output
+            Return System.Text.Encoding.UTF8.GetString(AESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
         Catch
             MsgBox("   An error occurred while accessing your crudentials, please try again. ", MsgBoxStyle.Critical, "Decrypt Text...")
             TextBox1.Text = "" : TextBox2.Text = "" : CheckBox1.CheckState = CheckState.Unchecked

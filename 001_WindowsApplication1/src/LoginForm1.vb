@@ -223,7 +223,6 @@ Public Class LoginForm1
     Public Function AES_Encrypt(ByVal input As String, ByVal pass As String) As String
         Dim AES As New RijndaelManaged
         Dim Hash_AES As New MD5CryptoServiceProvider
-        Dim encrypted As String = ""
         Dim hash(31) As Byte
         Dim temp As Byte() = Hash_AES.ComputeHash(ASCIIEncoding.ASCII.GetBytes(pass))
         Array.Copy(temp, 0, hash, 0, 16)
@@ -232,15 +231,13 @@ Public Class LoginForm1
         AES.Mode = CipherMode.ECB
         Dim AESEncrypter As ICryptoTransform = AES.CreateEncryptor
         Dim Buffer As Byte() = ASCIIEncoding.ASCII.GetBytes(input)
-        encrypted = Convert.ToBase64String(AESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
-        Return encrypted
+        Return Convert.ToBase64String(AESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
     End Function
 
     ' Decrypt text with a key derived from the pass phrase
     Public Function AES_Decrypt(ByVal input As String, ByVal pass As String) As String
         Dim AES As New RijndaelManaged
         Dim Hash_AES As New MD5CryptoServiceProvider
-        Dim decrypted As String = ""
         Try
             Dim hash(31) As Byte
             Dim temp As Byte() = Hash_AES.ComputeHash(ASCIIEncoding.ASCII.GetBytes(pass))
@@ -250,8 +247,7 @@ Public Class LoginForm1
             AES.Mode = CipherMode.ECB
             Dim AESDecrypter As ICryptoTransform = AES.CreateDecryptor
             Dim Buffer As Byte() = Convert.FromBase64String(input)
-            decrypted = ASCIIEncoding.ASCII.GetString(AESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
-            Return decrypted
+            Return ASCIIEncoding.ASCII.GetString(AESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
         Catch
             MsgBox("   An error occurred while accessing your crudentials, please try again. ", MsgBoxStyle.Critical, "Decrypt Text...")
             Me.UsernameTextBox.Text = ""
