@@ -36,7 +36,7 @@ Public Class EMail
             TextBox1.Text = "" : TextBox2.Text = "" : TextBox1.Focus()
             Exit Sub
         End If
-        Call SendMailUsingGoogle() ' Sending e-mail using GmailAcount...
+        Call SendMailUsingGoogle() ' Sending e-mail using Gmail account...
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         TextBox1.Text = "" : TextBox2.Text = ""
@@ -90,9 +90,9 @@ Public Class EMail
         Me.Close() : Me.Cursor = Cursors.Arrow
         MsgBox("Your mail has been send...", MsgBoxStyle.Information, "D-Mail Status...")
     End Sub
-#Region "Creat..."
+#Region "Create..."
     Private Sub CreateNewLogin()
-        Try 'Creating a login crudentials file in folder... 
+        Try 'Creating a login credentials file in folder... 
             If Not System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92)) Then
                 My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92))
             End If
@@ -160,7 +160,7 @@ Public Class EMail
         End Try
     End Sub
 #End Region
-#Region "Encript/ Decript..."
+#Region "Encrypt/ Decrypt..."
     Private Function AES_Encrypt(ByVal input As String, ByVal pass As String) As String
         Dim AES As New RijndaelManaged, md5 As New MD5CryptoServiceProvider
         Dim hash(31) As Byte, temp As Byte() = md5.ComputeHash(System.Text.ASCIIEncoding.ASCII.GetBytes(pass))
