@@ -250,7 +250,7 @@ Public Class WorkShopTests
         UI.Run(Sub() Raise(tile, "OnDoubleClick", EventArgs.Empty))
         UI.Run(Sub()
                    Assert.Equal("Ready", Forms.Form5.ToolStripButton2.Text)
-                   Assert.Equal("Spring Song", Forms.Form1.text7)
+                   Assert.Equal("Spring Song", Forms.Form1.F5_My_Music)
                    Forms.Form5.ToolStripButton6.PerformClick()
                    Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, Forms.Form5._PlayerF5.playState)
                    Assert.Equal("Playing", Forms.Form5.ToolStripButton2.Text)

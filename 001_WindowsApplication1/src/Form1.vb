@@ -40,7 +40,7 @@ Public Class Form1
     Public BookEnded22_F4 As Integer = 0
 
     '--- work shop (Form5) hand-offs
-    Public text7 As String = ""
+    Public F5_My_Music As String = ""
     Public text8 As String = ""
     Public F5_My_Work As String = ""
     Public F5_My_Composer As String = ""

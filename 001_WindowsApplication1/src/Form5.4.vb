@@ -298,7 +298,7 @@ Partial Public Class Form5
         ' This lets the closed menu repaint before control returns.
         Application.DoEvents()
 
-        Form1.text7 = Path.GetFileNameWithoutExtension(currmusicsell)
+        Form1.F5_My_Music = Path.GetFileNameWithoutExtension(currmusicsell)
         Form1.PictureBox3.Invalidate()
 
     End Sub
