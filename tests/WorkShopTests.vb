@@ -288,7 +288,7 @@ Public Class WorkShopTests
                    Assert.True(Forms.Form6.Visible)
                    Assert.Same(Forms.Form3, Forms.Form6.Owner)
                    Assert.Equal(video, Forms.Form6._PlayerF6.URL)
-                   Assert.Equal("Lesson One", Forms.Form1.text8)
+                   Assert.Equal("Lesson One", Forms.Form1.F5_My_Video)
                End Sub)
     End Sub
 

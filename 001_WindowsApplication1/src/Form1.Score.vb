@@ -145,7 +145,7 @@ Partial Public Class Form1
         If work <> "" Then lines.Add(New KeyValuePair(Of String, Font)(work, New Font("Segoe UI", 24, FontStyle.Bold)))
         If F5_My_Composer <> "" Then lines.Add(New KeyValuePair(Of String, Font)(F5_My_Composer, New Font("Segoe UI", 16, FontStyle.Italic)))
         If F5_My_Music <> "" Then lines.Add(New KeyValuePair(Of String, Font)("Background music:  " & F5_My_Music, New Font("Segoe UI", 11)))
-        If text8 <> "" Then lines.Add(New KeyValuePair(Of String, Font)("Video:  " & text8, New Font("Segoe UI", 11)))
+        If F5_My_Video <> "" Then lines.Add(New KeyValuePair(Of String, Font)("Video:  " & F5_My_Video, New Font("Segoe UI", 11)))
         Dim y As Single = PictureBox3.Height / 3
         For Each line As KeyValuePair(Of String, Font) In lines
             Dim sz As SizeF = e.Graphics.MeasureString(line.Key, line.Value)

@@ -41,7 +41,7 @@ Public Class Form1
 
     '--- work shop (Form5) hand-offs
     Public F5_My_Music As String = ""
-    Public text8 As String = ""
+    Public F5_My_Video As String = ""
     Public F5_My_Work As String = ""
     Public F5_My_Composer As String = ""
     Public Form5_tile_picture As System.Drawing.Image = Nothing

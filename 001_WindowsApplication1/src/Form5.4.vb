@@ -234,7 +234,7 @@ Partial Public Class Form5
 
         ' The file name without extension is handed to Form1, and the invalidate makes PictureBox3
         ' redraw with it.
-        Form1.text8 = Path.GetFileNameWithoutExtension(file_video)
+        Form1.F5_My_Video = Path.GetFileNameWithoutExtension(file_video)
         Form1.PictureBox3.Invalidate()
     End Sub
 #End Region
