@@ -22,7 +22,7 @@ Public Class Form3
     ''' Called right after Cursor.Hide. Cursor.Hide calls are counted, so the one hide is undone by one
     ''' Cursor.Show when the mouse next moves over this window or the score.
     ''' </summary>
-    Public Sub _hidecursor()
+    Public Sub _NoteCursorHidden()
         _cursorHidden = True
     End Sub
 

@@ -408,6 +408,6 @@ Partial Public Class Form5
         ' Cursor.Hide calls are counted, so each one needs a matching Cursor.Show before the
         ' pointer reappears.
         System.Windows.Forms.Cursor.Hide()
-        Form3._hidecursor()
+        Form3._NoteCursorHidden()
     End Sub
 End Class
