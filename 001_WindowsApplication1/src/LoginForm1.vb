@@ -149,7 +149,7 @@ Public Class LoginForm1
             Dim user As New XElement("control")
             user.Add(New XElement("Name", NLoginPassword))
 
-            'Add new elemene
+            'Add new element
             comments.Add(user)
 
             'Save the XML in the logs directory under the encrypted user name
