@@ -12,7 +12,7 @@ Imports System.Xml.Linq
 Public Class EMail
     Public _UserName As String = ""
     Public _EMailPassword As String = ""
-    Private crudentials As Boolean = False
+    Private credentials As Boolean = False
     Dim xml As XDocument = Nothing
     Dim keyword As String = ""
     Sub New()
@@ -20,7 +20,7 @@ Public Class EMail
     End Sub
     Public mail As New MailMessage()
     Private Sub EMail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ReadExistingLoger()
+        ReadExistingLogin()
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         _UserName = TextBox1.Text
@@ -36,7 +36,7 @@ Public Class EMail
             TextBox1.Text = "" : TextBox2.Text = "" : TextBox1.Focus()
             Exit Sub
         End If
-        Call SendMailUsingGoogle() ' Sending e-mail using GmailAcount...
+        Call SendMailUsingGoogle() ' Sending e-mail using Gmail account...
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         TextBox1.Text = "" : TextBox2.Text = ""
@@ -85,18 +85,18 @@ Public Class EMail
             mail.Dispose() ' lets go of the attached files
         End Try
         If CheckBox1.CheckState = CheckState.Checked Then
-            Call CreatNewLoger() ' Creating a login credentials file ...
+            Call CreateNewLogin() ' Creating a login credentials file ...
         End If
         Me.Close() : Me.Cursor = Cursors.Arrow
         MsgBox("Your mail has been send...", MsgBoxStyle.Information, "D-Mail Status...")
     End Sub
-#Region "Creat..."
-    Private Sub CreatNewLoger()
-        Try 'Creating a login crudentials file in folder... 
+#Region "Create..."
+    Private Sub CreateNewLogin()
+        Try 'Creating a login credentials file in folder... 
             If Not System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92)) Then
                 My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92))
             End If
-            Dim _PathList As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92)
+            Dim _LogsPath As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92)
             If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92) & "Credentials.xml") Then
                 Exit Sub
             End If
@@ -106,17 +106,17 @@ Public Class EMail
             xml.Add(New XElement(XName.Get("comments", ""), ""))
             ' Adding data to the 'xml' file structure...  
             Dim items As XElement = xml.Elements(XName.Get("comments", "")).ElementAtOrDefault(0)
-            Dim doc As XElement = New XElement(XName.Get("control", "")), _FileName As XElement
-            _FileName = New XElement(XName.Get("name", "")) : _FileName.Add(_EMail) : doc.Add(_FileName)
-            _FileName = New XElement(XName.Get("credentials", "")) : _FileName.Add(_Password) : doc.Add(_FileName)
+            Dim doc As XElement = New XElement(XName.Get("control", "")), _Element As XElement
+            _Element = New XElement(XName.Get("name", "")) : _Element.Add(_EMail) : doc.Add(_Element)
+            _Element = New XElement(XName.Get("credentials", "")) : _Element.Add(_Password) : doc.Add(_Element)
             items.Add(doc)
             ' Saving data in into file location...
-            If System.IO.Directory.Exists(_PathList) Then
-                xml.Save(_PathList & "Credentials.xml")
+            If System.IO.Directory.Exists(_LogsPath) Then
+                xml.Save(_LogsPath & "Credentials.xml")
             Else ' Creating folder...
-                If Not System.IO.Directory.Exists(_PathList) Then 'MyDocuments...
-                    My.Computer.FileSystem.CreateDirectory(_PathList)
-                    xml.Save(_PathList & "Credentials.xml")
+                If Not System.IO.Directory.Exists(_LogsPath) Then 'MyDocuments...
+                    My.Computer.FileSystem.CreateDirectory(_LogsPath)
+                    xml.Save(_LogsPath & "Credentials.xml")
                 End If
             End If
         Catch         ' Couldn't create 
@@ -124,31 +124,31 @@ Public Class EMail
     End Sub
 #End Region
 #Region "Read.."
-    Private Sub ReadExistingLoger()
+    Private Sub ReadExistingLogin()
         Try
             If Not System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92)) Then
                 My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92))
             End If
-            Dim _PathList As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92)
+            Dim _LogsPath As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92)
             If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92) & "Credentials.xml") Then
-                Dim _fineName As String = "", _credentials As String = ""
-                Dim _EMail As String = ""
+                Dim _name As String = "", _credentials As String = ""
+                Dim _element As String = ""
                 Using xmlReader As New XmlTextReader(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Chr(92) & "Mazurka" & Chr(92) & "User" & Chr(92) & "Logs" & Chr(92) & "Credentials.xml")
                     Do While (xmlReader.Read())
                         Select Case xmlReader.NodeType
                             Case XmlNodeType.Element
-                                _EMail = xmlReader.Name
+                                _element = xmlReader.Name
                             Case XmlNodeType.Text
-                                If _EMail = "name" Then
-                                    _fineName = xmlReader.Value : End If
-                                If _EMail = "credentials" Then
+                                If _element = "name" Then
+                                    _name = xmlReader.Value : End If
+                                If _element = "credentials" Then
                                     _credentials = xmlReader.Value
                                 End If
                             Case XmlNodeType.EndElement
                         End Select
                     Loop
                 End Using
-                Dim _Email1 As String = AES_Decrypt(_fineName, "YOUR_ENCRYPTION_PASSPHRASE")
+                Dim _Email1 As String = AES_Decrypt(_name, "YOUR_ENCRYPTION_PASSPHRASE")
                 Dim _empassgmail As String = AES_Decrypt(_credentials, "YOUR_ENCRYPTION_PASSPHRASE")
                 TextBox1.Text = _Email1 : TextBox2.Text = _empassgmail
             Else
@@ -160,27 +160,25 @@ Public Class EMail
         End Try
     End Sub
 #End Region
-#Region "Encript/ Decript..."
+#Region "Encrypt/ Decrypt..."
     Private Function AES_Encrypt(ByVal input As String, ByVal pass As String) As String
-        Dim AES As New RijndaelManaged, md5 As New MD5CryptoServiceProvider, output As String = ""
+        Dim AES As New RijndaelManaged, md5 As New MD5CryptoServiceProvider
         Dim hash(31) As Byte, temp As Byte() = md5.ComputeHash(System.Text.ASCIIEncoding.ASCII.GetBytes(pass))
         Array.Copy(temp, 0, hash, 0, 16) : Array.Copy(temp, 0, hash, 15, 16)
         AES.Key = hash : AES.Mode = CipherMode.ECB
-        Dim DESEncrypter As ICryptoTransform = AES.CreateEncryptor
+        Dim AESEncrypter As ICryptoTransform = AES.CreateEncryptor
         Dim Buffer As Byte() = System.Text.Encoding.UTF8.GetBytes(input) ' the same bytes as ASCII for ASCII text
-        output = Convert.ToBase64String(DESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
-        Return output
+        Return Convert.ToBase64String(AESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
     End Function
     Private Function AES_Decrypt(ByVal input As String, ByVal pass As String) As String
         Try
-            Dim AES As New RijndaelManaged, md5 As New MD5CryptoServiceProvider, output As String = ""
+            Dim AES As New RijndaelManaged, md5 As New MD5CryptoServiceProvider
             Dim hash(31) As Byte, temp As Byte() = md5.ComputeHash(System.Text.ASCIIEncoding.ASCII.GetBytes(pass))
             Array.Copy(temp, 0, hash, 0, 16) : Array.Copy(temp, 0, hash, 15, 16)
             AES.Key = hash : AES.Mode = CipherMode.ECB
-            Dim DESDecrypter As ICryptoTransform = AES.CreateDecryptor
+            Dim AESDecrypter As ICryptoTransform = AES.CreateDecryptor
             Dim Buffer As Byte() = Convert.FromBase64String(input)
-            output = System.Text.Encoding.UTF8.GetString(DESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
-            Return output
+            Return System.Text.Encoding.UTF8.GetString(AESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
         Catch
             MsgBox("   An error occurred while accessing your crudentials, please try again. ", MsgBoxStyle.Critical, "Decrypt Text...")
             TextBox1.Text = "" : TextBox2.Text = "" : CheckBox1.CheckState = CheckState.Unchecked

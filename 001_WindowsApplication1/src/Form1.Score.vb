@@ -125,7 +125,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>Shows the prologue page, tab 0, with its titles.</summary>
-    Public Sub SellectPrologScreen()
+    Public Sub SelectPrologScreen()
         _MarkerStop()
         TabControl3.SelectedIndex = 0
         PictureBox3.Dock = DockStyle.Fill
@@ -144,8 +144,8 @@ Partial Public Class Form1
         Dim lines As New List(Of KeyValuePair(Of String, Font))
         If work <> "" Then lines.Add(New KeyValuePair(Of String, Font)(work, New Font("Segoe UI", 24, FontStyle.Bold)))
         If F5_My_Composer <> "" Then lines.Add(New KeyValuePair(Of String, Font)(F5_My_Composer, New Font("Segoe UI", 16, FontStyle.Italic)))
-        If text7 <> "" Then lines.Add(New KeyValuePair(Of String, Font)("Background music:  " & text7, New Font("Segoe UI", 11)))
-        If text8 <> "" Then lines.Add(New KeyValuePair(Of String, Font)("Video:  " & text8, New Font("Segoe UI", 11)))
+        If F5_My_Music <> "" Then lines.Add(New KeyValuePair(Of String, Font)("Background music:  " & F5_My_Music, New Font("Segoe UI", 11)))
+        If F5_My_Video <> "" Then lines.Add(New KeyValuePair(Of String, Font)("Video:  " & F5_My_Video, New Font("Segoe UI", 11)))
         Dim y As Single = PictureBox3.Height / 3
         For Each line As KeyValuePair(Of String, Font) In lines
             Dim sz As SizeF = e.Graphics.MeasureString(line.Key, line.Value)
@@ -791,14 +791,14 @@ Partial Public Class Form1
 #Region " Zoom "
 
     ''' <summary>Zoom-in: one step of 10 percent up, to 200%.</summary>
-    Public Sub _ZoomOutPlusClick()
+    Public Sub _ZoomPlusClick()
         If imgx >= 10 Then Exit Sub
         imgx += 1
         _ApplyZoom()
     End Sub
 
     ''' <summary>Zoom-out: one step of 10 percent down, to 50%.</summary>
-    Public Sub _ZoomInMinusClick()
+    Public Sub _ZoomMinusClick()
         If imgx <= -5 Then Exit Sub
         imgx -= 1
         _ApplyZoom()
@@ -833,11 +833,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
-        _ZoomOutPlusClick()
+        _ZoomPlusClick()
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        _ZoomInMinusClick()
+        _ZoomMinusClick()
     End Sub
 
 #End Region
@@ -924,7 +924,7 @@ Partial Public Class Form1
         _markerPaused = False
         _markerHost = 0
         _markerRow = 0
-        _markerX = markerofset
+        _markerX = markerOffset
         ' "Begin with Countdown": three beats are counted before the marker moves.
         _countdown = If(Ticker321ToolStripMenuItem.Checked, 3, 0)
         _markerTimer.Interval = CInt(60000 / _Bpm())
@@ -978,7 +978,7 @@ Partial Public Class Form1
         If Not _markerRunning Then Exit Sub
         _markerHost = 0
         _markerRow = 0
-        _markerX = markerofset
+        _markerX = markerOffset
         _MarkerPlace()
     End Sub
 
@@ -1026,7 +1026,7 @@ Partial Public Class Form1
         Dim host As PictureBox = pages(Math.Min(_markerHost, pages.Count - 1))
         _markerX += Math.Max(1, host.Width \ MarkerSteps)
         If _markerX > host.Width - 6 Then
-            _markerX = markerofset
+            _markerX = markerOffset
             _markerRow += 1
             If _markerRow >= MarkerRows Then
                 _markerRow = 0
@@ -1072,7 +1072,7 @@ Partial Public Class Form1
         _MarkerStop()
         tab3location = TabControl3.Location
         tab3size = New Point(TabControl3.Width, TabControl3.Height)
-        Spliter1 = SplitContainer1.SplitterDistance
+        Splitter1Distance = SplitContainer1.SplitterDistance
         tofullScreen = 1
         SplitContainer1.Visible = False
 

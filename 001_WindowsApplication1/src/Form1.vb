@@ -8,7 +8,7 @@ Public Class Form1
     Public imgy As Integer = 1
     Public tab3size As Point
     Public tab3location As Point
-    Public Spliter1 As Integer
+    Public Splitter1Distance As Integer
     Public tofullScreen As Integer = 0
 
     '--- the loaded score and its page-turn state
@@ -23,7 +23,7 @@ Public Class Form1
     Public _WhichTimer As Integer = 0
     Public _fadeOpacity As Double = 0
     Public _autoStart As Integer = 0
-    Public markerofset As Integer = 0
+    Public markerOffset As Integer = 0
     Public book_parzysty As Integer = 0
     Public book_nieparzysty As Integer = 0
     Public Book1X As Integer = 0
@@ -40,8 +40,8 @@ Public Class Form1
     Public BookEnded22_F4 As Integer = 0
 
     '--- work shop (Form5) hand-offs
-    Public text7 As String = ""
-    Public text8 As String = ""
+    Public F5_My_Music As String = ""
+    Public F5_My_Video As String = ""
     Public F5_My_Work As String = ""
     Public F5_My_Composer As String = ""
     Public Form5_tile_picture As System.Drawing.Image = Nothing

@@ -234,7 +234,7 @@ Partial Public Class Form5
 
         ' The file name without extension is handed to Form1, and the invalidate makes PictureBox3
         ' redraw with it.
-        Form1.text8 = Path.GetFileNameWithoutExtension(file_video)
+        Form1.F5_My_Video = Path.GetFileNameWithoutExtension(file_video)
         Form1.PictureBox3.Invalidate()
     End Sub
 #End Region
@@ -298,7 +298,7 @@ Partial Public Class Form5
         ' This lets the closed menu repaint before control returns.
         Application.DoEvents()
 
-        Form1.text7 = Path.GetFileNameWithoutExtension(currmusicsel)
+        Form1.F5_My_Music = Path.GetFileNameWithoutExtension(currmusicsel)
         Form1.PictureBox3.Invalidate()
 
     End Sub

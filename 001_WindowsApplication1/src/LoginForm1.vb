@@ -79,7 +79,7 @@ Public Class LoginForm1
 
 
         If CheckBox1.CheckState = System.Windows.Forms.CheckState.Checked Then
-            CreatNewLoger()
+            CreateNewLogin()
             UsernameTextBox.Text = ""
             PasswordTextBox.Text = ""
             If keyword = "" Then
@@ -89,7 +89,7 @@ Public Class LoginForm1
                 CheckBox1.CheckState = System.Windows.Forms.CheckState.Unchecked
             End If
         Else
-            ReadExistingLoger()
+            ReadExistingLogin()
             UsernameTextBox.Text = ""
             PasswordTextBox.Text = ""
             If keyword = "" Then
@@ -112,19 +112,19 @@ Public Class LoginForm1
         Me.Close()
     End Sub
 
-    Private Sub CreatNewLoger()
+    Private Sub CreateNewLogin()
         Try
 
             If System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\") = False Then
                 My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\")
             End If
-            Dim NLogerDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\"
+            Dim NLoginDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\"
 
-            Dim NLogerUser As String = AES_Encrypt(_User, _User).Replace("/", "-") ' a "/" of the Base64 text is no folder
-            If Not System.IO.File.Exists(NLogerDirectory & NLogerUser & ".xml") And System.IO.File.Exists(NLogerDirectory & NLogerUser.TrimStart("-"c) & ".xml") Then NLogerUser = NLogerUser.TrimStart("-"c) ' a leading "/" only doubled the "\": that account was saved without it
+            Dim NLoginUser As String = AES_Encrypt(_User, _User).Replace("/", "-") ' a "/" of the Base64 text is no folder
+            If Not System.IO.File.Exists(NLoginDirectory & NLoginUser & ".xml") And System.IO.File.Exists(NLoginDirectory & NLoginUser.TrimStart("-"c) & ".xml") Then NLoginUser = NLoginUser.TrimStart("-"c) ' a leading "/" only doubled the "\": that account was saved without it
 
             'MyDocuments
-            If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLogerUser & ".xml") = True Then
+            If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLoginUser & ".xml") = True Then
 
                 MessageBox.Show("   Selected User name has already been chosen... Please select different name and try again. ", "Creating Account", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 UsernameTextBox.Text = ""
@@ -134,7 +134,7 @@ Public Class LoginForm1
             End If
 
 
-            Dim NLogerPassword As String = AES_Encrypt(_Password, _Password)
+            Dim NLoginPassword As String = AES_Encrypt(_Password, _Password)
 
             'Create the document with the XML declaration.
             xml = New XDocument(New XDeclaration("1.0", "utf-8", Nothing))
@@ -147,17 +147,17 @@ Public Class LoginForm1
            
             'Create new element
             Dim user As New XElement("control")
-            user.Add(New XElement("Name", NLogerPassword))
+            user.Add(New XElement("Name", NLoginPassword))
 
-            'Add new elemene
+            'Add new element
             comments.Add(user)
 
             'Save the XML in the logs directory under the encrypted user name
-            If System.IO.Directory.Exists(NLogerDirectory) = True Then
-                xml.Save(NLogerDirectory & NLogerUser & ".xml")
-            ElseIf System.IO.Directory.Exists(NLogerDirectory) = False Then
-                My.Computer.FileSystem.CreateDirectory(NLogerDirectory)
-                xml.Save(NLogerDirectory & NLogerUser & ".xml")
+            If System.IO.Directory.Exists(NLoginDirectory) = True Then
+                xml.Save(NLoginDirectory & NLoginUser & ".xml")
+            ElseIf System.IO.Directory.Exists(NLoginDirectory) = False Then
+                My.Computer.FileSystem.CreateDirectory(NLoginDirectory)
+                xml.Save(NLoginDirectory & NLoginUser & ".xml")
             End If
 
             keyword = _Password
@@ -169,19 +169,19 @@ Public Class LoginForm1
     End Sub
 
     'Verify the selected user and password against the stored ones
-    Private Sub ReadExistingLoger()
+    Private Sub ReadExistingLogin()
         If System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\") = False Then
             My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\")
         End If
-        Dim NLogerDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\"
+        Dim NLoginDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\"
 
-        Dim NLogerUser As String = AES_Encrypt(_User, _User).Replace("/", "-") ' a "/" of the Base64 text is no folder
-        If Not System.IO.File.Exists(NLogerDirectory & NLogerUser & ".xml") And System.IO.File.Exists(NLogerDirectory & NLogerUser.TrimStart("-"c) & ".xml") Then NLogerUser = NLogerUser.TrimStart("-"c) ' a leading "/" only doubled the "\": that account was saved without it
+        Dim NLoginUser As String = AES_Encrypt(_User, _User).Replace("/", "-") ' a "/" of the Base64 text is no folder
+        If Not System.IO.File.Exists(NLoginDirectory & NLoginUser & ".xml") And System.IO.File.Exists(NLoginDirectory & NLoginUser.TrimStart("-"c) & ".xml") Then NLoginUser = NLoginUser.TrimStart("-"c) ' a leading "/" only doubled the "\": that account was saved without it
 
-        If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLogerUser & ".xml") = True Then
+        If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLoginUser & ".xml") = True Then
             Dim Cpassword As String = ""
             Dim ele As String = ""
-            Dim vrt1 As New XmlTextReader(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLogerUser & ".xml")
+            Dim vrt1 As New XmlTextReader(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLoginUser & ".xml")
             vrt1.XmlResolver = Nothing
 
             While (vrt1.Read())
@@ -223,24 +223,21 @@ Public Class LoginForm1
     Public Function AES_Encrypt(ByVal input As String, ByVal pass As String) As String
         Dim AES As New RijndaelManaged
         Dim Hash_AES As New MD5CryptoServiceProvider
-        Dim encrypted As String = ""
         Dim hash(31) As Byte
         Dim temp As Byte() = Hash_AES.ComputeHash(ASCIIEncoding.ASCII.GetBytes(pass))
         Array.Copy(temp, 0, hash, 0, 16)
         Array.Copy(temp, 0, hash, 15, 16)
         AES.Key = hash
         AES.Mode = CipherMode.ECB
-        Dim DESEncrypter As ICryptoTransform = AES.CreateEncryptor
+        Dim AESEncrypter As ICryptoTransform = AES.CreateEncryptor
         Dim Buffer As Byte() = ASCIIEncoding.ASCII.GetBytes(input)
-        encrypted = Convert.ToBase64String(DESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
-        Return encrypted
+        Return Convert.ToBase64String(AESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
     End Function
 
     ' Decrypt text with a key derived from the pass phrase
     Public Function AES_Decrypt(ByVal input As String, ByVal pass As String) As String
         Dim AES As New RijndaelManaged
         Dim Hash_AES As New MD5CryptoServiceProvider
-        Dim decrypted As String = ""
         Try
             Dim hash(31) As Byte
             Dim temp As Byte() = Hash_AES.ComputeHash(ASCIIEncoding.ASCII.GetBytes(pass))
@@ -248,10 +245,9 @@ Public Class LoginForm1
             Array.Copy(temp, 0, hash, 15, 16)
             AES.Key = hash
             AES.Mode = CipherMode.ECB
-            Dim DESDecrypter As ICryptoTransform = AES.CreateDecryptor
+            Dim AESDecrypter As ICryptoTransform = AES.CreateDecryptor
             Dim Buffer As Byte() = Convert.FromBase64String(input)
-            decrypted = ASCIIEncoding.ASCII.GetString(DESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
-            Return decrypted
+            Return ASCIIEncoding.ASCII.GetString(AESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
         Catch
             MsgBox("   An error occurred while accessing your crudentials, please try again. ", MsgBoxStyle.Critical, "Decrypt Text...")
             Me.UsernameTextBox.Text = ""
