@@ -264,9 +264,9 @@ Partial Public Class Form5
         End If
     End Sub
 
-    'ToolStripButton9_ValueDown_MouseUp will stop decreasing the volume once released
+    'ToolStripButton9_VolumeDown_MouseUp will stop decreasing the volume once released
     '(it would take long time to decrease the volume using the click each time, so use the code below)
-    Private Sub ToolStripButton9_ValueDown_MouseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton9.MouseUp
+    Private Sub ToolStripButton9_VolumeDown_MouseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton9.MouseUp
         buttUp = 1
 
         ' As with volume up, both counters share the last level reached.
@@ -276,8 +276,8 @@ Partial Public Class Form5
         Application.DoEvents()
     End Sub
 
-    'ToolStripButton9_ValueDown_MouseDown will decrease the volume step by step after you click the button (holding the pressed button):
-    Private Sub ToolStripButton9_ValueDown_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton9.MouseDown
+    'ToolStripButton9_VolumeDown_MouseDown will decrease the volume step by step after you click the button (holding the pressed button):
+    Private Sub ToolStripButton9_VolumeDown_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton9.MouseDown
         buttUp = 0
 
         If valueDown2 > 0 Then
