@@ -58,7 +58,7 @@ Partial Public Class Dialog1
     ''' days, column 4 the start times and column 5 the durations, with list entries separated by
     ''' backslashes.
     ''' </summary>
-    Private Sub iksmada()
+    Private Sub _LoadStudentDays()
         Dim u As String
         Dim a As String
         Dim intx As Integer

@@ -234,7 +234,7 @@ Partial Public Class Dialog1
             toolTip1.SetToolTip(Me.Label11, "View Time Picker")
             toolTip1.SetToolTip(Me.Label12, "View Time Picker")
             toolTip1.SetToolTip(Me.Label13, "View Time Picker")
-            iksmada()
+            _LoadStudentDays()
         End If
 
     End Sub
