@@ -1121,7 +1121,7 @@ Partial Public Class Dialog1
             Else
                 'resets previews 
 
-                _RadioButton_TextBox_Sellect()
+                _RadioButton_TextBox_Select()
 
             End If 'resets end
 
@@ -1165,7 +1165,7 @@ Partial Public Class Dialog1
     ''' <summary>
     ''' Resets the previews: each day's radio buttons follow the length typed in its box again.
     ''' </summary>
-    Private Sub _RadioButton_TextBox_Sellect()
+    Private Sub _RadioButton_TextBox_Select()
         Dim boxes() As TextBox = {TextBox12, TextBox13, TextBox14, TextBox15, TextBox16, TextBox17, TextBox18}
         Dim radios() As RadioButton = {RadioButton1, RadioButton2, RadioButton3, RadioButton4, RadioButton5, RadioButton6, RadioButton7, _
             RadioButton8, RadioButton9, RadioButton10, RadioButton11, RadioButton12, RadioButton13, RadioButton14, RadioButton15, _
