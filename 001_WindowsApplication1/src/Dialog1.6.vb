@@ -4,7 +4,7 @@ Partial Public Class Dialog1
     Inherits System.Windows.Forms.Form
 
     Dim ds As DataSet
-    Public canselgraph As Boolean
+    Public cancelgraph As Boolean
 
     Private Sub Button40_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button40.Click
 
@@ -160,7 +160,7 @@ Partial Public Class Dialog1
 
         ' The flag is set before closing, so code that reads it after the dialog closes can tell
         ' the cancel path ran. It is set even when the student reload failed.
-        canselgraph = True
+        cancelgraph = True
         Me.Close()
 
 
