@@ -156,13 +156,13 @@ Partial Public Class Dialog1
             ' The stored year is ignored and the birthday is placed in the current year. Part 0 of
             ' the date is the month and part 1 the day, so "3/14/..." becomes March 14 of this
             ' year.
-            Dim thismonth As Integer = Date.Now.Year
-            Dim thisyear As Integer
+            Dim thisyear As Integer = Date.Now.Year
+            Dim thismonth As Integer
             Dim thisday As Integer
-            thisyear = CInt(set2.GetValue(0))
+            thismonth = CInt(set2.GetValue(0))
             thisday = CInt(set2.GetValue(1))
             ' A February 29 birthday falls on February 28 in a non-leap year.
-            BirthDayItem.Date = New Date(thismonth, thisyear, Math.Min(thisday, Date.DaysInMonth(thismonth, thisyear)))
+            BirthDayItem.Date = New Date(thisyear, thismonth, Math.Min(thisday, Date.DaysInMonth(thisyear, thismonth)))
 
             Dim checkforsame As Boolean = False
 
