@@ -12,7 +12,6 @@ Partial Public Class Dialog1
     Public dateover, datelocked As Date
     Dim breakSW As New Stopwatch
     Dim t As Threading.Thread
-    Dim sumofnames1 As String
   
     Private Sub MonthCalendar2_DateDeSel(ByVal sender As Object, ByVal e As Pabo.Calendar.DaySelectedEventArgs) Handles MonthCalendar2.DayDeselected
         ' Clearing datelocked and daysel lets hovering update the main window again.
@@ -172,16 +171,15 @@ Partial Public Class Dialog1
                 ' text with its own line first.
                 If gorf.Date = BirthDayItem.Date AndAlso gorf.Tag.ToString.Contains(birthmonth & " " & birthname) = False Then
 
-                    sumofnames1 = CStr(CStr((((birthmonth & " ") & birthname) & vbNewLine) & "& ") & gorf.Tag)
                     BirthDayItem.Text = "BR.."
-                    BirthDayItem.Tag = sumofnames1
+                    BirthDayItem.Tag = CStr(birthmonth & " " & birthname & vbNewLine & "& " & gorf.Tag)
                     checkforsame = True
                 Else : End If
 
             Next
             If checkforsame = True Then
                 checkforsame = False
-            Else : BirthDayItem.Text = "BR.." : BirthDayItem.Tag = CStr(birthmonth & " " & birthname & vbNewLine & "Celebrating Birthday !!!" & vbNewLine)
+            Else : BirthDayItem.Text = "BR.." : BirthDayItem.Tag = birthmonth & " " & birthname & vbNewLine & "Celebrating Birthday !!!" & vbNewLine
             End If
 
             BirthDayItem.BackColor1 = System.Drawing.Color.CornflowerBlue
@@ -221,7 +219,7 @@ Partial Public Class Dialog1
             PinNoteItem.BackColor1 = System.Drawing.Color.YellowGreen
             PinNoteItem.BackColor2 = System.Drawing.Color.LightGreen
             PinNoteItem.Text = "PN.."
-            PinNoteItem.Tag = CStr(pinmonth & "  " & vbNewLine)
+            PinNoteItem.Tag = pinmonth & "  " & vbNewLine
             PinNoteItem.GradientMode = CType(2, Pabo.Calendar.mcGradientMode)
             Dim checkforsame As Boolean = False
             
@@ -264,7 +262,7 @@ Partial Public Class Dialog1
             EventItem.BackColor2 = System.Drawing.Color.Yellow
             EventItem.Text = "EV.."
             ' eventmonth and eventname1 are joined with no separator.
-            EventItem.Tag = CStr(eventmonth & eventname1 & " " & dateString)
+            EventItem.Tag = eventmonth & eventname1 & " " & dateString
 
             EventItem.GradientMode = CType(2, Pabo.Calendar.mcGradientMode)
             Dim checkforsame As Boolean = False
@@ -292,14 +290,14 @@ Partial Public Class Dialog1
         For Each MDI1 As Pabo.Calendar.DateItem In MonthCalendar2.Dates
 
             For j As Integer = 0 To Form1._BD_EVdates.Count - 1
-                If MDI1.Date = CType(Form1._BD_EVdates(j), Date) Then
+                If MDI1.Date = Form1._BD_EVdates(j) Then
                     MDI1.Date = MDI1.Date
                     MDI1.Text = ""
                     MDI1.BackgroundImage = My.Resources.B_E_Entry_Image
                 Else : End If
             Next
             For j As Integer = 0 To Form1._BD_PNdates.Count - 1
-                If MDI1.Date = CType(Form1._BD_PNdates(j), Date) Then
+                If MDI1.Date = Form1._BD_PNdates(j) Then
                     MDI1.Date = MDI1.Date
                     MDI1.Text = ""
                     MDI1.BackgroundImage = My.Resources.B_PN_Entry_image
@@ -307,14 +305,14 @@ Partial Public Class Dialog1
             Next
 
             For j As Integer = 0 To Form1._EV_PNdates.Count - 1
-                If MDI1.Date = CType(Form1._EV_PNdates(j), Date) Then
+                If MDI1.Date = Form1._EV_PNdates(j) Then
                     MDI1.Date = MDI1.Date
                     MDI1.Text = ""
                     MDI1.BackgroundImage = My.Resources.PN_E_Entry_image
                 Else : End If
             Next
             For j As Integer = 0 To Form1._BD_EV_PNdates.Count - 1
-                If MDI1.Date = CType(Form1._BD_EV_PNdates(j), Date) Then
+                If MDI1.Date = Form1._BD_EV_PNdates(j) Then
                     MDI1.Date = MDI1.Date
                     MDI1.Text = ""
                     MDI1.BackgroundImage = My.Resources.MultiEntry_image

@@ -254,19 +254,19 @@ Partial Public Class Dialog1
             ' non-matching item runs the Add setup, and with no date items at all that setup never
             ' runs.
             For Each dateitem0 In MonthCalendar2.Dates
-                If CDate(dateitem0.Date) = CDate(e.Date) AndAlso dateitem0.Text.Contains("PN") Then
+                If dateitem0.Date = e.Date AndAlso dateitem0.Text.Contains("PN") Then
                     MsgBox("      PinNote already exists for selected date. Use the {Edit PinNote} check box to append the text or remove its content...", MsgBoxStyle.OkOnly, "Create PinNote...")
                     SplashScreen1.Label8.ForeColor = Color.DimGray
                     SplashScreen1.Label8.Text = DateTime.Now.Date : Exit For
-                ElseIf CDate(dateitem0.Date) = CDate(e.Date) AndAlso dateitem0.Text.Contains("2") Then
+                ElseIf dateitem0.Date = e.Date AndAlso dateitem0.Text.Contains("2") Then
                     MsgBox("      PinNote already exists for selected date. Use the {Edit PinNote} check box to append the text or remove its content...", MsgBoxStyle.OkOnly, "Create PinNote...")
                     SplashScreen1.Label8.ForeColor = Color.DimGray
                     SplashScreen1.Label8.Text = DateTime.Now.Date : Exit For
-                ElseIf CDate(dateitem0.Date) = CDate(e.Date) AndAlso dateitem0.Text.Contains("3") Then
+                ElseIf dateitem0.Date = e.Date AndAlso dateitem0.Text.Contains("3") Then
                     MsgBox("      PinNote already exists for selected date. Use the {Edit PinNote} check box to append the text or remove its content...", MsgBoxStyle.OkOnly, "Create PinNote...")
                     SplashScreen1.Label8.ForeColor = Color.DimGray
                     SplashScreen1.Label8.Text = DateTime.Now.Date : Exit For
-                ElseIf CDate(dateitem0.Date) = CDate(e.Date) AndAlso dateitem0.Text.Contains("4") Then
+                ElseIf dateitem0.Date = e.Date AndAlso dateitem0.Text.Contains("4") Then
                     MsgBox("      PinNote already exists for selected date. Use the {Edit PinNote} check box to append the text or remove its content...", MsgBoxStyle.OkOnly, "Create PinNote...")
                     SplashScreen1.Label8.ForeColor = Color.DimGray
                     SplashScreen1.Label8.Text = DateTime.Now.Date : Exit For
