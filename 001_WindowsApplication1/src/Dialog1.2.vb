@@ -184,7 +184,7 @@ Partial Public Class Dialog1
 
             BirthDayItem.BackColor1 = System.Drawing.Color.CornflowerBlue
             BirthDayItem.BackColor2 = System.Drawing.Color.LightBlue
-            BirthDayItem.GradientMode = CType(2, Pabo.Calendar.mcGradientMode)
+            BirthDayItem.GradientMode = Pabo.Calendar.mcGradientMode.Vertical
             ' Birthday items are added even when another item already has the same date, so one
             ' day can hold several DateItems.
             MonthCalendar2.Dates.Add(BirthDayItem)
@@ -220,7 +220,7 @@ Partial Public Class Dialog1
             PinNoteItem.BackColor2 = System.Drawing.Color.LightGreen
             PinNoteItem.Text = "PN.."
             PinNoteItem.Tag = pinmonth & "  " & vbNewLine
-            PinNoteItem.GradientMode = CType(2, Pabo.Calendar.mcGradientMode)
+            PinNoteItem.GradientMode = Pabo.Calendar.mcGradientMode.Vertical
             Dim checkforsame As Boolean = False
             
             ' A pin note on a used date is appended to every item already on that date. It is
@@ -264,7 +264,7 @@ Partial Public Class Dialog1
             ' eventmonth and eventname1 are joined with no separator.
             EventItem.Tag = eventmonth & eventname1 & " " & dateString
 
-            EventItem.GradientMode = CType(2, Pabo.Calendar.mcGradientMode)
+            EventItem.GradientMode = Pabo.Calendar.mcGradientMode.Vertical
             Dim checkforsame As Boolean = False
 
             For Each date1 As Pabo.Calendar.DateItem In MonthCalendar2.Dates

@@ -96,14 +96,13 @@ Partial Public Class Dialog1
         RadioButton21.Checked = False
         TextBox18.Text = ""
 
-        ' A CheckState of 0 is Unchecked.
-        CheckBox8.CheckState = 0
-        CheckBox9.CheckState = 0
-        CheckBox10.CheckState = 0
-        CheckBox11.CheckState = 0
-        CheckBox12.CheckState = 0
-        CheckBox13.CheckState = 0
-        CheckBox14.CheckState = 0
+        CheckBox8.CheckState = CheckState.Unchecked
+        CheckBox9.CheckState = CheckState.Unchecked
+        CheckBox10.CheckState = CheckState.Unchecked
+        CheckBox11.CheckState = CheckState.Unchecked
+        CheckBox12.CheckState = CheckState.Unchecked
+        CheckBox13.CheckState = CheckState.Unchecked
+        CheckBox14.CheckState = CheckState.Unchecked
 
         TextBox1.Text = ""
         TextBox6.Text = ""
