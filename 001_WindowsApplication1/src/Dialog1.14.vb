@@ -47,13 +47,13 @@ Partial Public Class Dialog1
     ''' Tuesday 6/13, Wednesday 7/14, Thursday 8/15, Friday 9/16, Saturday 10/17, Sunday 11/18.
     ''' </summary>
     Private Sub _TextBoxTimeEnter()
-        Dim angle As Double
+        Dim duration As Double
         Dim start As Integer
         Dim newrec2 As Array
         Dim newrec3 As String
         Dim newrec4 As String
         Dim Hour As Integer
-        Dim PM_add4 As Integer
+        Dim quarter As Integer
         Dim Start_minutes As Integer
         Dim minutes As Integer
         'Monday
@@ -62,7 +62,7 @@ Partial Public Class Dialog1
             ' Val reads only the leading digits, so "9:30 AM" gives 9. Empty or non-numeric text
             ' gives 0, and a duration of 0 leads to the end slot equalling the start slot.
             start = Val(TextBox1.Text)
-            angle = Val(TextBox12.Text)
+            duration = Val(TextBox12.Text)
             ' An empty start box changes neither the start slot nor split_inx, so both keep their
             ' values from the previous call.
             If TextBox1.Text = "" Then
@@ -85,17 +85,17 @@ Partial Public Class Dialog1
                 ' Buckets the minutes into the quarter within the hour: 0-14 gives 0, 15-29 gives
                 ' 1, 30-44 gives 2, 45-59 gives 3.
                 If Start_minutes < 15 Then
-                    PM_add4 = 0
+                    quarter = 0
                 ElseIf Start_minutes < 30 AndAlso Start_minutes >= 15 Then
-                    PM_add4 = 1
+                    quarter = 1
                 ElseIf Start_minutes < 45 AndAlso Start_minutes >= 30 Then
-                    PM_add4 = 2
+                    quarter = 2
                 ElseIf Start_minutes < 60 AndAlso Start_minutes >= 45 Then
-                    PM_add4 = 3
+                    quarter = 3
                 End If
                 ' Example: "9:30 AM" gives 9 * 4 = 36, plus 2 for the third quarter, which is slot
                 ' 38.
-                _TBoxSel_indx = start + PM_add4
+                _TBoxSel_indx = start + quarter
             ElseIf TextBox1.Text = "" Then
             ElseIf TextBox1.Text.ToString.Contains("PM") Then
                 start = Val(TextBox1.Text)
@@ -115,15 +115,15 @@ Partial Public Class Dialog1
                 Start_minutes = Val(newrec3)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
-                    PM_add4 = 0
+                    quarter = 0
                 ElseIf Start_minutes < 30 AndAlso Start_minutes >= 15 Then
-                    PM_add4 = 1
+                    quarter = 1
                 ElseIf Start_minutes < 45 AndAlso Start_minutes >= 30 Then
-                    PM_add4 = 2
+                    quarter = 2
                 ElseIf Start_minutes < 60 AndAlso Start_minutes >= 45 Then
-                    PM_add4 = 3
+                    quarter = 3
                 End If
-                _TBoxSel_indx = start + PM_add4
+                _TBoxSel_indx = start + quarter
 
             Else
             End If
@@ -134,7 +134,7 @@ Partial Public Class Dialog1
             ' Repeats the Monday steps on TextBox6 and TextBox13. A change to the slot rules has
             ' to be made in all seven day branches.
             start = Val(TextBox6.Text)
-            angle = Val(TextBox13.Text)
+            duration = Val(TextBox13.Text)
             If TextBox6.Text = "" Then
             ElseIf TextBox6.Text.ToString.Contains("AM") Then
                 start = Val(TextBox6.Text)
@@ -151,15 +151,15 @@ Partial Public Class Dialog1
                 Start_minutes = Val(newrec3)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
-                    PM_add4 = 0
+                    quarter = 0
                 ElseIf Start_minutes < 30 AndAlso Start_minutes >= 15 Then
-                    PM_add4 = 1
+                    quarter = 1
                 ElseIf Start_minutes < 45 AndAlso Start_minutes >= 30 Then
-                    PM_add4 = 2
+                    quarter = 2
                 ElseIf Start_minutes < 60 AndAlso Start_minutes >= 45 Then
-                    PM_add4 = 3
+                    quarter = 3
                 End If
-                _TBoxSel_indx = start + PM_add4
+                _TBoxSel_indx = start + quarter
 
             ElseIf TextBox6.Text = "" Then
             ElseIf TextBox6.Text.ToString.Contains("PM") Then
@@ -177,15 +177,15 @@ Partial Public Class Dialog1
                 Start_minutes = Val(newrec3)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
-                    PM_add4 = 0
+                    quarter = 0
                 ElseIf Start_minutes < 30 AndAlso Start_minutes >= 15 Then
-                    PM_add4 = 1
+                    quarter = 1
                 ElseIf Start_minutes < 45 AndAlso Start_minutes >= 30 Then
-                    PM_add4 = 2
+                    quarter = 2
                 ElseIf Start_minutes < 60 AndAlso Start_minutes >= 45 Then
-                    PM_add4 = 3
+                    quarter = 3
                 End If
-                _TBoxSel_indx = start + PM_add4
+                _TBoxSel_indx = start + quarter
 
             Else
             End If
@@ -193,7 +193,7 @@ Partial Public Class Dialog1
             'Wednesday
         ElseIf TextBox19.Text = "Wednesday" Then
             start = Val(TextBox7.Text)
-            angle = Val(TextBox14.Text)
+            duration = Val(TextBox14.Text)
 
             If TextBox7.Text = "" Then
             ElseIf TextBox7.Text.ToString.Contains("AM") Then
@@ -211,15 +211,15 @@ Partial Public Class Dialog1
                 Start_minutes = Val(newrec3)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
-                    PM_add4 = 0
+                    quarter = 0
                 ElseIf Start_minutes < 30 AndAlso Start_minutes >= 15 Then
-                    PM_add4 = 1
+                    quarter = 1
                 ElseIf Start_minutes < 45 AndAlso Start_minutes >= 30 Then
-                    PM_add4 = 2
+                    quarter = 2
                 ElseIf Start_minutes < 60 AndAlso Start_minutes >= 45 Then
-                    PM_add4 = 3
+                    quarter = 3
                 End If
-                _TBoxSel_indx = start + PM_add4
+                _TBoxSel_indx = start + quarter
 
             ElseIf TextBox7.Text = "" Then
             ElseIf TextBox7.Text.ToString.Contains("PM") Then
@@ -237,15 +237,15 @@ Partial Public Class Dialog1
                 Start_minutes = Val(newrec3)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
-                    PM_add4 = 0
+                    quarter = 0
                 ElseIf Start_minutes < 30 AndAlso Start_minutes >= 15 Then
-                    PM_add4 = 1
+                    quarter = 1
                 ElseIf Start_minutes < 45 AndAlso Start_minutes >= 30 Then
-                    PM_add4 = 2
+                    quarter = 2
                 ElseIf Start_minutes < 60 AndAlso Start_minutes >= 45 Then
-                    PM_add4 = 3
+                    quarter = 3
                 End If
-                _TBoxSel_indx = start + PM_add4
+                _TBoxSel_indx = start + quarter
 
             Else
             End If
@@ -253,7 +253,7 @@ Partial Public Class Dialog1
             'Thursday
         ElseIf TextBox19.Text = "Thursday" Then
             start = Val(TextBox8.Text)
-            angle = Val(TextBox15.Text)
+            duration = Val(TextBox15.Text)
 
             If TextBox8.Text = "" Then
             ElseIf TextBox8.Text.ToString.Contains("AM") Then
@@ -271,15 +271,15 @@ Partial Public Class Dialog1
                 Start_minutes = Val(newrec3)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
-                    PM_add4 = 0
+                    quarter = 0
                 ElseIf Start_minutes < 30 AndAlso Start_minutes >= 15 Then
-                    PM_add4 = 1
+                    quarter = 1
                 ElseIf Start_minutes < 45 AndAlso Start_minutes >= 30 Then
-                    PM_add4 = 2
+                    quarter = 2
                 ElseIf Start_minutes < 60 AndAlso Start_minutes >= 45 Then
-                    PM_add4 = 3
+                    quarter = 3
                 End If
-                _TBoxSel_indx = start + PM_add4
+                _TBoxSel_indx = start + quarter
             ElseIf TextBox8.Text = "" Then
             ElseIf TextBox8.Text.ToString.Contains("PM") Then
                 start = Val(TextBox8.Text)
@@ -296,15 +296,15 @@ Partial Public Class Dialog1
                 Start_minutes = Val(newrec3)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
-                    PM_add4 = 0
+                    quarter = 0
                 ElseIf Start_minutes < 30 AndAlso Start_minutes >= 15 Then
-                    PM_add4 = 1
+                    quarter = 1
                 ElseIf Start_minutes < 45 AndAlso Start_minutes >= 30 Then
-                    PM_add4 = 2
+                    quarter = 2
                 ElseIf Start_minutes < 60 AndAlso Start_minutes >= 45 Then
-                    PM_add4 = 3
+                    quarter = 3
                 End If
-                _TBoxSel_indx = start + PM_add4
+                _TBoxSel_indx = start + quarter
 
             Else
             End If
@@ -312,7 +312,7 @@ Partial Public Class Dialog1
             'Friday
         ElseIf TextBox19.Text = "Friday" Then
             start = Val(TextBox9.Text)
-            angle = Val(TextBox16.Text)
+            duration = Val(TextBox16.Text)
 
             If TextBox9.Text = "" Then
             ElseIf TextBox9.Text.ToString.Contains("AM") Then
@@ -330,15 +330,15 @@ Partial Public Class Dialog1
                 Start_minutes = Val(newrec3)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
-                    PM_add4 = 0
+                    quarter = 0
                 ElseIf Start_minutes < 30 AndAlso Start_minutes >= 15 Then
-                    PM_add4 = 1
+                    quarter = 1
                 ElseIf Start_minutes < 45 AndAlso Start_minutes >= 30 Then
-                    PM_add4 = 2
+                    quarter = 2
                 ElseIf Start_minutes < 60 AndAlso Start_minutes >= 45 Then
-                    PM_add4 = 3
+                    quarter = 3
                 End If
-                _TBoxSel_indx = start + PM_add4
+                _TBoxSel_indx = start + quarter
             ElseIf TextBox9.Text = "" Then
             ElseIf TextBox9.Text.ToString.Contains("PM") Then
 
@@ -357,16 +357,16 @@ Partial Public Class Dialog1
                 Start_minutes = Val(newrec3)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
-                    PM_add4 = 0
+                    quarter = 0
                 ElseIf Start_minutes < 30 AndAlso Start_minutes >= 15 Then
-                    PM_add4 = 1
+                    quarter = 1
                 ElseIf Start_minutes < 45 AndAlso Start_minutes >= 30 Then
-                    PM_add4 = 2
+                    quarter = 2
                 ElseIf Start_minutes < 60 AndAlso Start_minutes >= 45 Then
-                    PM_add4 = 3
+                    quarter = 3
                 End If
 
-                _TBoxSel_indx = start + PM_add4
+                _TBoxSel_indx = start + quarter
 
             Else
             End If
@@ -374,7 +374,7 @@ Partial Public Class Dialog1
             'Saturday
         ElseIf TextBox19.Text = "Saturday" Then
             start = Val(TextBox10.Text)
-            angle = Val(TextBox17.Text)
+            duration = Val(TextBox17.Text)
 
             If TextBox10.Text = "" Then
             ElseIf TextBox10.Text.ToString.Contains("AM") Then
@@ -392,15 +392,15 @@ Partial Public Class Dialog1
                 Start_minutes = Val(newrec3)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
-                    PM_add4 = 0
+                    quarter = 0
                 ElseIf Start_minutes < 30 AndAlso Start_minutes >= 15 Then
-                    PM_add4 = 1
+                    quarter = 1
                 ElseIf Start_minutes < 45 AndAlso Start_minutes >= 30 Then
-                    PM_add4 = 2
+                    quarter = 2
                 ElseIf Start_minutes < 60 AndAlso Start_minutes >= 45 Then
-                    PM_add4 = 3
+                    quarter = 3
                 End If
-                _TBoxSel_indx = start + PM_add4
+                _TBoxSel_indx = start + quarter
 
             ElseIf TextBox10.Text = "" Then
             ElseIf TextBox10.Text.ToString.Contains("PM") Then
@@ -417,22 +417,22 @@ Partial Public Class Dialog1
                 Start_minutes = Val(newrec3)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
-                    PM_add4 = 0
+                    quarter = 0
                 ElseIf Start_minutes < 30 AndAlso Start_minutes >= 15 Then
-                    PM_add4 = 1
+                    quarter = 1
                 ElseIf Start_minutes < 45 AndAlso Start_minutes >= 30 Then
-                    PM_add4 = 2
+                    quarter = 2
                 ElseIf Start_minutes < 60 AndAlso Start_minutes >= 45 Then
-                    PM_add4 = 3
+                    quarter = 3
                 End If
-                _TBoxSel_indx = start + PM_add4
+                _TBoxSel_indx = start + quarter
             Else
             End If
 
             'Sunday
         ElseIf TextBox19.Text = "Sunday" Then
             start = Val(TextBox11.Text)
-            angle = Val(TextBox18.Text)
+            duration = Val(TextBox18.Text)
 
             If TextBox11.Text = "" Then
             ElseIf TextBox11.Text.ToString.Contains("AM") Then
@@ -450,15 +450,15 @@ Partial Public Class Dialog1
                 Start_minutes = Val(newrec3)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
-                    PM_add4 = 0
+                    quarter = 0
                 ElseIf Start_minutes < 30 AndAlso Start_minutes >= 15 Then
-                    PM_add4 = 1
+                    quarter = 1
                 ElseIf Start_minutes < 45 AndAlso Start_minutes >= 30 Then
-                    PM_add4 = 2
+                    quarter = 2
                 ElseIf Start_minutes < 60 AndAlso Start_minutes >= 45 Then
-                    PM_add4 = 3
+                    quarter = 3
                 End If
-                _TBoxSel_indx = start + PM_add4
+                _TBoxSel_indx = start + quarter
             ElseIf TextBox11.Text = "" Then
             ElseIf TextBox11.Text.ToString.Contains("PM") Then
                 start = Val(TextBox11.Text)
@@ -475,15 +475,15 @@ Partial Public Class Dialog1
                 Start_minutes = Val(newrec3)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
-                    PM_add4 = 0
+                    quarter = 0
                 ElseIf Start_minutes < 30 AndAlso Start_minutes >= 15 Then
-                    PM_add4 = 1
+                    quarter = 1
                 ElseIf Start_minutes < 45 AndAlso Start_minutes >= 30 Then
-                    PM_add4 = 2
+                    quarter = 2
                 ElseIf Start_minutes < 60 AndAlso Start_minutes >= 45 Then
-                    PM_add4 = 3
+                    quarter = 3
                 End If
-                _TBoxSel_indx = start + PM_add4
+                _TBoxSel_indx = start + quarter
             Else
             End If
         Else
@@ -494,7 +494,7 @@ Partial Public Class Dialog1
 
         minutes = 0
         ' Nothing for a Double is 0, so a zero or empty duration takes the Else branch.
-        If Not angle = Nothing Then
+        If Not duration = Nothing Then
             ' Minutes already spent inside the starting quarter. Example: split_inx 40 gives 40 -
             ' 30 = 10.
             If split_inx < 15 Then
@@ -510,8 +510,8 @@ Partial Public Class Dialog1
             Dim remainder1 As Integer
             ' Counts whole quarters from the start of the first slot to the end time. Example: 10
             ' minutes into the quarter plus a 30-minute duration gives 40 \ 15 = 2.
-            quotient = Fix((angle + minutes) \ 15)
-            remainder1 = angle + minutes - quotient * 15
+            quotient = Fix((duration + minutes) \ 15)
+            remainder1 = duration + minutes - quotient * 15
             ' An end time exactly on a quarter boundary does not occupy the slot that begins
             ' there, so the last slot is one earlier. Example: start slot 38 at 9:30 AM with 45
             ' minutes gives quotient 3 and remainder 0, so the end slot is 38 + 3 - 1 = 40. At
