@@ -17,9 +17,9 @@ Partial Public Class Dialog1
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
         'Next
-        Dim monday() As String = {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday", "Sunday"}
+        Dim dayNames() As String = {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday", "Sunday"}
         For i As Integer = 0 To 6
-            If monday(i) = TextBox19.Text Then
+            If dayNames(i) = TextBox19.Text Then
                 prevnext = i
                 Exit For
             Else
@@ -31,7 +31,7 @@ Partial Public Class Dialog1
         prevnext = prevnext + 1
         ' Wraps Sunday forward to Monday: 6 + 1 = 7 becomes 0.
         If prevnext = 7 Then prevnext = 0
-        TextBox19.Text = monday(prevnext)
+        TextBox19.Text = dayNames(prevnext)
 
         ' Each day index has its own controls: 0 CheckBox14/TextBox1/GroupBox1, 1
         ' CheckBox13/TextBox6/GroupBox2, 2 CheckBox12/TextBox7/GroupBox3, 3
@@ -53,12 +53,12 @@ Partial Public Class Dialog1
                 CheckBox8.CheckState = CheckState.Unchecked
                 TextBox11.Visible = False
                 GroupBox7.Visible = False
-                TextBox19.Text = monday(prevnext)
+                TextBox19.Text = dayNames(prevnext)
                 DataGridView1.DataSource = graph0
                 DataGridView1.DataMember = "Student"
             Else
                 If Not TextBox11.Text = "" Then
-                    TextBox19.Text = monday(prevnext)
+                    TextBox19.Text = dayNames(prevnext)
                 End If
             End If
         End If
@@ -76,12 +76,12 @@ Partial Public Class Dialog1
                 CheckBox14.CheckState = CheckState.Unchecked
                 TextBox1.Visible = False
                 GroupBox1.Visible = False
-                TextBox19.Text = monday(prevnext)
+                TextBox19.Text = dayNames(prevnext)
                 DataGridView1.DataSource = graph1
                 DataGridView1.DataMember = "Student"
             Else
                 If Not TextBox1.Text = "" Then
-                    TextBox19.Text = monday(prevnext)
+                    TextBox19.Text = dayNames(prevnext)
                 End If
             End If
         End If
@@ -99,12 +99,12 @@ Partial Public Class Dialog1
                 CheckBox13.CheckState = CheckState.Unchecked
                 TextBox6.Visible = False
                 GroupBox2.Visible = False
-                TextBox19.Text = monday(prevnext)
+                TextBox19.Text = dayNames(prevnext)
                 DataGridView1.DataSource = graph2
                 DataGridView1.DataMember = "Student"
             Else
                 If Not TextBox6.Text = "" Then
-                    TextBox19.Text = monday(prevnext)
+                    TextBox19.Text = dayNames(prevnext)
                 End If
             End If
         End If
@@ -122,12 +122,12 @@ Partial Public Class Dialog1
                 CheckBox12.CheckState = CheckState.Unchecked
                 TextBox7.Visible = False
                 GroupBox3.Visible = False
-                TextBox19.Text = monday(prevnext)
+                TextBox19.Text = dayNames(prevnext)
                 DataGridView1.DataSource = graph3
                 DataGridView1.DataMember = "Student"
             Else
                 If Not TextBox7.Text = "" Then
-                    TextBox19.Text = monday(prevnext)
+                    TextBox19.Text = dayNames(prevnext)
                 End If
             End If
         End If
@@ -145,12 +145,12 @@ Partial Public Class Dialog1
                 CheckBox11.CheckState = CheckState.Unchecked
                 TextBox8.Visible = False
                 GroupBox4.Visible = False
-                TextBox19.Text = monday(prevnext)
+                TextBox19.Text = dayNames(prevnext)
                 DataGridView1.DataSource = graph4
                 DataGridView1.DataMember = "Student"
             Else
                 If Not TextBox8.Text = "" Then
-                    TextBox19.Text = monday(prevnext)
+                    TextBox19.Text = dayNames(prevnext)
                 End If
             End If
         End If
@@ -168,12 +168,12 @@ Partial Public Class Dialog1
                 CheckBox10.CheckState = CheckState.Unchecked
                 TextBox9.Visible = False
                 GroupBox5.Visible = False
-                TextBox19.Text = monday(prevnext)
+                TextBox19.Text = dayNames(prevnext)
                 DataGridView1.DataSource = graph5
                 DataGridView1.DataMember = "Student"
             Else
                 If Not TextBox9.Text = "" Then
-                    TextBox19.Text = monday(prevnext)
+                    TextBox19.Text = dayNames(prevnext)
                 End If
             End If
         End If
@@ -191,12 +191,12 @@ Partial Public Class Dialog1
                 CheckBox9.CheckState = CheckState.Unchecked
                 TextBox10.Visible = False
                 GroupBox6.Visible = False
-                TextBox19.Text = monday(prevnext)
+                TextBox19.Text = dayNames(prevnext)
                 DataGridView1.DataSource = graph6
                 DataGridView1.DataMember = "Student"
             Else
                 If Not TextBox10.Text = "" Then
-                    TextBox19.Text = monday(prevnext)
+                    TextBox19.Text = dayNames(prevnext)
                 End If
             End If
         End If
@@ -284,12 +284,12 @@ Partial Public Class Dialog1
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
         'Previous
-        Dim monday() As String = {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday", "Sunday"}
+        Dim dayNames() As String = {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday", "Sunday"}
         For i As Integer = 0 To 6
             ' With no Else here, text that matches no day leaves prevnext at its value from the
             ' last click (0 before any click). Previous then steps back from that, so from 0 it
             ' wraps to Sunday.
-            If monday(i) = TextBox19.Text Then
+            If dayNames(i) = TextBox19.Text Then
                 prevnext = i
                 Exit For
             End If
@@ -297,7 +297,7 @@ Partial Public Class Dialog1
         prevnext = prevnext - 1
         ' Wraps Monday back to Sunday: 0 - 1 = -1 becomes 6.
         If prevnext = -1 Then prevnext = 6
-        TextBox19.Text = monday(prevnext)
+        TextBox19.Text = dayNames(prevnext)
 
         If prevnext = 0 Then
             DataGridView1.DataSource = graph0
@@ -315,12 +315,12 @@ Partial Public Class Dialog1
                 CheckBox13.CheckState = CheckState.Unchecked
                 TextBox6.Visible = False
                 GroupBox2.Visible = False
-                TextBox19.Text = monday(prevnext)
+                TextBox19.Text = dayNames(prevnext)
                 DataGridView1.DataSource = graph0
                 DataGridView1.DataMember = "Student"
             Else
                 If Not TextBox6.Text = "" Then
-                    TextBox19.Text = monday(prevnext)
+                    TextBox19.Text = dayNames(prevnext)
                 End If
             End If
         End If
@@ -338,12 +338,12 @@ Partial Public Class Dialog1
                 CheckBox12.CheckState = CheckState.Unchecked
                 TextBox7.Visible = False
                 GroupBox3.Visible = False
-                TextBox19.Text = monday(prevnext)
+                TextBox19.Text = dayNames(prevnext)
                 DataGridView1.DataSource = graph1
                 DataGridView1.DataMember = "Student"
             Else
                 If Not TextBox7.Text = "" Then
-                    TextBox19.Text = monday(prevnext)
+                    TextBox19.Text = dayNames(prevnext)
                 End If
             End If
         End If
@@ -361,12 +361,12 @@ Partial Public Class Dialog1
                 CheckBox11.CheckState = CheckState.Unchecked
                 TextBox8.Visible = False
                 GroupBox4.Visible = False
-                TextBox19.Text = monday(prevnext)
+                TextBox19.Text = dayNames(prevnext)
                 DataGridView1.DataSource = graph2
                 DataGridView1.DataMember = "Student"
             Else
                 If Not TextBox8.Text = "" Then
-                    TextBox19.Text = monday(prevnext)
+                    TextBox19.Text = dayNames(prevnext)
                 End If
             End If
         End If
@@ -384,12 +384,12 @@ Partial Public Class Dialog1
                 CheckBox10.CheckState = CheckState.Unchecked
                 TextBox9.Visible = False
                 GroupBox5.Visible = False
-                TextBox19.Text = monday(prevnext)
+                TextBox19.Text = dayNames(prevnext)
                 DataGridView1.DataSource = graph3
                 DataGridView1.DataMember = "Student"
             Else
                 If Not TextBox9.Text = "" Then
-                    TextBox19.Text = monday(prevnext)
+                    TextBox19.Text = dayNames(prevnext)
                 End If
             End If
         End If
@@ -407,12 +407,12 @@ Partial Public Class Dialog1
                 CheckBox9.CheckState = CheckState.Unchecked
                 TextBox10.Visible = False
                 GroupBox6.Visible = False
-                TextBox19.Text = monday(prevnext)
+                TextBox19.Text = dayNames(prevnext)
                 DataGridView1.DataSource = graph4
                 DataGridView1.DataMember = "Student"
             Else
                 If Not TextBox10.Text = "" Then
-                    TextBox19.Text = monday(prevnext)
+                    TextBox19.Text = dayNames(prevnext)
                 End If
             End If
         End If
@@ -430,12 +430,12 @@ Partial Public Class Dialog1
                 CheckBox8.CheckState = CheckState.Unchecked
                 TextBox11.Visible = False
                 GroupBox7.Visible = False
-                TextBox19.Text = monday(prevnext)
+                TextBox19.Text = dayNames(prevnext)
                 DataGridView1.DataSource = graph5
                 DataGridView1.DataMember = "Student"
             Else
                 If Not TextBox11.Text = "" Then
-                    TextBox19.Text = monday(prevnext)
+                    TextBox19.Text = dayNames(prevnext)
                 End If
             End If
         End If
@@ -455,12 +455,12 @@ Partial Public Class Dialog1
                 CheckBox14.CheckState = CheckState.Unchecked
                 TextBox1.Visible = False
                 GroupBox1.Visible = False
-                TextBox19.Text = monday(prevnext)
+                TextBox19.Text = dayNames(prevnext)
                 DataGridView1.DataSource = graph6
                 DataGridView1.DataMember = "Student"
             Else
                 If Not TextBox1.Text = "" Then
-                    TextBox19.Text = monday(prevnext)
+                    TextBox19.Text = dayNames(prevnext)
                 End If
             End If
         End If
