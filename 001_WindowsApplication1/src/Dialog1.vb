@@ -108,11 +108,11 @@ Partial Public Class Dialog1
             graph5.Clear()
             graph6.Clear()
 
-            Dim flemail As Integer
+            Dim studentRow As Integer
 
             ' A current row in Form1.DataGridView10 is required here, and this read is outside any
             ' Try.
-            flemail = Form1.DataGridView10.CurrentRow.Index
+            studentRow = Form1.DataGridView10.CurrentRow.Index
 
             Panel2.Visible = True
             DataGridView1.Hide()
@@ -213,14 +213,14 @@ Partial Public Class Dialog1
 
             Try
                 ' The DBNull test looks at column 3 of CurrentRow while the reads use index
-                ' flemail; both are the same row. Any exception leaves the three boxes as they
+                ' studentRow; both are the same row. Any exception leaves the three boxes as they
                 ' were.
                 If IsDBNull(Form1.DataGridView10.CurrentRow.Cells(3).Value) = True Then
                     TextBox20.Text = "" : TextBox21.Text = "" : TextBox22.Text = ""
                 Else
-                    TextBox20.Text = CType(Form1.DataGridView10.Rows(flemail).Cells(3).Value, String)
-                    TextBox21.Text = Form1.DataGridView10.Rows(flemail).Cells(4).Value.ToString
-                    TextBox22.Text = Form1.DataGridView10.Rows(flemail).Cells(5).Value.ToString
+                    TextBox20.Text = CType(Form1.DataGridView10.Rows(studentRow).Cells(3).Value, String)
+                    TextBox21.Text = Form1.DataGridView10.Rows(studentRow).Cells(4).Value.ToString
+                    TextBox22.Text = Form1.DataGridView10.Rows(studentRow).Cells(5).Value.ToString
                     Form1.TextBox4.Text = TextBox20.Text & " Tutaj"
                 End If
             Catch
@@ -306,12 +306,12 @@ Partial Public Class Dialog1
                         ' Tags of "2", "3" and "4" items must split on "***" into at least three
                         ' parts, or GetValue(2) throws; only the second part is shown.
                         Dim namer() As String = Split(dateitem0.Tag, "***")
-                        Dim vuexd, vnexd, vguideline As String
-                        vuexd = namer.GetValue(0) : vnexd = namer.GetValue(1) : vguideline = namer.GetValue(2)
+                        Dim vuexd, note, vguideline As String
+                        vuexd = namer.GetValue(0) : note = namer.GetValue(1) : vguideline = namer.GetValue(2)
                         ' The first four characters of the second part are dropped, so
                         ' "abcdLesson" shows as "Lesson"; a part shorter than four characters
                         ' throws.
-                        SplashScreen1.RichTextBox1.Text = vnexd.Remove(0, 4)
+                        SplashScreen1.RichTextBox1.Text = note.Remove(0, 4)
                         SplashScreen1.Label8.ForeColor = Color.Black
                         SplashScreen1.Label8.Text = dateitem0.Date
                         ' The text and date as loaded are kept on SplashScreen1 along with what
@@ -323,11 +323,11 @@ Partial Public Class Dialog1
                         ' empty here, or SelectionStart becomes -1.
                         SplashScreen1.RichTextBox1.SelectionStart = SplashScreen1.RichTextBox1.TextLength - 1
                     ElseIf dateitem0.Text.Contains("PN") Then
-                        Dim vnexd As String
-                        vnexd = dateitem0.Tag
+                        Dim note As String
+                        note = dateitem0.Tag
                         ' The two spaces and the line break that _LoadCalDatesItems puts after the
                         ' note are dropped, which gives back the note.
-                        SplashScreen1.RichTextBox1.Text = vnexd.Remove(vnexd.Length - 4, 4)
+                        SplashScreen1.RichTextBox1.Text = note.Remove(note.Length - 4, 4)
                         SplashScreen1.Label8.ForeColor = Color.Black
                         SplashScreen1.Label8.Text = dateitem0.Date
                         SplashScreen1.Text_original = SplashScreen1.RichTextBox1.Text
