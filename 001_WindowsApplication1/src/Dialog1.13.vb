@@ -638,7 +638,7 @@ Partial Public Class Dialog1
     ''' </summary>
     Private Sub DataGridView1_cellselect(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.RowEnter
 
-        Dim icondateselect As String
+        Dim shownDay As String
         ' "WeekDay" or an icon click in Form1 always blocks selection.
         If TextBox19.Text = "WeekDay" OrElse Form1._iconclick = 1 Then
             DataGridView1.ClearSelection()
@@ -646,12 +646,12 @@ Partial Public Class Dialog1
         End If
 
 
-        icondateselect = TextBox19.Text
+        shownDay = TextBox19.Text
 
         ' Each day is tied to one checkbox: Monday to CheckBox14, Tuesday to CheckBox13, and so on
         ' down to Sunday with CheckBox8. A day name outside this list leaves the selection
         ' unchanged.
-        If icondateselect = "Monday" Then
+        If shownDay = "Monday" Then
             If CheckBox14.Checked = False Then
                 DataGridView1.ClearSelection()
                 ' checkcontrol is only ever set to 1 in this method and is not reset here.
@@ -659,37 +659,37 @@ Partial Public Class Dialog1
 
             End If
 
-        ElseIf icondateselect = "Tuesday" Then
+        ElseIf shownDay = "Tuesday" Then
             If CheckBox13.Checked = False Then
                 DataGridView1.ClearSelection()
                 checkcontrol = 1
 
             End If
-        ElseIf icondateselect = "Wednesday" Then
+        ElseIf shownDay = "Wednesday" Then
             If CheckBox12.Checked = False Then
                 DataGridView1.ClearSelection()
                 checkcontrol = 1
 
             End If
-        ElseIf icondateselect = "Thursday" Then
+        ElseIf shownDay = "Thursday" Then
             If CheckBox11.Checked = False Then
                 DataGridView1.ClearSelection()
                 checkcontrol = 1
 
             End If
-        ElseIf icondateselect = "Friday" Then
+        ElseIf shownDay = "Friday" Then
             If CheckBox10.Checked = False Then
                 DataGridView1.ClearSelection()
                 checkcontrol = 1
 
             End If
-        ElseIf icondateselect = "Saturday" Then
+        ElseIf shownDay = "Saturday" Then
             If CheckBox9.Checked = False Then
                 DataGridView1.ClearSelection()
                 checkcontrol = 1
 
             End If
-        ElseIf icondateselect = "Sunday" Then
+        ElseIf shownDay = "Sunday" Then
             If CheckBox8.Checked = False Then
                 DataGridView1.ClearSelection()
                 checkcontrol = 1
@@ -703,7 +703,7 @@ Partial Public Class Dialog1
     Private Sub DataGridView1_cellclick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
 
         ' Holds the clicked row. The value is -1 when the column header is clicked.
-        indx4 = e.RowIndex
+        clickedRow = e.RowIndex
 
     End Sub
 

@@ -3,17 +3,17 @@ Partial Public Class Dialog1
 
     ' Row of the last grid click (-1 for the header), the other student's name kept under a
     ' double booking, and the last matched or freed rows of the conflict prompts.
-    Private indx4, dgv1row, dgv1inx As Integer
+    Private clickedRow, dgv1row, dgv1inx As Integer
     Private mycom1, dgv1cell1, dgv1cell2 As Object
 
     ''' <summary>
     ''' Handles a finished selection on the day grid. It checks the chosen quarter-hour rows against
     ''' existing bookings and asks whether to amend or double-book. It then marks the rows, derives
     ''' the start time and duration for the weekday fields, and recolours every row by status. It
-    ''' does nothing when indx4 is negative.
+    ''' does nothing when clickedRow is negative.
     ''' </summary>
     Private Sub mouseuphandler()
-        If indx4 >= 0 Then
+        If clickedRow >= 0 Then
 
             Dim indx5 As Integer = 0
 
@@ -125,7 +125,7 @@ Partial Public Class Dialog1
                 'multy
                 For myrowe = strt To RowEnt
                     ' A range may not mix an Occupy row and a Commited row. This returns before
-                    ' the row colouring and before indx4 and _mouseupDGV1 are reset. _errorrespond
+                    ' the row colouring and before clickedRow and _mouseupDGV1 are reset. _errorrespond
                     ' = 1 reports the refusal.
                     If myrowo = 1 AndAlso myrowC = 2 Then
                         MsgBox("   You may not include both {Occupy by:} & {Commited to:} at the same time, when selecting new StartTime...", MsgBoxStyle.Exclamation, " Scheduling... ")
@@ -1154,11 +1154,11 @@ Partial Public Class Dialog1
             Next
         End If
 
-        ' Resets the mode and indx4 on every normal exit, so the next mouse-up starts fresh. The
+        ' Resets the mode and clickedRow on every normal exit, so the next mouse-up starts fresh. The
         ' early returns above skip at least part of this.
         _mouseupDGV1 = 0
 
-        indx4 = 0
+        clickedRow = 0
 
     End Sub
 
