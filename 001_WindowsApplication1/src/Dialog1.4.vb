@@ -31,17 +31,16 @@ Partial Public Class Dialog1
     ''' </summary>
     Private Sub Button4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim R As Integer
-        Dim dayELEMENT As String
-        Dim DayIndex As Integer
+        Dim studentRow As Integer
         Dim N As Integer
         Dim lastElement As Integer = 0
         ' This offset is added to PM rows; the worked numbers are in the day blocks below.
         Dim sTartIt As Integer = 48
         Dim GoTo_Row As Integer
-        ' Form1.DataGridView10 must have a current row. These reads and the title at 68 are
+        ' Form1.DataGridView10 must have a current row. These reads and the title below are
         ' outside any Try, so a missing row throws out of the handler.
         N = Form1.DataGridView10.CurrentRow.Index
-        DayIndex = Form1.DataGridView10.CurrentRow.Index
+        studentRow = Form1.DataGridView10.CurrentRow.Index
         Try
             ' Only column 3 is tested for DBNull. If it has a value, a DBNull column 4 or 5 is
             ' shown as empty.
@@ -50,9 +49,9 @@ Partial Public Class Dialog1
                 TextBox21.Text = ""
                 TextBox22.Text = ""
             Else
-                TextBox20.Text = CType(Form1.DataGridView10.Rows(DayIndex).Cells(3).Value, String)
-                TextBox21.Text = Form1.DataGridView10.Rows(DayIndex).Cells(4).Value.ToString
-                TextBox22.Text = Form1.DataGridView10.Rows(DayIndex).Cells(5).Value.ToString
+                TextBox20.Text = CType(Form1.DataGridView10.Rows(studentRow).Cells(3).Value, String)
+                TextBox21.Text = Form1.DataGridView10.Rows(studentRow).Cells(4).Value.ToString
+                TextBox22.Text = Form1.DataGridView10.Rows(studentRow).Cells(5).Value.ToString
             End If
         Catch
         End Try
@@ -231,8 +230,7 @@ Partial Public Class Dialog1
                 MsgBox("  Unable to display Scheduling Graph without selecting a DayofWeek first.", MsgBoxStyle.Information, "Scheduling...")
                 Exit Try
             End If
-            dayELEMENT = TextBox19.Text
-            Select Case dayELEMENT
+            Select Case TextBox19.Text
                 Case "Monday"
                     DataGridView1.DataSource = graph0
                     DataGridView1.DataMember = "student"
