@@ -23,7 +23,7 @@ Partial Public Class Dialog1
         DataGridView1.DataMember = "Student"
         Dim r As Integer = 0
         Dim staticstr As String
-        Dim duration As Integer
+        Dim startRow As Integer
         For r = 0 To DataGridView1.RowCount - 1 Step 1
             ' The combined markers must be tested first. "Occupy by:_Commited to:" also contains
             ' "Occupy by:" and "Commited to:", so moving a single check above it would paint the
@@ -82,24 +82,24 @@ Partial Public Class Dialog1
             ' Converts the hour to a quarter-hour row index: 12 AM is 0, 9 AM is 36, 12 PM is 48,
             ' and 3 PM is 3 * 4 + 48 = 60. Text with neither AM nor PM keeps the raw hour as the
             ' index, so "14" scrolls to row 14.
-            duration = Val(TextBox1.Text)
+            startRow = Val(TextBox1.Text)
             If TextBox1.Text.ToString.Contains("PM") = True Then
-                If duration = 12 Then
-                    duration = 48
+                If startRow = 12 Then
+                    startRow = 48
                 Else
-                    duration = duration * 4 + 48
+                    startRow = startRow * 4 + 48
                 End If
 
             ElseIf TextBox1.Text.ToString.Contains("AM") = True Then
-                If duration = 12 Then
-                    duration = 0
+                If startRow = 12 Then
+                    startRow = 0
                 Else
-                    duration = duration * 4
+                    startRow = startRow * 4
                 End If
             End If
 
             ' Throws if the day's table has no row at this index.
-            DataGridView1.FirstDisplayedScrollingRowIndex = duration
+            DataGridView1.FirstDisplayedScrollingRowIndex = startRow
 
             ' Widths are set after binding because changing the data source can regenerate the
             ' columns.
@@ -155,7 +155,7 @@ Partial Public Class Dialog1
         DataGridView1.DataMember = "Student"
         Dim r As Integer = 0
         Dim staticstr As String
-        Dim duration As Integer
+        Dim startRow As Integer
         For r = 0 To DataGridView1.RowCount - 1 Step 1
             ' Combined markers must be tested before the single ones, as in the Monday handler.
             If DataGridView1.Rows(r).Cells(1).Value.ToString.Contains("Occupy by:_Commited to:") = True Then
@@ -199,22 +199,22 @@ Partial Public Class Dialog1
 
         If DateTimePicker1.Visible = False And Val(TextBox6.Text) <> 0 Then
 
-            duration = Val(TextBox6.Text)
+            startRow = Val(TextBox6.Text)
             If TextBox6.Text.ToString.Contains("PM") = True Then
-                If duration = 12 Then
-                    duration = 48
+                If startRow = 12 Then
+                    startRow = 48
                 Else
-                    duration = duration * 4 + 48
+                    startRow = startRow * 4 + 48
                 End If
 
             ElseIf TextBox6.Text.ToString.Contains("AM") = True Then
-                If duration = 12 Then
-                    duration = 0
+                If startRow = 12 Then
+                    startRow = 0
                 Else
-                    duration = duration * 4
+                    startRow = startRow * 4
                 End If
             End If
-            DataGridView1.FirstDisplayedScrollingRowIndex = duration
+            DataGridView1.FirstDisplayedScrollingRowIndex = startRow
             DataGridView1.Columns(0).Width = 60
             DataGridView1.Columns(1).Width = 120
             DataGridView1.Columns(2).Width = 200
@@ -262,7 +262,7 @@ Partial Public Class Dialog1
         DataGridView1.DataSource = graph2
         DataGridView1.DataMember = "Student"
         Dim r As Integer = 0
-        Dim duration As Integer
+        Dim startRow As Integer
         Dim staticstr As String
 
         For r = 0 To DataGridView1.RowCount - 1 Step 1
@@ -310,24 +310,24 @@ Partial Public Class Dialog1
         If DateTimePicker1.Visible = False And Val(TextBox7.Text) <> 0 Then
 
             ' Same hour-to-row conversion as Monday: 3 PM gives row 60 and 12 AM gives row 0.
-            duration = Val(TextBox7.Text)
+            startRow = Val(TextBox7.Text)
 
             If TextBox7.Text.ToString.Contains("PM") = True Then
-                If duration = 12 Then
-                    duration = 48
+                If startRow = 12 Then
+                    startRow = 48
                 Else
-                    duration = duration * 4 + 48
+                    startRow = startRow * 4 + 48
                 End If
 
             ElseIf TextBox7.Text.ToString.Contains("AM") = True Then
-                If duration = 12 Then
-                    duration = 0
+                If startRow = 12 Then
+                    startRow = 0
                 Else
-                    duration = duration * 4
+                    startRow = startRow * 4
                 End If
             End If
 
-            DataGridView1.FirstDisplayedScrollingRowIndex = duration
+            DataGridView1.FirstDisplayedScrollingRowIndex = startRow
 
             DataGridView1.Columns(0).Width = 60
             DataGridView1.Columns(1).Width = 120
@@ -375,7 +375,7 @@ Partial Public Class Dialog1
         DataGridView1.DataMember = "Student"
         Dim r As Integer = 0
         Dim staticstr As String
-        Dim duration As Integer
+        Dim startRow As Integer
         For r = 0 To DataGridView1.RowCount - 1 Step 1
 
             ' Combined markers must be tested before the single ones, as in the Monday handler.
@@ -419,22 +419,22 @@ Partial Public Class Dialog1
         staticstr = ""
         If DateTimePicker1.Visible = False And Val(TextBox8.Text) <> 0 Then
             ' Same hour-to-row conversion as Monday: 9 AM gives row 36 and 12 PM gives row 48.
-            duration = Val(TextBox8.Text)
+            startRow = Val(TextBox8.Text)
             If TextBox8.Text.ToString.Contains("PM") = True Then
-                If duration = 12 Then
-                    duration = 48
+                If startRow = 12 Then
+                    startRow = 48
                 Else
-                    duration = duration * 4 + 48
+                    startRow = startRow * 4 + 48
                 End If
             ElseIf TextBox8.Text.ToString.Contains("AM") = True Then
-                If duration = 12 Then
-                    duration = 0
+                If startRow = 12 Then
+                    startRow = 0
                 Else
-                    duration = duration * 4
+                    startRow = startRow * 4
                 End If
             End If
 
-            DataGridView1.FirstDisplayedScrollingRowIndex = duration
+            DataGridView1.FirstDisplayedScrollingRowIndex = startRow
 
             DataGridView1.Columns(0).Width = 60
             DataGridView1.Columns(1).Width = 120
