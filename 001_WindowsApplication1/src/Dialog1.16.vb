@@ -43,7 +43,7 @@ Partial Public Class Dialog1
             End If
             timeBox.Focus()
         End If
-        Dim dt As String = Form1.DataGridView10.CurrentRow.Cells(1).Value & " " & Form1.DataGridView10.CurrentRow.Cells(0).Value
+        Dim studentName As String = Form1.DataGridView10.CurrentRow.Cells(1).Value & " " & Form1.DataGridView10.CurrentRow.Cells(0).Value
         If box.CheckState = CheckState.Unchecked Then
             If (box.Text).Contains(TextBox19.Text) = True Then
             Else
@@ -52,7 +52,7 @@ Partial Public Class Dialog1
             For y As Integer = 0 To DataGridView1.RowCount - 1 Step +1
                 If IsDBNull(DataGridView1.Rows(y).Cells(2).Value) Then
                 Else
-                    If DataGridView1.Rows(y).Cells(2).Value = dt Then
+                    If DataGridView1.Rows(y).Cells(2).Value = studentName Then
                         DataGridView1.Rows(y).Cells(0).Style.BackColor = Color.Silver
                         DataGridView1.Rows(y).Cells(1).Style.ForeColor = Color.Gray
                         DataGridView1.Rows(y).Cells(1).Style.BackColor = Color.Silver

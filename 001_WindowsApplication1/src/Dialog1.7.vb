@@ -62,10 +62,10 @@ Partial Public Class Dialog1
             DataGridView1.Visible = True
         End If
         ' Every path reads Form1.DataGridView10.CurrentRow, so the main window must have a current
-        ' row whenever a box changes. With none, CurrentRow is Nothing and this throws. dt is
+        ' row whenever a box changes. With none, CurrentRow is Nothing and this throws. studentName is
         ' column 1, a space, then column 0: "B" and "A" give "B A", which must match column 2 of
         ' DataGridView1 exactly.
-        Dim dt As String = Form1.DataGridView10.CurrentRow.Cells(1).Value & " " & Form1.DataGridView10.CurrentRow.Cells(0).Value
+        Dim studentName As String = Form1.DataGridView10.CurrentRow.Cells(1).Value & " " & Form1.DataGridView10.CurrentRow.Cells(0).Value
         If CheckBox14.CheckState = CheckState.Unchecked Then
 
             ' String.Contains returns True for an empty argument, so an empty TextBox19 never
@@ -77,11 +77,11 @@ Partial Public Class Dialog1
             End If
 
             For y As Integer = 0 To DataGridView1.RowCount - 1 Step +1
-                ' Rows with DBNull in column 2 are skipped before the comparison with dt.
+                ' Rows with DBNull in column 2 are skipped before the comparison with studentName.
                 If IsDBNull(DataGridView1.Rows(y).Cells(2).Value) Then
 
                 Else
-                    If DataGridView1.Rows(y).Cells(2).Value = dt Then
+                    If DataGridView1.Rows(y).Cells(2).Value = studentName Then
                         DataGridView1.Rows(y).Cells(0).Style.BackColor = Color.Silver
                         DataGridView1.Rows(y).Cells(1).Style.ForeColor = Color.Gray
                         DataGridView1.Rows(y).Cells(1).Style.BackColor = Color.Silver
@@ -93,7 +93,7 @@ Partial Public Class Dialog1
                 End If
             Next
             ' This loop must run after the greying loop. A "Selected by:" row whose column 2
-            ' equals dt already reads "Selected by:*" here, so it is not freed. Every other
+            ' equals studentName already reads "Selected by:*" here, so it is not freed. Every other
             ' "Selected by:" row in the grid becomes "Unoccupyed:" with column 2 cleared, whoever
             ' chose it.
             For c As Integer = 0 To DataGridView1.RowCount - 1 Step +1
@@ -174,7 +174,7 @@ Partial Public Class Dialog1
             TextBox6.Focus()
             DataGridView1.Visible = True
         End If
-        Dim dt As String = Form1.DataGridView10.CurrentRow.Cells(1).Value & " " & Form1.DataGridView10.CurrentRow.Cells(0).Value
+        Dim studentName As String = Form1.DataGridView10.CurrentRow.Cells(1).Value & " " & Form1.DataGridView10.CurrentRow.Cells(0).Value
         If CheckBox13.CheckState = CheckState.Unchecked Then
             If (CheckBox13.Text).Contains(TextBox19.Text) = True Then
 
@@ -185,7 +185,7 @@ Partial Public Class Dialog1
                 If IsDBNull(DataGridView1.Rows(y).Cells(2).Value) Then
 
                 Else
-                    If DataGridView1.Rows(y).Cells(2).Value = dt Then
+                    If DataGridView1.Rows(y).Cells(2).Value = studentName Then
                         DataGridView1.Rows(y).Cells(0).Style.BackColor = Color.Silver
                         DataGridView1.Rows(y).Cells(1).Style.ForeColor = Color.Gray
                         DataGridView1.Rows(y).Cells(1).Style.BackColor = Color.Silver
@@ -262,7 +262,7 @@ Partial Public Class Dialog1
             TextBox7.Focus()
             DataGridView1.Visible = True
         End If
-        Dim dt As String = Form1.DataGridView10.CurrentRow.Cells(1).Value & " " & Form1.DataGridView10.CurrentRow.Cells(0).Value
+        Dim studentName As String = Form1.DataGridView10.CurrentRow.Cells(1).Value & " " & Form1.DataGridView10.CurrentRow.Cells(0).Value
         If CheckBox12.CheckState = CheckState.Unchecked Then
             If (CheckBox12.Text).Contains(TextBox19.Text) = True Then
 
@@ -273,7 +273,7 @@ Partial Public Class Dialog1
                 If IsDBNull(DataGridView1.Rows(y).Cells(2).Value) Then
 
                 Else
-                    If DataGridView1.Rows(y).Cells(2).Value = dt Then
+                    If DataGridView1.Rows(y).Cells(2).Value = studentName Then
                         DataGridView1.Rows(y).Cells(0).Style.BackColor = Color.Silver
                         DataGridView1.Rows(y).Cells(1).Style.ForeColor = Color.Gray
                         DataGridView1.Rows(y).Cells(1).Style.BackColor = Color.Silver
@@ -351,7 +351,7 @@ Partial Public Class Dialog1
             TextBox8.Focus()
         End If
 
-        Dim dt As String = Form1.DataGridView10.CurrentRow.Cells(1).Value & " " & Form1.DataGridView10.CurrentRow.Cells(0).Value
+        Dim studentName As String = Form1.DataGridView10.CurrentRow.Cells(1).Value & " " & Form1.DataGridView10.CurrentRow.Cells(0).Value
         If CheckBox11.CheckState = CheckState.Unchecked Then
             If (CheckBox11.Text).Contains(TextBox19.Text) = True Then
 
@@ -362,7 +362,7 @@ Partial Public Class Dialog1
                 If IsDBNull(DataGridView1.Rows(y).Cells(2).Value) Then
 
                 Else
-                    If DataGridView1.Rows(y).Cells(2).Value = dt Then
+                    If DataGridView1.Rows(y).Cells(2).Value = studentName Then
                         DataGridView1.Rows(y).Cells(0).Style.BackColor = Color.Silver
                         DataGridView1.Rows(y).Cells(1).Style.ForeColor = Color.Gray
                         DataGridView1.Rows(y).Cells(1).Style.BackColor = Color.Silver
