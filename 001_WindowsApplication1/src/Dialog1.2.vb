@@ -165,14 +165,14 @@ Partial Public Class Dialog1
 
             Dim checkforsame As Boolean = False
 
-            For Each gorf As Pabo.Calendar.DateItem In MonthCalendar2.Dates
+            For Each existing As Pabo.Calendar.DateItem In MonthCalendar2.Dates
                 ' Only merges when the existing tag doesn't already hold this birthmonth and
                 ' birthname, so the same entry is not repeated. The new item takes the combined
                 ' text with its own line first.
-                If gorf.Date = BirthDayItem.Date AndAlso gorf.Tag.ToString.Contains(birthmonth & " " & birthname) = False Then
+                If existing.Date = BirthDayItem.Date AndAlso existing.Tag.ToString.Contains(birthmonth & " " & birthname) = False Then
 
                     BirthDayItem.Text = "BR.."
-                    BirthDayItem.Tag = CStr(birthmonth & " " & birthname & vbNewLine & "& " & gorf.Tag)
+                    BirthDayItem.Tag = CStr(birthmonth & " " & birthname & vbNewLine & "& " & existing.Tag)
                     checkforsame = True
                 Else : End If
 
@@ -225,10 +225,10 @@ Partial Public Class Dialog1
             
             ' A pin note on a used date is appended to every item already on that date. It is
             ' added as its own item only when none exists.
-            For Each strog As Pabo.Calendar.DateItem In MonthCalendar2.Dates
-                If strog.Date = PinNoteItem.Date Then
+            For Each existing As Pabo.Calendar.DateItem In MonthCalendar2.Dates
+                If existing.Date = PinNoteItem.Date Then
 
-                    strog.Tag = strog.Tag & vbNewLine & PinNoteItem.Tag
+                    existing.Tag = existing.Tag & vbNewLine & PinNoteItem.Tag
                     checkforsame = True
                 Else : End If
             Next
