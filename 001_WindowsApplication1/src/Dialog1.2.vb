@@ -11,7 +11,7 @@ Partial Public Class Dialog1
     Public daysel As Integer
     Public dateover, datelocked As Date
     Dim breakSW As New Stopwatch
-    Dim t As Threading.Thread
+    Dim breakThread As Threading.Thread
   
     Private Sub MonthCalendar2_DateDeSel(ByVal sender As Object, ByVal e As Pabo.Calendar.DaySelectedEventArgs) Handles MonthCalendar2.DayDeselected
         ' Clearing datelocked and daysel lets hovering update the main window again.
@@ -88,7 +88,7 @@ Partial Public Class Dialog1
 
     ''' <summary>
     ''' Background thread of the reference view: once a second it shows the time since the dialog
-    ''' opened (breakSW) in GroupBox11's caption. It ends when t is aborted on close.
+    ''' opened (breakSW) in GroupBox11's caption. It ends when breakThread is aborted on close.
     ''' </summary>
     Private Sub doTime()
         Do
@@ -102,12 +102,12 @@ Partial Public Class Dialog1
 
     Private Sub Dialog1_Close(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.FormClosed
        
-        ' breakSW and t are stopped only when _iconclick is 1. _iconclick is then reset so the
+        ' breakSW and breakThread are stopped only when _iconclick is 1. _iconclick is then reset so the
         ' next opening starts clean.
         If Form1._iconclick = 1 Then
 
             breakSW.Stop()
-            t.Abort()
+            breakThread.Abort()
         Else : End If
         Form1._iconclick = 0
         Button4.Enabled = True
@@ -122,7 +122,7 @@ Partial Public Class Dialog1
         If Form1._iconclick = 1 Then
 
             breakSW.Stop()
-            t.Abort()
+            breakThread.Abort()
         Else : End If
         Form1._iconclick = 0
         Button4.Enabled = True

@@ -79,11 +79,11 @@ Partial Public Class Dialog1
 
             breakSW.Start()
 
-            t = New Thread(AddressOf doTime)
+            breakThread = New Thread(AddressOf doTime)
             ' As a background thread, doTime does not keep the process alive after the forms
             ' close.
-            t.IsBackground = True
-            t.Start()
+            breakThread.IsBackground = True
+            breakThread.Start()
 
             GroupBox11.Show()
             PictureBox1.Show()
