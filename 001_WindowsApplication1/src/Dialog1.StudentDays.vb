@@ -59,8 +59,8 @@ Partial Public Class Dialog1
     ''' backslashes.
     ''' </summary>
     Private Sub _LoadStudentDays()
-        Dim u As String
-        Dim a As String
+        Dim timeEntry As String
+        Dim lengthEntry As String
         Dim intx As Integer
         Dim inty As Integer
         Dim z As Integer
@@ -102,11 +102,11 @@ Partial Public Class Dialog1
                     ' The durations list must have a separator wherever the times list does,
                     ' because r - 1 is the length passed to Mid.
                     If t > 0 Then
-                        u = Mid(strtime, 1, t - 1)
-                        a = Mid(strdur, 1, r - 1)
+                        timeEntry = Mid(strtime, 1, t - 1)
+                        lengthEntry = Mid(strdur, 1, r - 1)
 
-                        TextBox1.Text = u
-                        TextBox12.Text = a
+                        TextBox1.Text = timeEntry
+                        TextBox12.Text = lengthEntry
                     End If
 
                 End If
@@ -162,11 +162,11 @@ Partial Public Class Dialog1
                         intx = InStr(r, strdur, "\")
                         ' Every entry taken this way must end with a backslash. If z or intx is 0,
                         ' the length passed to Mid is negative, which Mid rejects.
-                        u = Mid(strtime, t, z - t)
-                        a = Mid(strdur, r, intx - r)
+                        timeEntry = Mid(strtime, t, z - t)
+                        lengthEntry = Mid(strdur, r, intx - r)
 
-                        TextBox6.Text = u
-                        TextBox13.Text = a
+                        TextBox6.Text = timeEntry
+                        TextBox13.Text = lengthEntry
                         ' Moves t and r to this day's separator so the next ticked day reads the
                         ' following entry. The two lists stay in step only if both have the same
                         ' number of entries.
@@ -176,11 +176,11 @@ Partial Public Class Dialog1
                     ElseIf t = 0 And cellX > 0 Then
                         t = cellX
                         r = inty
-                        u = Mid(strtime, 1, t - 1)
-                        a = Mid(strdur, 1, r - 1)
+                        timeEntry = Mid(strtime, 1, t - 1)
+                        lengthEntry = Mid(strdur, 1, r - 1)
 
-                        TextBox6.Text = u
-                        TextBox13.Text = a
+                        TextBox6.Text = timeEntry
+                        TextBox13.Text = lengthEntry
                     End If
                 End If
 
@@ -220,22 +220,22 @@ Partial Public Class Dialog1
                         r = r + 1
                         z = InStr(t, strtime, "\")
                         intx = InStr(r, strdur, "\")
-                        u = Mid(strtime, t, z - t)
-                        a = Mid(strdur, r, intx - r)
+                        timeEntry = Mid(strtime, t, z - t)
+                        lengthEntry = Mid(strdur, r, intx - r)
 
-                        TextBox7.Text = u
-                        TextBox14.Text = a
+                        TextBox7.Text = timeEntry
+                        TextBox14.Text = lengthEntry
                         t = z
                         r = intx
 
                     ElseIf t = 0 And cellX > 0 Then
                         t = cellX
                         r = inty
-                        u = Mid(strtime, 1, t - 1)
-                        a = Mid(strdur, 1, r - 1)
+                        timeEntry = Mid(strtime, 1, t - 1)
+                        lengthEntry = Mid(strdur, 1, r - 1)
 
-                        TextBox7.Text = u
-                        TextBox14.Text = a
+                        TextBox7.Text = timeEntry
+                        TextBox14.Text = lengthEntry
                     End If
                 End If
 
@@ -274,22 +274,22 @@ Partial Public Class Dialog1
                         r = r + 1
                         z = InStr(t, strtime, "\")
                         intx = InStr(r, strdur, "\")
-                        u = Mid(strtime, t, z - t)
-                        a = Mid(strdur, r, intx - r)
+                        timeEntry = Mid(strtime, t, z - t)
+                        lengthEntry = Mid(strdur, r, intx - r)
 
-                        TextBox8.Text = u
-                        TextBox15.Text = a
+                        TextBox8.Text = timeEntry
+                        TextBox15.Text = lengthEntry
                         t = z
                         r = intx
 
                     ElseIf t = 0 And cellX > 0 Then
                         t = cellX
                         r = inty
-                        u = Mid(strtime, 1, t - 1)
-                        a = Mid(strdur, 1, r - 1)
+                        timeEntry = Mid(strtime, 1, t - 1)
+                        lengthEntry = Mid(strdur, 1, r - 1)
 
-                        TextBox8.Text = u
-                        TextBox15.Text = a
+                        TextBox8.Text = timeEntry
+                        TextBox15.Text = lengthEntry
                     End If
                 End If
 
@@ -328,22 +328,22 @@ Partial Public Class Dialog1
                         r = r + 1
                         z = InStr(t, strtime, "\")
                         intx = InStr(r, strdur, "\")
-                        u = Mid(strtime, t, z - t)
-                        a = Mid(strdur, r, intx - r)
+                        timeEntry = Mid(strtime, t, z - t)
+                        lengthEntry = Mid(strdur, r, intx - r)
 
-                        TextBox9.Text = u
-                        TextBox16.Text = a
+                        TextBox9.Text = timeEntry
+                        TextBox16.Text = lengthEntry
                         t = z
                         r = intx
 
                     ElseIf t = 0 And cellX > 0 Then
                         t = cellX
                         r = inty
-                        u = Mid(strtime, 1, t - 1)
-                        a = Mid(strdur, 1, r - 1)
+                        timeEntry = Mid(strtime, 1, t - 1)
+                        lengthEntry = Mid(strdur, 1, r - 1)
 
-                        TextBox9.Text = u
-                        TextBox16.Text = a
+                        TextBox9.Text = timeEntry
+                        TextBox16.Text = lengthEntry
                     End If
                 End If
 
@@ -382,22 +382,22 @@ Partial Public Class Dialog1
                         r = r + 1
                         z = InStr(t, strtime, "\")
                         intx = InStr(r, strdur, "\")
-                        u = Mid(strtime, t, z - t)
-                        a = Mid(strdur, r, intx - r)
+                        timeEntry = Mid(strtime, t, z - t)
+                        lengthEntry = Mid(strdur, r, intx - r)
 
-                        TextBox10.Text = u
-                        TextBox17.Text = a
+                        TextBox10.Text = timeEntry
+                        TextBox17.Text = lengthEntry
                         t = z
                         r = intx
 
                     ElseIf t = 0 And cellX > 0 Then
                         t = cellX
                         r = inty
-                        u = Mid(strtime, 1, t - 1)
-                        a = Mid(strdur, 1, r - 1)
+                        timeEntry = Mid(strtime, 1, t - 1)
+                        lengthEntry = Mid(strdur, 1, r - 1)
 
-                        TextBox10.Text = u
-                        TextBox17.Text = a
+                        TextBox10.Text = timeEntry
+                        TextBox17.Text = lengthEntry
                     End If
                 End If
 
@@ -436,22 +436,22 @@ Partial Public Class Dialog1
                         r = r + 1
                         z = InStr(t, strtime, "\")
                         intx = InStr(r, strdur, "\")
-                        u = Mid(strtime, t, z - t)
-                        a = Mid(strdur, r, intx - r)
+                        timeEntry = Mid(strtime, t, z - t)
+                        lengthEntry = Mid(strdur, r, intx - r)
 
-                        TextBox11.Text = u
-                        TextBox18.Text = a
+                        TextBox11.Text = timeEntry
+                        TextBox18.Text = lengthEntry
                         t = z
                         r = intx
 
                     ElseIf t = 0 And cellX > 0 Then
                         t = cellX
                         r = inty
-                        u = Mid(strtime, 1, t - 1)
-                        a = Mid(strdur, 1, r - 1)
+                        timeEntry = Mid(strtime, 1, t - 1)
+                        lengthEntry = Mid(strdur, 1, r - 1)
 
-                        TextBox11.Text = u
-                        TextBox18.Text = a
+                        TextBox11.Text = timeEntry
+                        TextBox18.Text = lengthEntry
                     End If
                 End If
 
