@@ -4,7 +4,7 @@ Partial Public Class Dialog1
     ' Row of the last grid click (-1 for the header), the other student's name kept under a
     ' double booking, and the last matched or freed rows of the conflict prompts.
     Private clickedRow, dgv1row, dgv1inx As Integer
-    Private mycom1, dgv1cell1, dgv1cell2 As Object
+    Private otherStudent, dgv1cell1, dgv1cell2 As Object
 
     ''' <summary>
     ''' Handles a finished selection on the day grid. It checks the chosen quarter-hour rows against
@@ -317,7 +317,7 @@ Partial Public Class Dialog1
                                 ' student's tentative one; the owner cell reads "other_this", and
                                 ' the cleaning pass restores the part before "_".
                                 If (DataGridView1.Rows(ii).Cells(1).Value = "Occupy by:") Then
-                                    mycom1 = DataGridView1.Rows(ii).Cells(2).Value
+                                    otherStudent = DataGridView1.Rows(ii).Cells(2).Value
                                     DataGridView1.Rows(ii).Cells(1).Value = "Occupy by:_Selected by:"
                                     DataGridView1.Rows(ii).Cells(2).Value = DataGridView1.Rows(ii).Cells(2).Value & "_" & mystudent
                                 Else
@@ -365,7 +365,7 @@ Partial Public Class Dialog1
                                 Form1.TextBox4.Text = dgv1row & " " & iii & " " & dgv1inx & " " & ii
 
                                 If DataGridView1.Rows(ii).Cells(1).Value = "Commited to:" Then
-                                    mycom1 = DataGridView1.Rows(ii).Cells(2).Value
+                                    otherStudent = DataGridView1.Rows(ii).Cells(2).Value
                                     DataGridView1.Rows(ii).Cells(1).Value = "Commited to:_Selected by:"
                                     DataGridView1.Rows(ii).Cells(2).Value = DataGridView1.Rows(ii).Cells(2).Value & "_" & mystudent
                                 Else
