@@ -195,12 +195,12 @@ Partial Public Class Dialog1
 
             Dim PinNoteItem As Pabo.Calendar.DateItem = New Pabo.Calendar.DateItem
             Dim bread As String = Form1._PinNoteList.Item(i)
-            Dim pinmonth As String
+            Dim note As String
 
             Dim psn As String
             Dim set1 As Array = Split(bread, "_")
 
-            pinmonth = set1.GetValue(0)
+            note = set1.GetValue(0)
             psn = set1.GetValue(1)
 
             Dim dateString As String = CStr(set1.GetValue(2))
@@ -219,7 +219,7 @@ Partial Public Class Dialog1
             PinNoteItem.BackColor1 = System.Drawing.Color.YellowGreen
             PinNoteItem.BackColor2 = System.Drawing.Color.LightGreen
             PinNoteItem.Text = "PN.."
-            PinNoteItem.Tag = pinmonth & "  " & vbNewLine
+            PinNoteItem.Tag = note & "  " & vbNewLine
             PinNoteItem.GradientMode = Pabo.Calendar.mcGradientMode.Vertical
             Dim checkforsame As Boolean = False
             
