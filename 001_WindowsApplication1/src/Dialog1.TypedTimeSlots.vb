@@ -49,9 +49,9 @@ Partial Public Class Dialog1
     Private Sub _TextBoxTimeEnter()
         Dim duration As Double
         Dim start As Integer
-        Dim newrec2 As Array
-        Dim newrec3 As String
-        Dim newrec4 As String
+        Dim timeParts As Array
+        Dim minuteText As String
+        Dim amPm As String
         Dim Hour As Integer
         Dim quarter As Integer
         Dim Start_minutes As Integer
@@ -75,12 +75,12 @@ Partial Public Class Dialog1
                     start = start * 4
                 End If
                 ' Text without a colon, such as "9 AM", splits into one element and means minute 0.
-                newrec2 = Split(TextBox1.Text, ":")
-                Hour = Val(newrec2.GetValue(0))
-                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
-                newrec4 = "AM"
+                timeParts = Split(TextBox1.Text, ":")
+                Hour = Val(timeParts.GetValue(0))
+                minuteText = If(UBound(timeParts) > 0, timeParts.GetValue(1), "")
+                amPm = "AM"
 
-                Start_minutes = Val(newrec3)
+                Start_minutes = Val(minuteText)
                 split_inx = Start_minutes
                 ' Buckets the minutes into the quarter within the hour: 0-14 gives 0, 15-29 gives
                 ' 1, 30-44 gives 2, 45-59 gives 3.
@@ -107,12 +107,12 @@ Partial Public Class Dialog1
                     ' 52, plus 3, which is slot 55.
                     start = start * 4 + 48
                 End If
-                newrec2 = Split(TextBox1.Text, ":")
-                Hour = Val(newrec2.GetValue(0))
-                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
-                newrec4 = "PM"
+                timeParts = Split(TextBox1.Text, ":")
+                Hour = Val(timeParts.GetValue(0))
+                minuteText = If(UBound(timeParts) > 0, timeParts.GetValue(1), "")
+                amPm = "PM"
 
-                Start_minutes = Val(newrec3)
+                Start_minutes = Val(minuteText)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
                     quarter = 0
@@ -143,12 +143,12 @@ Partial Public Class Dialog1
                 Else
                     start = start * 4
                 End If
-                newrec2 = Split(TextBox6.Text, ":")
-                Hour = Val(newrec2.GetValue(0))
-                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
-                newrec4 = "AM"
+                timeParts = Split(TextBox6.Text, ":")
+                Hour = Val(timeParts.GetValue(0))
+                minuteText = If(UBound(timeParts) > 0, timeParts.GetValue(1), "")
+                amPm = "AM"
 
-                Start_minutes = Val(newrec3)
+                Start_minutes = Val(minuteText)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
                     quarter = 0
@@ -169,12 +169,12 @@ Partial Public Class Dialog1
                 Else
                     start = start * 4 + 48
                 End If
-                newrec2 = Split(TextBox6.Text, ":")
-                Hour = Val(newrec2.GetValue(0))
-                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
-                newrec4 = "PM"
+                timeParts = Split(TextBox6.Text, ":")
+                Hour = Val(timeParts.GetValue(0))
+                minuteText = If(UBound(timeParts) > 0, timeParts.GetValue(1), "")
+                amPm = "PM"
 
-                Start_minutes = Val(newrec3)
+                Start_minutes = Val(minuteText)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
                     quarter = 0
@@ -203,12 +203,12 @@ Partial Public Class Dialog1
                 Else
                     start = start * 4
                 End If
-                newrec2 = Split(TextBox7.Text, ":")
-                Hour = Val(newrec2.GetValue(0))
-                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
-                newrec4 = "AM"
+                timeParts = Split(TextBox7.Text, ":")
+                Hour = Val(timeParts.GetValue(0))
+                minuteText = If(UBound(timeParts) > 0, timeParts.GetValue(1), "")
+                amPm = "AM"
 
-                Start_minutes = Val(newrec3)
+                Start_minutes = Val(minuteText)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
                     quarter = 0
@@ -229,12 +229,12 @@ Partial Public Class Dialog1
                 Else
                     start = start * 4 + 48
                 End If
-                newrec2 = Split(TextBox7.Text, ":")
-                Hour = Val(newrec2.GetValue(0))
-                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
-                newrec4 = "PM"
+                timeParts = Split(TextBox7.Text, ":")
+                Hour = Val(timeParts.GetValue(0))
+                minuteText = If(UBound(timeParts) > 0, timeParts.GetValue(1), "")
+                amPm = "PM"
 
-                Start_minutes = Val(newrec3)
+                Start_minutes = Val(minuteText)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
                     quarter = 0
@@ -263,12 +263,12 @@ Partial Public Class Dialog1
                 Else
                     start = start * 4
                 End If
-                newrec2 = Split(TextBox8.Text, ":")
-                Hour = Val(newrec2.GetValue(0))
-                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
-                newrec4 = "AM"
+                timeParts = Split(TextBox8.Text, ":")
+                Hour = Val(timeParts.GetValue(0))
+                minuteText = If(UBound(timeParts) > 0, timeParts.GetValue(1), "")
+                amPm = "AM"
 
-                Start_minutes = Val(newrec3)
+                Start_minutes = Val(minuteText)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
                     quarter = 0
@@ -288,12 +288,12 @@ Partial Public Class Dialog1
                 Else
                     start = start * 4 + 48
                 End If
-                newrec2 = Split(TextBox8.Text, ":")
-                Hour = Val(newrec2.GetValue(0))
-                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
-                newrec4 = "PM"
+                timeParts = Split(TextBox8.Text, ":")
+                Hour = Val(timeParts.GetValue(0))
+                minuteText = If(UBound(timeParts) > 0, timeParts.GetValue(1), "")
+                amPm = "PM"
 
-                Start_minutes = Val(newrec3)
+                Start_minutes = Val(minuteText)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
                     quarter = 0
@@ -322,12 +322,12 @@ Partial Public Class Dialog1
                 Else
                     start = start * 4
                 End If
-                newrec2 = Split(TextBox9.Text, ":")
-                Hour = Val(newrec2.GetValue(0))
-                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
-                newrec4 = "AM"
+                timeParts = Split(TextBox9.Text, ":")
+                Hour = Val(timeParts.GetValue(0))
+                minuteText = If(UBound(timeParts) > 0, timeParts.GetValue(1), "")
+                amPm = "AM"
 
-                Start_minutes = Val(newrec3)
+                Start_minutes = Val(minuteText)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
                     quarter = 0
@@ -348,13 +348,13 @@ Partial Public Class Dialog1
                 Else
                     start = start * 4 + 48
                 End If
-                newrec2 = Split(TextBox9.Text, ":")
-                Hour = Val(newrec2.GetValue(0))
+                timeParts = Split(TextBox9.Text, ":")
+                Hour = Val(timeParts.GetValue(0))
 
-                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
-                newrec4 = "PM"
+                minuteText = If(UBound(timeParts) > 0, timeParts.GetValue(1), "")
+                amPm = "PM"
 
-                Start_minutes = Val(newrec3)
+                Start_minutes = Val(minuteText)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
                     quarter = 0
@@ -384,12 +384,12 @@ Partial Public Class Dialog1
                 Else
                     start = start * 4
                 End If
-                newrec2 = Split(TextBox10.Text, ":")
-                Hour = Val(newrec2.GetValue(0))
-                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
-                newrec4 = "AM"
+                timeParts = Split(TextBox10.Text, ":")
+                Hour = Val(timeParts.GetValue(0))
+                minuteText = If(UBound(timeParts) > 0, timeParts.GetValue(1), "")
+                amPm = "AM"
 
-                Start_minutes = Val(newrec3)
+                Start_minutes = Val(minuteText)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
                     quarter = 0
@@ -410,11 +410,11 @@ Partial Public Class Dialog1
                 Else
                     start = start * 4 + 48
                 End If
-                newrec2 = Split(TextBox10.Text, ":")
-                Hour = Val(newrec2.GetValue(0))
-                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
-                newrec4 = "PM"
-                Start_minutes = Val(newrec3)
+                timeParts = Split(TextBox10.Text, ":")
+                Hour = Val(timeParts.GetValue(0))
+                minuteText = If(UBound(timeParts) > 0, timeParts.GetValue(1), "")
+                amPm = "PM"
+                Start_minutes = Val(minuteText)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
                     quarter = 0
@@ -442,12 +442,12 @@ Partial Public Class Dialog1
                 Else
                     start = start * 4
                 End If
-                newrec2 = Split(TextBox11.Text, ":")
-                Hour = Val(newrec2.GetValue(0))
-                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
-                newrec4 = "AM"
+                timeParts = Split(TextBox11.Text, ":")
+                Hour = Val(timeParts.GetValue(0))
+                minuteText = If(UBound(timeParts) > 0, timeParts.GetValue(1), "")
+                amPm = "AM"
 
-                Start_minutes = Val(newrec3)
+                Start_minutes = Val(minuteText)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
                     quarter = 0
@@ -467,12 +467,12 @@ Partial Public Class Dialog1
                 Else
                     start = start * 4 + 48
                 End If
-                newrec2 = Split(TextBox11.Text, ":")
-                Hour = Val(newrec2.GetValue(0))
-                newrec3 = If(UBound(newrec2) > 0, newrec2.GetValue(1), "")
-                newrec4 = "PM"
+                timeParts = Split(TextBox11.Text, ":")
+                Hour = Val(timeParts.GetValue(0))
+                minuteText = If(UBound(timeParts) > 0, timeParts.GetValue(1), "")
+                amPm = "PM"
 
-                Start_minutes = Val(newrec3)
+                Start_minutes = Val(minuteText)
                 split_inx = Start_minutes
                 If Start_minutes < 15 Then
                     quarter = 0
