@@ -3,17 +3,17 @@ Partial Public Class Dialog1
 
     ' Row of the last grid click (-1 for the header), the other student's name kept under a
     ' double booking, and the last matched or freed rows of the conflict prompts.
-    Private indx4, dgv1row, dgv1inx As Integer
-    Private mycom1, dgv1cell1, dgv1cell2 As Object
+    Private clickedRow, dgv1row, dgv1inx As Integer
+    Private otherStudent, dgv1cell1, dgv1cell2 As Object
 
     ''' <summary>
     ''' Handles a finished selection on the day grid. It checks the chosen quarter-hour rows against
     ''' existing bookings and asks whether to amend or double-book. It then marks the rows, derives
     ''' the start time and duration for the weekday fields, and recolours every row by status. It
-    ''' does nothing when indx4 is negative.
+    ''' does nothing when clickedRow is negative.
     ''' </summary>
     Private Sub mouseuphandler()
-        If indx4 >= 0 Then
+        If clickedRow >= 0 Then
 
             Dim indx5 As Integer = 0
 
@@ -125,7 +125,7 @@ Partial Public Class Dialog1
                 'multy
                 For myrowe = strt To RowEnt
                     ' A range may not mix an Occupy row and a Commited row. This returns before
-                    ' the row colouring and before indx4 and _mouseupDGV1 are reset. _errorrespond
+                    ' the row colouring and before clickedRow and _mouseupDGV1 are reset. _errorrespond
                     ' = 1 reports the refusal.
                     If myrowo = 1 AndAlso myrowC = 2 Then
                         MsgBox("   You may not include both {Occupy by:} & {Commited to:} at the same time, when selecting new StartTime...", MsgBoxStyle.Exclamation, " Scheduling... ")
@@ -317,7 +317,7 @@ Partial Public Class Dialog1
                                 ' student's tentative one; the owner cell reads "other_this", and
                                 ' the cleaning pass restores the part before "_".
                                 If (DataGridView1.Rows(ii).Cells(1).Value = "Occupy by:") Then
-                                    mycom1 = DataGridView1.Rows(ii).Cells(2).Value
+                                    otherStudent = DataGridView1.Rows(ii).Cells(2).Value
                                     DataGridView1.Rows(ii).Cells(1).Value = "Occupy by:_Selected by:"
                                     DataGridView1.Rows(ii).Cells(2).Value = DataGridView1.Rows(ii).Cells(2).Value & "_" & mystudent
                                 Else
@@ -365,7 +365,7 @@ Partial Public Class Dialog1
                                 Form1.TextBox4.Text = dgv1row & " " & iii & " " & dgv1inx & " " & ii
 
                                 If DataGridView1.Rows(ii).Cells(1).Value = "Commited to:" Then
-                                    mycom1 = DataGridView1.Rows(ii).Cells(2).Value
+                                    otherStudent = DataGridView1.Rows(ii).Cells(2).Value
                                     DataGridView1.Rows(ii).Cells(1).Value = "Commited to:_Selected by:"
                                     DataGridView1.Rows(ii).Cells(2).Value = DataGridView1.Rows(ii).Cells(2).Value & "_" & mystudent
                                 Else
@@ -1121,7 +1121,7 @@ Partial Public Class Dialog1
             Else
                 'resets previews 
 
-                _RadioButton_TextBox_Sellect()
+                _RadioButton_TextBox_Select()
 
             End If 'resets end
 
@@ -1154,18 +1154,18 @@ Partial Public Class Dialog1
             Next
         End If
 
-        ' Resets the mode and indx4 on every normal exit, so the next mouse-up starts fresh. The
+        ' Resets the mode and clickedRow on every normal exit, so the next mouse-up starts fresh. The
         ' early returns above skip at least part of this.
         _mouseupDGV1 = 0
 
-        indx4 = 0
+        clickedRow = 0
 
     End Sub
 
     ''' <summary>
     ''' Resets the previews: each day's radio buttons follow the length typed in its box again.
     ''' </summary>
-    Private Sub _RadioButton_TextBox_Sellect()
+    Private Sub _RadioButton_TextBox_Select()
         Dim boxes() As TextBox = {TextBox12, TextBox13, TextBox14, TextBox15, TextBox16, TextBox17, TextBox18}
         Dim radios() As RadioButton = {RadioButton1, RadioButton2, RadioButton3, RadioButton4, RadioButton5, RadioButton6, RadioButton7, _
             RadioButton8, RadioButton9, RadioButton10, RadioButton11, RadioButton12, RadioButton13, RadioButton14, RadioButton15, _

@@ -4,7 +4,7 @@ Partial Public Class Dialog1
     Inherits System.Windows.Forms.Form
 
     Dim ds As DataSet
-    Public canselgraph As Boolean
+    Public cancelgraph As Boolean
 
     Private Sub Button40_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button40.Click
 
@@ -96,14 +96,13 @@ Partial Public Class Dialog1
         RadioButton21.Checked = False
         TextBox18.Text = ""
 
-        ' A CheckState of 0 is Unchecked.
-        CheckBox8.CheckState = 0
-        CheckBox9.CheckState = 0
-        CheckBox10.CheckState = 0
-        CheckBox11.CheckState = 0
-        CheckBox12.CheckState = 0
-        CheckBox13.CheckState = 0
-        CheckBox14.CheckState = 0
+        CheckBox8.CheckState = CheckState.Unchecked
+        CheckBox9.CheckState = CheckState.Unchecked
+        CheckBox10.CheckState = CheckState.Unchecked
+        CheckBox11.CheckState = CheckState.Unchecked
+        CheckBox12.CheckState = CheckState.Unchecked
+        CheckBox13.CheckState = CheckState.Unchecked
+        CheckBox14.CheckState = CheckState.Unchecked
 
         TextBox1.Text = ""
         TextBox6.Text = ""
@@ -160,7 +159,7 @@ Partial Public Class Dialog1
 
         ' The flag is set before closing, so code that reads it after the dialog closes can tell
         ' the cancel path ran. It is set even when the student reload failed.
-        canselgraph = True
+        cancelgraph = True
         Me.Close()
 
 

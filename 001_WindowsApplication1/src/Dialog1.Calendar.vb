@@ -11,8 +11,7 @@ Partial Public Class Dialog1
     Public daysel As Integer
     Public dateover, datelocked As Date
     Dim breakSW As New Stopwatch
-    Dim t As Threading.Thread
-    Dim sumofnames1 As String
+    Dim breakThread As Threading.Thread
   
     Private Sub MonthCalendar2_DateDeSel(ByVal sender As Object, ByVal e As Pabo.Calendar.DaySelectedEventArgs) Handles MonthCalendar2.DayDeselected
         ' Clearing datelocked and daysel lets hovering update the main window again.
@@ -89,7 +88,7 @@ Partial Public Class Dialog1
 
     ''' <summary>
     ''' Background thread of the reference view: once a second it shows the time since the dialog
-    ''' opened (breakSW) in GroupBox11's caption. It ends when t is aborted on close.
+    ''' opened (breakSW) in GroupBox11's caption. It ends when breakThread is aborted on close.
     ''' </summary>
     Private Sub doTime()
         Do
@@ -103,12 +102,12 @@ Partial Public Class Dialog1
 
     Private Sub Dialog1_Close(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.FormClosed
        
-        ' breakSW and t are stopped only when _iconclick is 1. _iconclick is then reset so the
+        ' breakSW and breakThread are stopped only when _iconclick is 1. _iconclick is then reset so the
         ' next opening starts clean.
         If Form1._iconclick = 1 Then
 
             breakSW.Stop()
-            t.Abort()
+            breakThread.Abort()
         Else : End If
         Form1._iconclick = 0
         Button4.Enabled = True
@@ -123,7 +122,7 @@ Partial Public Class Dialog1
         If Form1._iconclick = 1 Then
 
             breakSW.Stop()
-            t.Abort()
+            breakThread.Abort()
         Else : End If
         Form1._iconclick = 0
         Button4.Enabled = True
@@ -156,37 +155,36 @@ Partial Public Class Dialog1
             ' The stored year is ignored and the birthday is placed in the current year. Part 0 of
             ' the date is the month and part 1 the day, so "3/14/..." becomes March 14 of this
             ' year.
-            Dim thismonth As Integer = Date.Now.Year
-            Dim thisyear As Integer
+            Dim thisyear As Integer = Date.Now.Year
+            Dim thismonth As Integer
             Dim thisday As Integer
-            thisyear = CInt(set2.GetValue(0))
+            thismonth = CInt(set2.GetValue(0))
             thisday = CInt(set2.GetValue(1))
             ' A February 29 birthday falls on February 28 in a non-leap year.
-            BirthDayItem.Date = New Date(thismonth, thisyear, Math.Min(thisday, Date.DaysInMonth(thismonth, thisyear)))
+            BirthDayItem.Date = New Date(thisyear, thismonth, Math.Min(thisday, Date.DaysInMonth(thisyear, thismonth)))
 
             Dim checkforsame As Boolean = False
 
-            For Each gorf As Pabo.Calendar.DateItem In MonthCalendar2.Dates
+            For Each existing As Pabo.Calendar.DateItem In MonthCalendar2.Dates
                 ' Only merges when the existing tag doesn't already hold this birthmonth and
                 ' birthname, so the same entry is not repeated. The new item takes the combined
                 ' text with its own line first.
-                If gorf.Date = BirthDayItem.Date AndAlso gorf.Tag.ToString.Contains(birthmonth & " " & birthname) = False Then
+                If existing.Date = BirthDayItem.Date AndAlso existing.Tag.ToString.Contains(birthmonth & " " & birthname) = False Then
 
-                    sumofnames1 = CStr(CStr((((birthmonth & " ") & birthname) & vbNewLine) & "& ") & gorf.Tag)
                     BirthDayItem.Text = "BR.."
-                    BirthDayItem.Tag = sumofnames1
+                    BirthDayItem.Tag = CStr(birthmonth & " " & birthname & vbNewLine & "& " & existing.Tag)
                     checkforsame = True
                 Else : End If
 
             Next
             If checkforsame = True Then
                 checkforsame = False
-            Else : BirthDayItem.Text = "BR.." : BirthDayItem.Tag = CStr(birthmonth & " " & birthname & vbNewLine & "Celebrating Birthday !!!" & vbNewLine)
+            Else : BirthDayItem.Text = "BR.." : BirthDayItem.Tag = birthmonth & " " & birthname & vbNewLine & "Celebrating Birthday !!!" & vbNewLine
             End If
 
             BirthDayItem.BackColor1 = System.Drawing.Color.CornflowerBlue
             BirthDayItem.BackColor2 = System.Drawing.Color.LightBlue
-            BirthDayItem.GradientMode = CType(2, Pabo.Calendar.mcGradientMode)
+            BirthDayItem.GradientMode = Pabo.Calendar.mcGradientMode.Vertical
             ' Birthday items are added even when another item already has the same date, so one
             ' day can hold several DateItems.
             MonthCalendar2.Dates.Add(BirthDayItem)
@@ -197,12 +195,12 @@ Partial Public Class Dialog1
 
             Dim PinNoteItem As Pabo.Calendar.DateItem = New Pabo.Calendar.DateItem
             Dim bread As String = Form1._PinNoteList.Item(i)
-            Dim pinmonth As String
+            Dim note As String
 
             Dim psn As String
             Dim set1 As Array = Split(bread, "_")
 
-            pinmonth = set1.GetValue(0)
+            note = set1.GetValue(0)
             psn = set1.GetValue(1)
 
             Dim dateString As String = CStr(set1.GetValue(2))
@@ -221,16 +219,16 @@ Partial Public Class Dialog1
             PinNoteItem.BackColor1 = System.Drawing.Color.YellowGreen
             PinNoteItem.BackColor2 = System.Drawing.Color.LightGreen
             PinNoteItem.Text = "PN.."
-            PinNoteItem.Tag = CStr(pinmonth & "  " & vbNewLine)
-            PinNoteItem.GradientMode = CType(2, Pabo.Calendar.mcGradientMode)
+            PinNoteItem.Tag = note & "  " & vbNewLine
+            PinNoteItem.GradientMode = Pabo.Calendar.mcGradientMode.Vertical
             Dim checkforsame As Boolean = False
             
             ' A pin note on a used date is appended to every item already on that date. It is
             ' added as its own item only when none exists.
-            For Each strog As Pabo.Calendar.DateItem In MonthCalendar2.Dates
-                If strog.Date = PinNoteItem.Date Then
+            For Each existing As Pabo.Calendar.DateItem In MonthCalendar2.Dates
+                If existing.Date = PinNoteItem.Date Then
 
-                    strog.Tag = strog.Tag & vbNewLine & PinNoteItem.Tag
+                    existing.Tag = existing.Tag & vbNewLine & PinNoteItem.Tag
                     checkforsame = True
                 Else : End If
             Next
@@ -264,9 +262,9 @@ Partial Public Class Dialog1
             EventItem.BackColor2 = System.Drawing.Color.Yellow
             EventItem.Text = "EV.."
             ' eventmonth and eventname1 are joined with no separator.
-            EventItem.Tag = CStr(eventmonth & eventname1 & " " & dateString)
+            EventItem.Tag = eventmonth & eventname1 & " " & dateString
 
-            EventItem.GradientMode = CType(2, Pabo.Calendar.mcGradientMode)
+            EventItem.GradientMode = Pabo.Calendar.mcGradientMode.Vertical
             Dim checkforsame As Boolean = False
 
             For Each date1 As Pabo.Calendar.DateItem In MonthCalendar2.Dates
@@ -292,14 +290,14 @@ Partial Public Class Dialog1
         For Each MDI1 As Pabo.Calendar.DateItem In MonthCalendar2.Dates
 
             For j As Integer = 0 To Form1._BD_EVdates.Count - 1
-                If MDI1.Date = CType(Form1._BD_EVdates(j), Date) Then
+                If MDI1.Date = Form1._BD_EVdates(j) Then
                     MDI1.Date = MDI1.Date
                     MDI1.Text = ""
                     MDI1.BackgroundImage = My.Resources.B_E_Entry_Image
                 Else : End If
             Next
             For j As Integer = 0 To Form1._BD_PNdates.Count - 1
-                If MDI1.Date = CType(Form1._BD_PNdates(j), Date) Then
+                If MDI1.Date = Form1._BD_PNdates(j) Then
                     MDI1.Date = MDI1.Date
                     MDI1.Text = ""
                     MDI1.BackgroundImage = My.Resources.B_PN_Entry_image
@@ -307,14 +305,14 @@ Partial Public Class Dialog1
             Next
 
             For j As Integer = 0 To Form1._EV_PNdates.Count - 1
-                If MDI1.Date = CType(Form1._EV_PNdates(j), Date) Then
+                If MDI1.Date = Form1._EV_PNdates(j) Then
                     MDI1.Date = MDI1.Date
                     MDI1.Text = ""
                     MDI1.BackgroundImage = My.Resources.PN_E_Entry_image
                 Else : End If
             Next
             For j As Integer = 0 To Form1._BD_EV_PNdates.Count - 1
-                If MDI1.Date = CType(Form1._BD_EV_PNdates(j), Date) Then
+                If MDI1.Date = Form1._BD_EV_PNdates(j) Then
                     MDI1.Date = MDI1.Date
                     MDI1.Text = ""
                     MDI1.BackgroundImage = My.Resources.MultiEntry_image
