@@ -1,4 +1,3 @@
-Imports System.Globalization
 Partial Public Class Dialog1
     Inherits System.Windows.Forms.Form
 

@@ -1,5 +1,3 @@
-Imports System.Math
-
 Partial Public Class Dialog1
     Inherits System.Windows.Forms.Form
 

@@ -1,5 +1,3 @@
-Imports System.Windows.Forms
-Imports System.IO
 Partial Public Class Dialog1
     Inherits System.Windows.Forms.Form
 

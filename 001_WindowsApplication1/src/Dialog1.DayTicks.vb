@@ -1,9 +1,3 @@
-Imports System
-Imports System.Drawing
-Imports System.Xml.XPath
-Imports System.Media
-
-
 Partial Public Class Dialog1
     Inherits System.Windows.Forms.Form
     ''' <summary>

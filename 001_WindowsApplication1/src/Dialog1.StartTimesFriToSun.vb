@@ -1,6 +1,3 @@
-Imports System
-Imports System.Data
-Imports System.Data.SqlClient
 Partial Public Class Dialog1
     Inherits System.Windows.Forms.Form
 

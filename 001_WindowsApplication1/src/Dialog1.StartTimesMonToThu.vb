@@ -1,6 +1,3 @@
-Imports System.Data.SqlClient
-Imports System.Drawing.Printing
-Imports WMPLib
 Partial Public Class Dialog1
     Inherits System.Windows.Forms.Form
 

@@ -1,8 +1,3 @@
-Imports System.Windows.Forms.ToolTip
-Imports System.Data.SqlClient
-Imports System.Windows.Forms
-Imports System.Drawing.Printing
-Imports System.Data
 Partial Public Class Dialog1
     Inherits System.Windows.Forms.Form
 

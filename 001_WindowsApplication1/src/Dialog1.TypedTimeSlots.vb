@@ -1,7 +1,3 @@
-Imports System.Data
-Imports System.Data.OleDb
-Imports Shell32
-
 Partial Public Class Dialog1
     Inherits System.Windows.Forms.Form
 

@@ -1,7 +1,4 @@
 Imports System.Threading
-Imports System.Drawing.Drawing2D
-Imports System.Xml
-Imports System.IO
 Imports Pabo.Calendar
 
 Partial Public Class Dialog1

@@ -1,13 +1,7 @@
-Imports System.Xml.XPath
 Imports System.Xml
-Imports System
-Imports System.Text
 Imports System.Security.Cryptography
 Imports System.Net.Mail
 Imports System.Net
-Imports System.Security.AccessControl
-Imports System.IO
-Imports System.Xml.Linq
 
 Public Class EMail
     Public _UserName As String = ""

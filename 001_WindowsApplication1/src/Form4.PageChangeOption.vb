@@ -1,4 +1,3 @@
-Imports System.Windows.Forms
 Imports System.Threading
 Partial Public Class Form4
     Inherits System.Windows.Forms.Form

@@ -1,15 +1,4 @@
 Imports System.IO
-Imports System.Resources
-Imports AxWMPLib
-Imports Microsoft.Win32
-Imports System.Drawing.Text
-Imports System.Drawing.Drawing2D
-Imports System.Xml
-Imports System.Xml.XPath
-Imports System.ComponentModel
-Imports System.Windows.Forms
-Imports System.Collections.Generic
-Imports System.Linq
 
 Partial Public Class Form5
     Inherits System.Windows.Forms.Form

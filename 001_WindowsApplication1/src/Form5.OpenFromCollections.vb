@@ -1,7 +1,4 @@
 Imports System.IO
-Imports Shell32.ShellFolderView
-Imports Shell32.Shell
-Imports System.Drawing.Drawing2D
 Partial Public Class Form5
     Inherits System.Windows.Forms.Form
 

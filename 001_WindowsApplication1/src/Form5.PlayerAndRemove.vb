@@ -1,10 +1,4 @@
-Imports System.Runtime.InteropServices
 Imports System.IO
-Imports Microsoft.VisualBasic.PowerPacks
-Imports WMPLib
-Imports System.Math
-Imports System.Xml
-Imports System.Xml.Serialization
 
 Partial Public Class Form5
     Inherits System.Windows.Forms.Form

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Xml.Linq
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Form5

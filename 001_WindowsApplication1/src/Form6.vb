@@ -1,5 +1,3 @@
-Imports WMPLib
-
 ''' <summary>
 ''' Topmost video window; the docked player fills the whole client area.
 ''' </summary>

@@ -1,9 +1,5 @@
-Imports System
 Imports System.Security.Cryptography
 Imports System.Text
-Imports System.IO
-Imports System.Windows.Forms
-Imports System.Xml.Linq
 Imports System.Xml
 
 
