@@ -286,17 +286,7 @@ Partial Public Class Dialog1
                             ' When the user accepts double-booking beside another student's Occupy
                             ' slot, this student's own earlier Occupy and Commited rows for the
                             ' day are released first. This keeps one slot per student per day.
-                            For i8 = 0 To DataGridView1.RowCount - 1
-                                If DataGridView1.Rows(i8).Cells(1).Value = "Occupy by:" AndAlso DataGridView1.Rows(i8).Cells(2).Value = mystudent Then
-                                    DataGridView1.Rows(i8).Cells(1).Value = "Unoccupyed:"
-                                    DataGridView1.Rows(i8).Cells(2).Value = ""
-
-                                ElseIf DataGridView1.Rows(i8).Cells(1).Value = "Commited to:" AndAlso DataGridView1.Rows(i8).Cells(2).Value = mystudent Then
-                                    DataGridView1.Rows(i8).Cells(1).Value = "Unoccupyed:"
-                                    DataGridView1.Rows(i8).Cells(2).Value = ""
-
-                                End If
-                            Next
+                            _ReleaseStudentSlots(mystudent)
                             Dim ii, iii, iiii As Integer
 
                             For Each row As DataGridViewRow In DataGridView1.SelectedRows
@@ -342,12 +332,7 @@ Partial Public Class Dialog1
                         ' As in the Occupy branch, accepting releases this student's earlier
                         ' bookings on the day first.
                         If myrow = vbYes Then
-                            For i8 = 0 To DataGridView1.RowCount - 1
-                                If (DataGridView1.Rows(i8).Cells(1).Value = "Occupy by:" OrElse DataGridView1.Rows(i8).Cells(1).Value = "Commited to:") AndAlso DataGridView1.Rows(i8).Cells(2).Value = mystudent Then
-                                    DataGridView1.Rows(i8).Cells(1).Value = "Unoccupyed:"
-                                    DataGridView1.Rows(i8).Cells(2).Value = ""
-                                End If
-                            Next
+                            _ReleaseStudentSlots(mystudent)
                             Dim ii, iii, iiii As Integer
 
                             For Each row As DataGridViewRow In DataGridView1.SelectedRows
@@ -1160,6 +1145,19 @@ Partial Public Class Dialog1
 
         clickedRow = 0
 
+    End Sub
+
+    ''' <summary>
+    ''' Frees the student's Occupy by: and Commited to: rows of the day, so that a double booking keeps
+    ''' one slot per student per day.
+    ''' </summary>
+    Private Sub _ReleaseStudentSlots(ByVal student As String)
+        For i As Integer = 0 To DataGridView1.RowCount - 1
+            If (DataGridView1.Rows(i).Cells(1).Value = "Occupy by:" OrElse DataGridView1.Rows(i).Cells(1).Value = "Commited to:") AndAlso DataGridView1.Rows(i).Cells(2).Value = student Then
+                DataGridView1.Rows(i).Cells(1).Value = "Unoccupyed:"
+                DataGridView1.Rows(i).Cells(2).Value = ""
+            End If
+        Next
     End Sub
 
     ''' <summary>
