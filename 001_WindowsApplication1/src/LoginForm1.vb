@@ -108,6 +108,17 @@ Public Class LoginForm1
         Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' The account file's name in the Logs folder: the user name encrypted with itself, a "/" of the
+    ''' Base64 text as "-" (no folder). An account saved before that, under a name that only lost a
+    ''' leading "/" (it doubled the "\"), keeps the name it was saved under.
+    ''' </summary>
+    Private Function _AccountName(ByVal NLoginDirectory As String) As String
+        Dim NLoginUser As String = AES_Encrypt(_User, _User).Replace("/", "-")
+        If Not System.IO.File.Exists(NLoginDirectory & NLoginUser & ".xml") And System.IO.File.Exists(NLoginDirectory & NLoginUser.TrimStart("-"c) & ".xml") Then NLoginUser = NLoginUser.TrimStart("-"c)
+        Return NLoginUser
+    End Function
+
     Private Sub CreateNewLogin()
         Try
 
@@ -116,8 +127,7 @@ Public Class LoginForm1
             End If
             Dim NLoginDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\"
 
-            Dim NLoginUser As String = AES_Encrypt(_User, _User).Replace("/", "-") ' a "/" of the Base64 text is no folder
-            If Not System.IO.File.Exists(NLoginDirectory & NLoginUser & ".xml") And System.IO.File.Exists(NLoginDirectory & NLoginUser.TrimStart("-"c) & ".xml") Then NLoginUser = NLoginUser.TrimStart("-"c) ' a leading "/" only doubled the "\": that account was saved without it
+            Dim NLoginUser As String = _AccountName(NLoginDirectory)
 
             'MyDocuments
             If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLoginUser & ".xml") = True Then
@@ -171,8 +181,7 @@ Public Class LoginForm1
         End If
         Dim NLoginDirectory As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\"
 
-        Dim NLoginUser As String = AES_Encrypt(_User, _User).Replace("/", "-") ' a "/" of the Base64 text is no folder
-        If Not System.IO.File.Exists(NLoginDirectory & NLoginUser & ".xml") And System.IO.File.Exists(NLoginDirectory & NLoginUser.TrimStart("-"c) & ".xml") Then NLoginUser = NLoginUser.TrimStart("-"c) ' a leading "/" only doubled the "\": that account was saved without it
+        Dim NLoginUser As String = _AccountName(NLoginDirectory)
 
         If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Mazurka\User\Logs\" & NLoginUser & ".xml") = True Then
             Dim Cpassword As String = ""
